@@ -1,0 +1,57 @@
+Partial Class frmDSCAR
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ledMic1A As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad2A As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad1A As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto2A As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto1A As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledMic2A As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents txtInPortValueA As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdClearMemory As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ledMemoryFull As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledMemoryEmpty As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents cmdCopy As System.Windows.Forms.Button
+    Friend WithEvents tmrCommandConf As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rtbReceived As System.Windows.Forms.RichTextBox
+    Friend WithEvents ASGToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ledMic1B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledMic2B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledTTLIn1B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledTTLIn2B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto1B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto2B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto3B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto4B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad1B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad2B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad3B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad4B As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledMic1C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledMic2C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledTTLIn1C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledTTLIn2C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto1C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto2C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto3C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledOpto4C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad1C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad2C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad3C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledKeyPad4C As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents txtInPortValueC As System.Windows.Forms.TextBox
+    Friend WithEvents txtInPortValueB As System.Windows.Forms.TextBox
+    Friend WithEvents chkIndividualLine As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSamplesTaken As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,2213 @@
+Partial Class frmDSCARTTLe
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDSCARTTLe))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.StatusStrip = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.tooStatus = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.prgRunTime = New System.Windows.Forms.ToolStripProgressBar()
+        Me.CopyToClipboardToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditMenu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator19 = New System.Windows.Forms.ToolStripSeparator()
+        Me.PasteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ledKeyPad4A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.VideoHelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpMenu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.IndexToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SearchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ledKeyPad3A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledKeyPad2A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.NewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileMenu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SaveAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.PrintToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuStrip = New System.Windows.Forms.MenuStrip()
+        Me.txtOutPortValue = New System.Windows.Forms.TextBox()
+        Me.ledKeyPad1A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto4A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto3A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto2A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto1A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLIn2A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLIn1A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledMic2A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledMic1A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledASC2 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.numNoOfActiveEvents = New System.Windows.Forms.NumericUpDown()
+        Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
+        Me.ledTTL1 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtInPortValueC = New System.Windows.Forms.TextBox()
+        Me.txtInPortValueB = New System.Windows.Forms.TextBox()
+        Me.rtbReceived = New System.Windows.Forms.RichTextBox()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.lblEventsToGenerate = New System.Windows.Forms.Label()
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox()
+        Me.chkShowSerialStream = New System.Windows.Forms.CheckBox()
+        Me.cmdDebug = New System.Windows.Forms.Button()
+        Me.cmdCopy = New System.Windows.Forms.Button()
+        Me.txtInPortValueA = New System.Windows.Forms.TextBox()
+        Me.numRunTimeInSecs = New System.Windows.Forms.NumericUpDown()
+        Me.tmrCommandConf = New System.Windows.Forms.Timer(Me.components)
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.ledMemoryFull = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledMemoryEmpty = New NationalInstruments.UI.WindowsForms.Led()
+        Me.tmrSerialCheck = New System.Windows.Forms.Timer(Me.components)
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.numRTDuration = New System.Windows.Forms.NumericUpDown()
+        Me.ledTTL2 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledMic1C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.ledMic2C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.numRT = New System.Windows.Forms.NumericUpDown()
+        Me.ledTTLIn1C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLIn2C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto1C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto2C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto3C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto4C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledKeyPad1C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.ledKeyPad2C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.ledKeyPad3B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.numMins = New System.Windows.Forms.NumericUpDown()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.numHours = New System.Windows.Forms.NumericUpDown()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.lblSoakRate = New System.Windows.Forms.Label()
+        Me.cmdClearMemory = New System.Windows.Forms.Button()
+        Me.lblSamplesTaken = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.lblEventsDetected = New System.Windows.Forms.Label()
+        Me.cmdStart = New System.Windows.Forms.Button()
+        Me.cmdAutoResponseGenerator = New System.Windows.Forms.Button()
+        Me.lblCaptureRuntime = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.numSecs = New System.Windows.Forms.NumericUpDown()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.comPort = New System.IO.Ports.SerialPort(Me.components)
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.tmrRunTime = New System.Windows.Forms.Timer(Me.components)
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.cmdProgramBBTK = New System.Windows.Forms.Button()
+        Me.ledKeyPad3C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledKeyPad4C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledMic1B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledMic2B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLIn1B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.cmdDone = New System.Windows.Forms.Button()
+        Me.ledTTLIn2B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.chkLimitOnTrials = New System.Windows.Forms.CheckBox()
+        Me.rtfInstructions = New System.Windows.Forms.RichTextBox()
+        Me.ledOpto1B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto2B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.ledOpto3B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.grpASG = New System.Windows.Forms.GroupBox()
+        Me.ledTTLe1B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe1A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut8 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe8C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut7 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe8A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe7C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut6 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe6C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut5 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe7A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut1 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe5C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe4C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut4 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe3C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut2 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe6A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe2C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLeOut3 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe1C = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe5A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe8B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe4A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe7B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe6B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe5B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe3A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe4B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe3B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe2A = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledTTLe2B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledOpto4B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledKeyPad1B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledKeyPad2B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledKeyPad4B = New NationalInstruments.UI.WindowsForms.Led()
+        Me.cmdCancel = New System.Windows.Forms.Button()
+        Me.cmdGenerate = New System.Windows.Forms.Button()
+        Me.ledASC1 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledASC3 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledASC4 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledAud1 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledAud2 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox()
+        Me.chkIndividualLine = New System.Windows.Forms.CheckBox()
+        Me.sprDSCAR = New System.Windows.Forms.DataGridView()
+        Me.cmdAbort = New System.Windows.Forms.Button()
+        Me.tmrDone = New System.Windows.Forms.Timer(Me.components)
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox()
+        Me.ToolStrip = New System.Windows.Forms.ToolStrip()
+        Me.NewToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.OpenToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.SaveToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.PrintToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ASGToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.HelpToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.StatusStrip.SuspendLayout()
+        CType(Me.ledKeyPad4A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad3A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuStrip.SuspendLayout()
+        CType(Me.ledKeyPad1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto4A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto3A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numNoOfActiveEvents, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTL1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox6.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        CType(Me.numRunTimeInSecs, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMemoryFull, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMemoryEmpty, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numRTDuration, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTL2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numRT, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto3C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto4C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.ledKeyPad3B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numMins, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numHours, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numSecs, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad3C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad4C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox3.SuspendLayout()
+        CType(Me.ledOpto1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox2.SuspendLayout()
+        CType(Me.ledOpto3B, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpASG.SuspendLayout()
+        CType(Me.ledTTLe1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe8C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe8A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe7C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe6C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe7A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe5C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe4C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe3C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe6A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe5A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe8B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe4A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe7B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe6B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe5B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe3A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe4B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe3B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto4B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad4B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledAud1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledAud2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sprDSCAR, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox4.SuspendLayout()
+        Me.ToolStrip.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'StatusStrip
+        '
+        Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.tooStatus, Me.prgRunTime})
+        Me.StatusStrip.Location = New System.Drawing.Point(0, 520)
+        Me.StatusStrip.Name = "StatusStrip"
+        Me.StatusStrip.Size = New System.Drawing.Size(988, 22)
+        Me.StatusStrip.TabIndex = 83
+        Me.StatusStrip.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(42, 17)
+        Me.ToolStripStatusLabel1.Text = "Status:"
+        '
+        'tooStatus
+        '
+        Me.tooStatus.Name = "tooStatus"
+        Me.tooStatus.Size = New System.Drawing.Size(746, 17)
+        Me.tooStatus.Spring = True
+        Me.tooStatus.Text = "Ready"
+        Me.tooStatus.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'prgRunTime
+        '
+        Me.prgRunTime.MarqueeAnimationSpeed = 50
+        Me.prgRunTime.Name = "prgRunTime"
+        Me.prgRunTime.Size = New System.Drawing.Size(600, 16)
+        '
+        'CopyToClipboardToolStripMenuItem
+        '
+        Me.CopyToClipboardToolStripMenuItem.Image = CType(resources.GetObject("CopyToClipboardToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.CopyToClipboardToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.CopyToClipboardToolStripMenuItem.Name = "CopyToClipboardToolStripMenuItem"
+        Me.CopyToClipboardToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.CopyToClipboardToolStripMenuItem.Size = New System.Drawing.Size(353, 38)
+        Me.CopyToClipboardToolStripMenuItem.Text = "Copy Sequence Spreadsheet To Clipboard"
+        '
+        'EditMenu
+        '
+        Me.EditMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyToClipboardToolStripMenuItem, Me.ToolStripSeparator19, Me.PasteToolStripMenuItem})
+        Me.EditMenu.Name = "EditMenu"
+        Me.EditMenu.Size = New System.Drawing.Size(39, 20)
+        Me.EditMenu.Text = "&Edit"
+        '
+        'ToolStripSeparator19
+        '
+        Me.ToolStripSeparator19.Name = "ToolStripSeparator19"
+        Me.ToolStripSeparator19.Size = New System.Drawing.Size(350, 6)
+        Me.ToolStripSeparator19.Visible = False
+        '
+        'PasteToolStripMenuItem
+        '
+        Me.PasteToolStripMenuItem.Image = CType(resources.GetObject("PasteToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.PasteToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.PasteToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
+        Me.PasteToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(353, 38)
+        Me.PasteToolStripMenuItem.Text = "&Paste"
+        Me.PasteToolStripMenuItem.Visible = False
+        '
+        'CloseToolStripMenuItem
+        '
+        Me.CloseToolStripMenuItem.Image = CType(resources.GetObject("CloseToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.CloseToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.CloseToolStripMenuItem.Name = "CloseToolStripMenuItem"
+        Me.CloseToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.F4), System.Windows.Forms.Keys)
+        Me.CloseToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.CloseToolStripMenuItem.Text = "&Close"
+        '
+        'ledKeyPad4A
+        '
+        CType(Me.ledKeyPad4A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad4A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad4A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad4A.Location = New System.Drawing.Point(35, 77)
+        Me.ledKeyPad4A.Name = "ledKeyPad4A"
+        Me.ledKeyPad4A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad4A.TabIndex = 49
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(230, 6)
+        '
+        'VideoHelpToolStripMenuItem
+        '
+        Me.VideoHelpToolStripMenuItem.Image = CType(resources.GetObject("VideoHelpToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.VideoHelpToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.VideoHelpToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.VideoHelpToolStripMenuItem.Name = "VideoHelpToolStripMenuItem"
+        Me.VideoHelpToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.VideoHelpToolStripMenuItem.Size = New System.Drawing.Size(233, 38)
+        Me.VideoHelpToolStripMenuItem.Text = "Video Help"
+        Me.VideoHelpToolStripMenuItem.Visible = False
+        '
+        'HelpMenu
+        '
+        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VideoHelpToolStripMenuItem, Me.ToolStripSeparator6, Me.IndexToolStripMenuItem, Me.SearchToolStripMenuItem})
+        Me.HelpMenu.Name = "HelpMenu"
+        Me.HelpMenu.Size = New System.Drawing.Size(44, 20)
+        Me.HelpMenu.Text = "&Help"
+        '
+        'IndexToolStripMenuItem
+        '
+        Me.IndexToolStripMenuItem.Image = CType(resources.GetObject("IndexToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.IndexToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.IndexToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.IndexToolStripMenuItem.Name = "IndexToolStripMenuItem"
+        Me.IndexToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.IndexToolStripMenuItem.Size = New System.Drawing.Size(233, 38)
+        Me.IndexToolStripMenuItem.Text = "Printed Documentation"
+        '
+        'SearchToolStripMenuItem
+        '
+        Me.SearchToolStripMenuItem.Image = CType(resources.GetObject("SearchToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SearchToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SearchToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.SearchToolStripMenuItem.Name = "SearchToolStripMenuItem"
+        Me.SearchToolStripMenuItem.Size = New System.Drawing.Size(233, 38)
+        Me.SearchToolStripMenuItem.Text = "Black Box Website"
+        '
+        'ledKeyPad3A
+        '
+        CType(Me.ledKeyPad3A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad3A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad3A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad3A.Location = New System.Drawing.Point(58, 77)
+        Me.ledKeyPad3A.Name = "ledKeyPad3A"
+        Me.ledKeyPad3A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad3A.TabIndex = 48
+        '
+        'ledKeyPad2A
+        '
+        CType(Me.ledKeyPad2A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad2A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad2A.Location = New System.Drawing.Point(82, 77)
+        Me.ledKeyPad2A.Name = "ledKeyPad2A"
+        Me.ledKeyPad2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad2A.TabIndex = 47
+        '
+        'NewToolStripMenuItem
+        '
+        Me.NewToolStripMenuItem.Image = CType(resources.GetObject("NewToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.NewToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.NewToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
+        Me.NewToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.NewToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.NewToolStripMenuItem.Text = "&New"
+        '
+        'FileMenu
+        '
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.OpenToolStripMenuItem, Me.ToolStripSeparator3, Me.SaveToolStripMenuItem, Me.SaveAsToolStripMenuItem, Me.ToolStripSeparator4, Me.PrintToolStripMenuItem, Me.ToolStripSeparator5, Me.CloseToolStripMenuItem})
+        Me.FileMenu.ImageTransparentColor = System.Drawing.SystemColors.ActiveBorder
+        Me.FileMenu.Name = "FileMenu"
+        Me.FileMenu.Size = New System.Drawing.Size(37, 20)
+        Me.FileMenu.Text = "&File"
+        '
+        'OpenToolStripMenuItem
+        '
+        Me.OpenToolStripMenuItem.Image = CType(resources.GetObject("OpenToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.OpenToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.OpenToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.OpenToolStripMenuItem.Name = "OpenToolStripMenuItem"
+        Me.OpenToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.OpenToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.OpenToolStripMenuItem.Text = "&Open"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(159, 6)
+        '
+        'SaveToolStripMenuItem
+        '
+        Me.SaveToolStripMenuItem.Image = CType(resources.GetObject("SaveToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SaveToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.SaveToolStripMenuItem.Name = "SaveToolStripMenuItem"
+        Me.SaveToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.SaveToolStripMenuItem.Text = "&Save"
+        '
+        'SaveAsToolStripMenuItem
+        '
+        Me.SaveAsToolStripMenuItem.Image = CType(resources.GetObject("SaveAsToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SaveAsToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveAsToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.SaveAsToolStripMenuItem.Name = "SaveAsToolStripMenuItem"
+        Me.SaveAsToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.SaveAsToolStripMenuItem.Text = "Save &As"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(159, 6)
+        '
+        'PrintToolStripMenuItem
+        '
+        Me.PrintToolStripMenuItem.Image = CType(resources.GetObject("PrintToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.PrintToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.PrintToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
+        Me.PrintToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.PrintToolStripMenuItem.Text = "&Print"
+        Me.PrintToolStripMenuItem.Visible = False
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(159, 6)
+        Me.ToolStripSeparator5.Visible = False
+        '
+        'MenuStrip
+        '
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.EditMenu, Me.HelpMenu})
+        Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip.Name = "MenuStrip"
+        Me.MenuStrip.Size = New System.Drawing.Size(988, 24)
+        Me.MenuStrip.TabIndex = 91
+        Me.MenuStrip.Text = "MenuStrip"
+        '
+        'txtOutPortValue
+        '
+        Me.txtOutPortValue.Location = New System.Drawing.Point(6, 100)
+        Me.txtOutPortValue.Name = "txtOutPortValue"
+        Me.txtOutPortValue.Size = New System.Drawing.Size(179, 20)
+        Me.txtOutPortValue.TabIndex = 30
+        Me.txtOutPortValue.Text = "0000000000000000"
+        Me.txtOutPortValue.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ledKeyPad1A
+        '
+        CType(Me.ledKeyPad1A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad1A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad1A.Location = New System.Drawing.Point(106, 77)
+        Me.ledKeyPad1A.Name = "ledKeyPad1A"
+        Me.ledKeyPad1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad1A.TabIndex = 46
+        '
+        'ledOpto4A
+        '
+        CType(Me.ledOpto4A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto4A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto4A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto4A.Location = New System.Drawing.Point(130, 77)
+        Me.ledOpto4A.Name = "ledOpto4A"
+        Me.ledOpto4A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto4A.TabIndex = 52
+        '
+        'ledOpto3A
+        '
+        CType(Me.ledOpto3A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto3A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto3A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto3A.Location = New System.Drawing.Point(154, 77)
+        Me.ledOpto3A.Name = "ledOpto3A"
+        Me.ledOpto3A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto3A.TabIndex = 51
+        '
+        'ledOpto2A
+        '
+        CType(Me.ledOpto2A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto2A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto2A.Location = New System.Drawing.Point(178, 77)
+        Me.ledOpto2A.Name = "ledOpto2A"
+        Me.ledOpto2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto2A.TabIndex = 45
+        '
+        'ledOpto1A
+        '
+        CType(Me.ledOpto1A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto1A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto1A.Location = New System.Drawing.Point(202, 77)
+        Me.ledOpto1A.Name = "ledOpto1A"
+        Me.ledOpto1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto1A.TabIndex = 44
+        '
+        'ledTTLIn2A
+        '
+        CType(Me.ledTTLIn2A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLIn2A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLIn2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn2A.Location = New System.Drawing.Point(226, 77)
+        Me.ledTTLIn2A.Name = "ledTTLIn2A"
+        Me.ledTTLIn2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn2A.TabIndex = 53
+        '
+        'ledTTLIn1A
+        '
+        CType(Me.ledTTLIn1A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLIn1A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLIn1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn1A.Location = New System.Drawing.Point(250, 77)
+        Me.ledTTLIn1A.Name = "ledTTLIn1A"
+        Me.ledTTLIn1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn1A.TabIndex = 54
+        '
+        'ledMic2A
+        '
+        CType(Me.ledMic2A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledMic2A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledMic2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic2A.Location = New System.Drawing.Point(274, 77)
+        Me.ledMic2A.Name = "ledMic2A"
+        Me.ledMic2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic2A.TabIndex = 43
+        '
+        'ledMic1A
+        '
+        CType(Me.ledMic1A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledMic1A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledMic1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic1A.Location = New System.Drawing.Point(298, 77)
+        Me.ledMic1A.Name = "ledMic1A"
+        Me.ledMic1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic1A.TabIndex = 50
+        '
+        'ledASC2
+        '
+        CType(Me.ledASC2, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledASC2.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledASC2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC2.Location = New System.Drawing.Point(683, 268)
+        Me.ledASC2.Name = "ledASC2"
+        Me.ledASC2.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC2.OnColor = System.Drawing.Color.Red
+        Me.ledASC2.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC2.TabIndex = 22
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.Color.White
+        Me.Label4.Location = New System.Drawing.Point(902, 74)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(48, 13)
+        Me.Label4.TabIndex = 57
+        Me.Label4.Text = "Max 200"
+        '
+        'numNoOfActiveEvents
+        '
+        Me.numNoOfActiveEvents.Location = New System.Drawing.Point(850, 51)
+        Me.numNoOfActiveEvents.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
+        Me.numNoOfActiveEvents.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.numNoOfActiveEvents.Name = "numNoOfActiveEvents"
+        Me.numNoOfActiveEvents.Size = New System.Drawing.Size(96, 20)
+        Me.numNoOfActiveEvents.TabIndex = 39
+        Me.numNoOfActiveEvents.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.numNoOfActiveEvents.Value = New Decimal(New Integer() {20, 0, 0, 0})
+        '
+        'ledTTL1
+        '
+        CType(Me.ledTTL1, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTL1.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTL1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTL1.Location = New System.Drawing.Point(563, 268)
+        Me.ledTTL1.Name = "ledTTL1"
+        Me.ledTTL1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTL1.OnColor = System.Drawing.Color.Red
+        Me.ledTTL1.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTL1.TabIndex = 27
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.White
+        Me.Label1.Location = New System.Drawing.Point(757, 53)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(87, 39)
+        Me.Label1.TabIndex = 32
+        Me.Label1.Text = "No. of stimulus-" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "response pairs to" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "generate"
+        '
+        'txtInPortValueC
+        '
+        Me.txtInPortValueC.Location = New System.Drawing.Point(6, 74)
+        Me.txtInPortValueC.Name = "txtInPortValueC"
+        Me.txtInPortValueC.Size = New System.Drawing.Size(260, 20)
+        Me.txtInPortValueC.TabIndex = 57
+        Me.txtInPortValueC.Text = "00000000000000000000"
+        Me.txtInPortValueC.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'txtInPortValueB
+        '
+        Me.txtInPortValueB.Location = New System.Drawing.Point(6, 48)
+        Me.txtInPortValueB.Name = "txtInPortValueB"
+        Me.txtInPortValueB.Size = New System.Drawing.Size(260, 20)
+        Me.txtInPortValueB.TabIndex = 56
+        Me.txtInPortValueB.Text = "00000000000000000000"
+        Me.txtInPortValueB.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'rtbReceived
+        '
+        Me.rtbReceived.Location = New System.Drawing.Point(6, 126)
+        Me.rtbReceived.Name = "rtbReceived"
+        Me.rtbReceived.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
+        Me.rtbReceived.Size = New System.Drawing.Size(260, 261)
+        Me.rtbReceived.TabIndex = 28
+        Me.rtbReceived.Text = ""
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.Controls.Add(Me.Label9)
+        Me.GroupBox6.Controls.Add(Me.lblEventsToGenerate)
+        Me.GroupBox6.Location = New System.Drawing.Point(600, 317)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(380, 43)
+        Me.GroupBox6.TabIndex = 98
+        Me.GroupBox6.TabStop = False
+        Me.GroupBox6.Text = "This stimilus-response sequence statistics"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(6, 21)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(141, 13)
+        Me.Label9.TabIndex = 47
+        Me.Label9.Text = "No of responses to generate"
+        '
+        'lblEventsToGenerate
+        '
+        Me.lblEventsToGenerate.Location = New System.Drawing.Point(80, 21)
+        Me.lblEventsToGenerate.Name = "lblEventsToGenerate"
+        Me.lblEventsToGenerate.Size = New System.Drawing.Size(105, 13)
+        Me.lblEventsToGenerate.TabIndex = 48
+        Me.lblEventsToGenerate.Text = "0"
+        Me.lblEventsToGenerate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.chkShowSerialStream)
+        Me.GroupBox5.Controls.Add(Me.txtInPortValueC)
+        Me.GroupBox5.Controls.Add(Me.txtInPortValueB)
+        Me.GroupBox5.Controls.Add(Me.rtbReceived)
+        Me.GroupBox5.Controls.Add(Me.cmdDebug)
+        Me.GroupBox5.Controls.Add(Me.cmdCopy)
+        Me.GroupBox5.Controls.Add(Me.txtInPortValueA)
+        Me.GroupBox5.Controls.Add(Me.numRunTimeInSecs)
+        Me.GroupBox5.Controls.Add(Me.txtOutPortValue)
+        Me.GroupBox5.Location = New System.Drawing.Point(998, 63)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(273, 449)
+        Me.GroupBox5.TabIndex = 97
+        Me.GroupBox5.TabStop = False
+        Me.GroupBox5.Text = "Debugging information"
+        '
+        'chkShowSerialStream
+        '
+        Me.chkShowSerialStream.AutoSize = True
+        Me.chkShowSerialStream.Location = New System.Drawing.Point(6, 393)
+        Me.chkShowSerialStream.Name = "chkShowSerialStream"
+        Me.chkShowSerialStream.Size = New System.Drawing.Size(118, 17)
+        Me.chkShowSerialStream.TabIndex = 58
+        Me.chkShowSerialStream.Text = "Show Serial Stream"
+        Me.chkShowSerialStream.UseVisualStyleBackColor = True
+        '
+        'cmdDebug
+        '
+        Me.cmdDebug.Location = New System.Drawing.Point(6, 417)
+        Me.cmdDebug.Name = "cmdDebug"
+        Me.cmdDebug.Size = New System.Drawing.Size(90, 23)
+        Me.cmdDebug.TabIndex = 30
+        Me.cmdDebug.Text = "Debug"
+        Me.cmdDebug.UseVisualStyleBackColor = True
+        Me.cmdDebug.Visible = False
+        '
+        'cmdCopy
+        '
+        Me.cmdCopy.Location = New System.Drawing.Point(102, 417)
+        Me.cmdCopy.Name = "cmdCopy"
+        Me.cmdCopy.Size = New System.Drawing.Size(164, 23)
+        Me.cmdCopy.TabIndex = 50
+        Me.cmdCopy.Text = "Copy Debug Info To clipboard"
+        Me.cmdCopy.UseVisualStyleBackColor = True
+        '
+        'txtInPortValueA
+        '
+        Me.txtInPortValueA.Location = New System.Drawing.Point(6, 22)
+        Me.txtInPortValueA.Name = "txtInPortValueA"
+        Me.txtInPortValueA.Size = New System.Drawing.Size(260, 20)
+        Me.txtInPortValueA.TabIndex = 55
+        Me.txtInPortValueA.Text = "00000000000000000000"
+        Me.txtInPortValueA.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'numRunTimeInSecs
+        '
+        Me.numRunTimeInSecs.Location = New System.Drawing.Point(191, 100)
+        Me.numRunTimeInSecs.Maximum = New Decimal(New Integer() {86400, 0, 0, 0})
+        Me.numRunTimeInSecs.Name = "numRunTimeInSecs"
+        Me.numRunTimeInSecs.Size = New System.Drawing.Size(75, 20)
+        Me.numRunTimeInSecs.TabIndex = 39
+        Me.numRunTimeInSecs.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'tmrCommandConf
+        '
+        Me.tmrCommandConf.Interval = 250
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(77, 23)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(23, 13)
+        Me.Label11.TabIndex = 45
+        Me.Label11.Text = "Full"
+        '
+        'ledMemoryFull
+        '
+        Me.ledMemoryFull.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMemoryFull.Location = New System.Drawing.Point(54, 16)
+        Me.ledMemoryFull.Name = "ledMemoryFull"
+        CType(Me.ledMemoryFull, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledMemoryFull, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledMemoryFull.Size = New System.Drawing.Size(28, 28)
+        Me.ledMemoryFull.TabIndex = 44
+        CType(Me.ledMemoryFull, NationalInstruments.UI.WindowsForms.Boolean).Value = True
+        '
+        'ledMemoryEmpty
+        '
+        Me.ledMemoryEmpty.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMemoryEmpty.Location = New System.Drawing.Point(122, 16)
+        Me.ledMemoryEmpty.Name = "ledMemoryEmpty"
+        Me.ledMemoryEmpty.Size = New System.Drawing.Size(28, 28)
+        Me.ledMemoryEmpty.TabIndex = 43
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(146, 23)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(38, 13)
+        Me.Label10.TabIndex = 46
+        Me.Label10.Text = "Ready"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BackColor = System.Drawing.Color.White
+        Me.Label3.Location = New System.Drawing.Point(668, 334)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(126, 13)
+        Me.Label3.TabIndex = 56
+        Me.Label3.Text = "Max 600,000 mS | 10 min"
+        '
+        'numRTDuration
+        '
+        Me.numRTDuration.Location = New System.Drawing.Point(670, 311)
+        Me.numRTDuration.Maximum = New Decimal(New Integer() {600000, 0, 0, 0})
+        Me.numRTDuration.Name = "numRTDuration"
+        Me.numRTDuration.Size = New System.Drawing.Size(120, 20)
+        Me.numRTDuration.TabIndex = 41
+        Me.numRTDuration.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.numRTDuration.Value = New Decimal(New Integer() {100, 0, 0, 0})
+        '
+        'ledTTL2
+        '
+        CType(Me.ledTTL2, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTL2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.ledTTL2.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTL2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTL2.Location = New System.Drawing.Point(540, 268)
+        Me.ledTTL2.Margin = New System.Windows.Forms.Padding(0)
+        Me.ledTTL2.Name = "ledTTL2"
+        CType(Me.ledTTL2, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTL2, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTL2.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTL2.TabIndex = 28
+        '
+        'ledMic1C
+        '
+        CType(Me.ledMic1C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledMic1C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledMic1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic1C.Location = New System.Drawing.Point(298, 139)
+        Me.ledMic1C.Name = "ledMic1C"
+        Me.ledMic1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic1C.TabIndex = 81
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.White
+        Me.Label2.Location = New System.Drawing.Point(215, 308)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(126, 13)
+        Me.Label2.TabIndex = 33
+        Me.Label2.Text = "Max 600,000 mS | 10 min"
+        '
+        'ledMic2C
+        '
+        CType(Me.ledMic2C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledMic2C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledMic2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic2C.Location = New System.Drawing.Point(274, 139)
+        Me.ledMic2C.Name = "ledMic2C"
+        Me.ledMic2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic2C.TabIndex = 80
+        '
+        'numRT
+        '
+        Me.numRT.Location = New System.Drawing.Point(218, 285)
+        Me.numRT.Maximum = New Decimal(New Integer() {600000, 0, 0, 0})
+        Me.numRT.Name = "numRT"
+        Me.numRT.Size = New System.Drawing.Size(120, 20)
+        Me.numRT.TabIndex = 40
+        Me.numRT.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.numRT.Value = New Decimal(New Integer() {300, 0, 0, 0})
+        '
+        'ledTTLIn1C
+        '
+        CType(Me.ledTTLIn1C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLIn1C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLIn1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn1C.Location = New System.Drawing.Point(250, 139)
+        Me.ledTTLIn1C.Name = "ledTTLIn1C"
+        Me.ledTTLIn1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn1C.TabIndex = 79
+        '
+        'ledTTLIn2C
+        '
+        CType(Me.ledTTLIn2C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLIn2C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLIn2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn2C.Location = New System.Drawing.Point(226, 139)
+        Me.ledTTLIn2C.Name = "ledTTLIn2C"
+        Me.ledTTLIn2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn2C.TabIndex = 78
+        '
+        'ledOpto1C
+        '
+        CType(Me.ledOpto1C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto1C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto1C.Location = New System.Drawing.Point(202, 139)
+        Me.ledOpto1C.Name = "ledOpto1C"
+        Me.ledOpto1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto1C.TabIndex = 77
+        '
+        'ledOpto2C
+        '
+        CType(Me.ledOpto2C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto2C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto2C.Location = New System.Drawing.Point(178, 139)
+        Me.ledOpto2C.Name = "ledOpto2C"
+        Me.ledOpto2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto2C.TabIndex = 76
+        '
+        'ledOpto3C
+        '
+        CType(Me.ledOpto3C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto3C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto3C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto3C.Location = New System.Drawing.Point(154, 139)
+        Me.ledOpto3C.Name = "ledOpto3C"
+        Me.ledOpto3C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto3C.TabIndex = 75
+        '
+        'ledOpto4C
+        '
+        CType(Me.ledOpto4C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto4C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto4C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto4C.Location = New System.Drawing.Point(130, 139)
+        Me.ledOpto4C.Name = "ledOpto4C"
+        Me.ledOpto4C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto4C.TabIndex = 74
+        '
+        'ledKeyPad1C
+        '
+        CType(Me.ledKeyPad1C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad1C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad1C.Location = New System.Drawing.Point(106, 139)
+        Me.ledKeyPad1C.Name = "ledKeyPad1C"
+        Me.ledKeyPad1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad1C.TabIndex = 73
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
+        Me.PictureBox2.Location = New System.Drawing.Point(9, 15)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(33, 26)
+        Me.PictureBox2.TabIndex = 52
+        Me.PictureBox2.TabStop = False
+        '
+        'ledKeyPad2C
+        '
+        CType(Me.ledKeyPad2C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad2C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad2C.Location = New System.Drawing.Point(82, 139)
+        Me.ledKeyPad2C.Name = "ledKeyPad2C"
+        Me.ledKeyPad2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad2C.TabIndex = 72
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.PictureBox2)
+        Me.GroupBox1.Controls.Add(Me.Label10)
+        Me.GroupBox1.Controls.Add(Me.Label11)
+        Me.GroupBox1.Controls.Add(Me.ledMemoryFull)
+        Me.GroupBox1.Controls.Add(Me.ledMemoryEmpty)
+        Me.GroupBox1.Location = New System.Drawing.Point(600, 366)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(381, 46)
+        Me.GroupBox1.TabIndex = 96
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "BBTK internal memory status"
+        '
+        'ledKeyPad3B
+        '
+        CType(Me.ledKeyPad3B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad3B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad3B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad3B.Location = New System.Drawing.Point(58, 109)
+        Me.ledKeyPad3B.Name = "ledKeyPad3B"
+        Me.ledKeyPad3B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad3B.TabIndex = 59
+        '
+        'numMins
+        '
+        Me.numMins.Location = New System.Drawing.Point(149, 35)
+        Me.numMins.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
+        Me.numMins.Name = "numMins"
+        Me.numMins.Size = New System.Drawing.Size(48, 20)
+        Me.numMins.TabIndex = 48
+        Me.numMins.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(203, 44)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(53, 13)
+        Me.Label5.TabIndex = 8
+        Me.Label5.Text = "Soak rate"
+        '
+        'numHours
+        '
+        Me.numHours.Location = New System.Drawing.Point(98, 35)
+        Me.numHours.Maximum = New Decimal(New Integer() {23, 0, 0, 0})
+        Me.numHours.Name = "numHours"
+        Me.numHours.Size = New System.Drawing.Size(48, 20)
+        Me.numHours.TabIndex = 47
+        Me.numHours.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(6, 34)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(86, 13)
+        Me.Label16.TabIndex = 46
+        Me.Label16.Text = "Capture time limit"
+        '
+        'lblSoakRate
+        '
+        Me.lblSoakRate.Location = New System.Drawing.Point(288, 44)
+        Me.lblSoakRate.Name = "lblSoakRate"
+        Me.lblSoakRate.Size = New System.Drawing.Size(75, 13)
+        Me.lblSoakRate.TabIndex = 9
+        Me.lblSoakRate.Text = "0"
+        Me.lblSoakRate.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'cmdClearMemory
+        '
+        Me.cmdClearMemory.Location = New System.Drawing.Point(300, 490)
+        Me.cmdClearMemory.Name = "cmdClearMemory"
+        Me.cmdClearMemory.Size = New System.Drawing.Size(90, 23)
+        Me.cmdClearMemory.TabIndex = 94
+        Me.cmdClearMemory.Text = "&Clear BBTK"
+        Me.cmdClearMemory.UseVisualStyleBackColor = True
+        '
+        'lblSamplesTaken
+        '
+        Me.lblSamplesTaken.Location = New System.Drawing.Point(90, 44)
+        Me.lblSamplesTaken.Name = "lblSamplesTaken"
+        Me.lblSamplesTaken.Size = New System.Drawing.Size(96, 13)
+        Me.lblSamplesTaken.TabIndex = 7
+        Me.lblSamplesTaken.Text = "0"
+        Me.lblSamplesTaken.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(6, 44)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(77, 13)
+        Me.Label12.TabIndex = 6
+        Me.Label12.Text = "Samples taken"
+        '
+        'lblEventsDetected
+        '
+        Me.lblEventsDetected.Location = New System.Drawing.Point(315, 22)
+        Me.lblEventsDetected.Name = "lblEventsDetected"
+        Me.lblEventsDetected.Size = New System.Drawing.Size(48, 13)
+        Me.lblEventsDetected.TabIndex = 3
+        Me.lblEventsDetected.Text = "0"
+        Me.lblEventsDetected.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cmdStart
+        '
+        Me.cmdStart.Enabled = False
+        Me.cmdStart.Location = New System.Drawing.Point(492, 490)
+        Me.cmdStart.Name = "cmdStart"
+        Me.cmdStart.Size = New System.Drawing.Size(90, 23)
+        Me.cmdStart.TabIndex = 88
+        Me.cmdStart.Text = "&Start"
+        Me.cmdStart.UseVisualStyleBackColor = True
+        '
+        'cmdAutoResponseGenerator
+        '
+        Me.cmdAutoResponseGenerator.Location = New System.Drawing.Point(5, 489)
+        Me.cmdAutoResponseGenerator.Name = "cmdAutoResponseGenerator"
+        Me.cmdAutoResponseGenerator.Size = New System.Drawing.Size(184, 23)
+        Me.cmdAutoResponseGenerator.TabIndex = 99
+        Me.cmdAutoResponseGenerator.Text = "Auto &Response Generator"
+        Me.cmdAutoResponseGenerator.UseVisualStyleBackColor = True
+        '
+        'lblCaptureRuntime
+        '
+        Me.lblCaptureRuntime.Location = New System.Drawing.Point(138, 22)
+        Me.lblCaptureRuntime.Name = "lblCaptureRuntime"
+        Me.lblCaptureRuntime.Size = New System.Drawing.Size(48, 13)
+        Me.lblCaptureRuntime.TabIndex = 2
+        Me.lblCaptureRuntime.Text = "0"
+        Me.lblCaptureRuntime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(203, 22)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(85, 13)
+        Me.Label7.TabIndex = 1
+        Me.Label7.Text = "Events detected"
+        '
+        'numSecs
+        '
+        Me.numSecs.Location = New System.Drawing.Point(200, 35)
+        Me.numSecs.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
+        Me.numSecs.Name = "numSecs"
+        Me.numSecs.Size = New System.Drawing.Size(48, 20)
+        Me.numSecs.TabIndex = 49
+        Me.numSecs.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(95, 19)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(23, 13)
+        Me.Label15.TabIndex = 50
+        Me.Label15.Text = "Hrs"
+        '
+        'comPort
+        '
+        Me.comPort.BaudRate = 19200
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(197, 19)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(31, 13)
+        Me.Label13.TabIndex = 52
+        Me.Label13.Text = "Secs"
+        '
+        'tmrRunTime
+        '
+        Me.tmrRunTime.Interval = 1000
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(6, 22)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(126, 13)
+        Me.Label8.TabIndex = 0
+        Me.Label8.Text = "Sequence runtime (Secs)"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(149, 19)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(29, 13)
+        Me.Label14.TabIndex = 51
+        Me.Label14.Text = "Mins"
+        '
+        'cmdProgramBBTK
+        '
+        Me.cmdProgramBBTK.Enabled = False
+        Me.cmdProgramBBTK.Location = New System.Drawing.Point(396, 490)
+        Me.cmdProgramBBTK.Name = "cmdProgramBBTK"
+        Me.cmdProgramBBTK.Size = New System.Drawing.Size(90, 23)
+        Me.cmdProgramBBTK.TabIndex = 93
+        Me.cmdProgramBBTK.Text = "&Program BBTK"
+        Me.cmdProgramBBTK.UseVisualStyleBackColor = True
+        '
+        'ledKeyPad3C
+        '
+        CType(Me.ledKeyPad3C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad3C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad3C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad3C.Location = New System.Drawing.Point(58, 139)
+        Me.ledKeyPad3C.Name = "ledKeyPad3C"
+        Me.ledKeyPad3C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad3C.TabIndex = 71
+        '
+        'ledKeyPad4C
+        '
+        CType(Me.ledKeyPad4C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad4C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad4C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad4C.Location = New System.Drawing.Point(35, 139)
+        Me.ledKeyPad4C.Name = "ledKeyPad4C"
+        Me.ledKeyPad4C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad4C.TabIndex = 70
+        '
+        'ledMic1B
+        '
+        CType(Me.ledMic1B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledMic1B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledMic1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic1B.Location = New System.Drawing.Point(298, 109)
+        Me.ledMic1B.Name = "ledMic1B"
+        Me.ledMic1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic1B.TabIndex = 69
+        '
+        'ledMic2B
+        '
+        CType(Me.ledMic2B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledMic2B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledMic2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic2B.Location = New System.Drawing.Point(274, 109)
+        Me.ledMic2B.Name = "ledMic2B"
+        Me.ledMic2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic2B.TabIndex = 68
+        '
+        'ledTTLIn1B
+        '
+        CType(Me.ledTTLIn1B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLIn1B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLIn1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn1B.Location = New System.Drawing.Point(250, 109)
+        Me.ledTTLIn1B.Name = "ledTTLIn1B"
+        Me.ledTTLIn1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn1B.TabIndex = 67
+        '
+        'cmdDone
+        '
+        Me.cmdDone.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdDone.Location = New System.Drawing.Point(890, 490)
+        Me.cmdDone.Name = "cmdDone"
+        Me.cmdDone.Size = New System.Drawing.Size(90, 23)
+        Me.cmdDone.TabIndex = 92
+        Me.cmdDone.Text = "&Done"
+        Me.cmdDone.UseVisualStyleBackColor = True
+        '
+        'ledTTLIn2B
+        '
+        CType(Me.ledTTLIn2B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLIn2B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLIn2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn2B.Location = New System.Drawing.Point(226, 109)
+        Me.ledTTLIn2B.Name = "ledTTLIn2B"
+        Me.ledTTLIn2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn2B.TabIndex = 66
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.Label6)
+        Me.GroupBox3.Controls.Add(Me.Label13)
+        Me.GroupBox3.Controls.Add(Me.chkLimitOnTrials)
+        Me.GroupBox3.Controls.Add(Me.Label14)
+        Me.GroupBox3.Controls.Add(Me.Label15)
+        Me.GroupBox3.Controls.Add(Me.numSecs)
+        Me.GroupBox3.Controls.Add(Me.numMins)
+        Me.GroupBox3.Controls.Add(Me.numHours)
+        Me.GroupBox3.Controls.Add(Me.Label16)
+        Me.GroupBox3.Location = New System.Drawing.Point(600, 418)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(380, 63)
+        Me.GroupBox3.TabIndex = 86
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "Settings for this sequence"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(253, 37)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(12, 13)
+        Me.Label6.TabIndex = 102
+        Me.Label6.Text = "/"
+        '
+        'chkLimitOnTrials
+        '
+        Me.chkLimitOnTrials.Location = New System.Drawing.Point(271, 31)
+        Me.chkLimitOnTrials.Name = "chkLimitOnTrials"
+        Me.chkLimitOnTrials.Size = New System.Drawing.Size(107, 24)
+        Me.chkLimitOnTrials.TabIndex = 101
+        Me.chkLimitOnTrials.Text = "Run until trial limit"
+        Me.chkLimitOnTrials.UseVisualStyleBackColor = True
+        '
+        'rtfInstructions
+        '
+        Me.rtfInstructions.BackColor = System.Drawing.Color.White
+        Me.rtfInstructions.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.rtfInstructions.Location = New System.Drawing.Point(600, 66)
+        Me.rtfInstructions.Name = "rtfInstructions"
+        Me.rtfInstructions.ReadOnly = True
+        Me.rtfInstructions.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
+        Me.rtfInstructions.Size = New System.Drawing.Size(380, 170)
+        Me.rtfInstructions.TabIndex = 85
+        Me.rtfInstructions.Text = resources.GetString("rtfInstructions.Text")
+        '
+        'ledOpto1B
+        '
+        CType(Me.ledOpto1B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto1B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto1B.Location = New System.Drawing.Point(202, 109)
+        Me.ledOpto1B.Name = "ledOpto1B"
+        Me.ledOpto1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto1B.TabIndex = 65
+        '
+        'ledOpto2B
+        '
+        CType(Me.ledOpto2B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto2B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto2B.Location = New System.Drawing.Point(178, 109)
+        Me.ledOpto2B.Name = "ledOpto2B"
+        Me.ledOpto2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto2B.TabIndex = 64
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.lblSoakRate)
+        Me.GroupBox2.Controls.Add(Me.Label5)
+        Me.GroupBox2.Controls.Add(Me.lblSamplesTaken)
+        Me.GroupBox2.Controls.Add(Me.Label12)
+        Me.GroupBox2.Controls.Add(Me.lblEventsDetected)
+        Me.GroupBox2.Controls.Add(Me.lblCaptureRuntime)
+        Me.GroupBox2.Controls.Add(Me.Label7)
+        Me.GroupBox2.Controls.Add(Me.Label8)
+        Me.GroupBox2.Location = New System.Drawing.Point(600, 244)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(380, 67)
+        Me.GroupBox2.TabIndex = 84
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Last stimulus-response sequence statistics"
+        '
+        'ledOpto3B
+        '
+        CType(Me.ledOpto3B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto3B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto3B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto3B.Location = New System.Drawing.Point(154, 109)
+        Me.ledOpto3B.Name = "ledOpto3B"
+        Me.ledOpto3B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto3B.TabIndex = 63
+        '
+        'grpASG
+        '
+        Me.grpASG.Controls.Add(Me.ledTTLe1B)
+        Me.grpASG.Controls.Add(Me.ledTTLe1A)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut8)
+        Me.grpASG.Controls.Add(Me.ledTTLe8C)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut7)
+        Me.grpASG.Controls.Add(Me.ledTTLe8A)
+        Me.grpASG.Controls.Add(Me.ledTTLe7C)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut6)
+        Me.grpASG.Controls.Add(Me.ledKeyPad4A)
+        Me.grpASG.Controls.Add(Me.ledTTLe6C)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut5)
+        Me.grpASG.Controls.Add(Me.ledTTLe7A)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut1)
+        Me.grpASG.Controls.Add(Me.ledTTLe5C)
+        Me.grpASG.Controls.Add(Me.ledTTLe4C)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut4)
+        Me.grpASG.Controls.Add(Me.ledKeyPad3A)
+        Me.grpASG.Controls.Add(Me.ledTTLe3C)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut2)
+        Me.grpASG.Controls.Add(Me.ledTTLe6A)
+        Me.grpASG.Controls.Add(Me.ledTTLe2C)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut3)
+        Me.grpASG.Controls.Add(Me.ledKeyPad2A)
+        Me.grpASG.Controls.Add(Me.ledTTLe1C)
+        Me.grpASG.Controls.Add(Me.ledTTLe5A)
+        Me.grpASG.Controls.Add(Me.ledKeyPad1A)
+        Me.grpASG.Controls.Add(Me.ledTTLe8B)
+        Me.grpASG.Controls.Add(Me.ledTTLe4A)
+        Me.grpASG.Controls.Add(Me.ledTTLe7B)
+        Me.grpASG.Controls.Add(Me.ledOpto4A)
+        Me.grpASG.Controls.Add(Me.ledTTLe6B)
+        Me.grpASG.Controls.Add(Me.ledTTLe5B)
+        Me.grpASG.Controls.Add(Me.ledTTLe3A)
+        Me.grpASG.Controls.Add(Me.ledTTLe4B)
+        Me.grpASG.Controls.Add(Me.ledOpto3A)
+        Me.grpASG.Controls.Add(Me.ledTTLe3B)
+        Me.grpASG.Controls.Add(Me.ledTTLe2A)
+        Me.grpASG.Controls.Add(Me.ledTTLe2B)
+        Me.grpASG.Controls.Add(Me.ledOpto2A)
+        Me.grpASG.Controls.Add(Me.ledOpto1A)
+        Me.grpASG.Controls.Add(Me.ledTTLIn2A)
+        Me.grpASG.Controls.Add(Me.ledTTLIn1A)
+        Me.grpASG.Controls.Add(Me.ledMic2A)
+        Me.grpASG.Controls.Add(Me.ledMic1A)
+        Me.grpASG.Controls.Add(Me.ledASC2)
+        Me.grpASG.Controls.Add(Me.Label4)
+        Me.grpASG.Controls.Add(Me.numNoOfActiveEvents)
+        Me.grpASG.Controls.Add(Me.ledTTL1)
+        Me.grpASG.Controls.Add(Me.Label1)
+        Me.grpASG.Controls.Add(Me.Label3)
+        Me.grpASG.Controls.Add(Me.numRTDuration)
+        Me.grpASG.Controls.Add(Me.ledTTL2)
+        Me.grpASG.Controls.Add(Me.ledMic1C)
+        Me.grpASG.Controls.Add(Me.Label2)
+        Me.grpASG.Controls.Add(Me.ledMic2C)
+        Me.grpASG.Controls.Add(Me.numRT)
+        Me.grpASG.Controls.Add(Me.ledTTLIn1C)
+        Me.grpASG.Controls.Add(Me.ledTTLIn2C)
+        Me.grpASG.Controls.Add(Me.ledOpto1C)
+        Me.grpASG.Controls.Add(Me.ledOpto2C)
+        Me.grpASG.Controls.Add(Me.ledOpto3C)
+        Me.grpASG.Controls.Add(Me.ledOpto4C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad1C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad2C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad3C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad4C)
+        Me.grpASG.Controls.Add(Me.ledMic1B)
+        Me.grpASG.Controls.Add(Me.ledMic2B)
+        Me.grpASG.Controls.Add(Me.ledTTLIn1B)
+        Me.grpASG.Controls.Add(Me.ledTTLIn2B)
+        Me.grpASG.Controls.Add(Me.ledOpto1B)
+        Me.grpASG.Controls.Add(Me.ledOpto2B)
+        Me.grpASG.Controls.Add(Me.ledOpto3B)
+        Me.grpASG.Controls.Add(Me.ledOpto4B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad1B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad2B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad3B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad4B)
+        Me.grpASG.Controls.Add(Me.cmdCancel)
+        Me.grpASG.Controls.Add(Me.cmdGenerate)
+        Me.grpASG.Controls.Add(Me.ledASC1)
+        Me.grpASG.Controls.Add(Me.ledASC3)
+        Me.grpASG.Controls.Add(Me.ledASC4)
+        Me.grpASG.Controls.Add(Me.ledAud1)
+        Me.grpASG.Controls.Add(Me.ledAud2)
+        Me.grpASG.Controls.Add(Me.PictureBox3)
+        Me.grpASG.Location = New System.Drawing.Point(6, 63)
+        Me.grpASG.Name = "grpASG"
+        Me.grpASG.Size = New System.Drawing.Size(977, 449)
+        Me.grpASG.TabIndex = 89
+        Me.grpASG.TabStop = False
+        Me.grpASG.Text = "Auto response generator"
+        Me.grpASG.Visible = False
+        '
+        'ledTTLe1B
+        '
+        CType(Me.ledTTLe1B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe1B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe1B.Location = New System.Drawing.Point(491, 109)
+        Me.ledTTLe1B.Name = "ledTTLe1B"
+        Me.ledTTLe1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe1B.TabIndex = 107
+        '
+        'ledTTLe1A
+        '
+        CType(Me.ledTTLe1A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe1A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe1A.Location = New System.Drawing.Point(491, 77)
+        Me.ledTTLe1A.Name = "ledTTLe1A"
+        Me.ledTTLe1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe1A.TabIndex = 82
+        '
+        'ledTTLeOut8
+        '
+        CType(Me.ledTTLeOut8, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut8.Enabled = False
+        Me.ledTTLeOut8.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut8.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut8.Location = New System.Drawing.Point(732, 268)
+        Me.ledTTLeOut8.Name = "ledTTLeOut8"
+        CType(Me.ledTTLeOut8, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut8, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut8.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut8.TabIndex = 130
+        '
+        'ledTTLe8C
+        '
+        CType(Me.ledTTLe8C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe8C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe8C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe8C.Location = New System.Drawing.Point(322, 139)
+        Me.ledTTLe8C.Name = "ledTTLe8C"
+        Me.ledTTLe8C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe8C.TabIndex = 122
+        '
+        'ledTTLeOut7
+        '
+        CType(Me.ledTTLeOut7, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut7.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut7.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut7.Location = New System.Drawing.Point(755, 268)
+        Me.ledTTLeOut7.Name = "ledTTLeOut7"
+        CType(Me.ledTTLeOut7, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut7, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut7.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut7.TabIndex = 129
+        '
+        'ledTTLe8A
+        '
+        CType(Me.ledTTLe8A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe8A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe8A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe8A.Location = New System.Drawing.Point(322, 77)
+        Me.ledTTLe8A.Name = "ledTTLe8A"
+        Me.ledTTLe8A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe8A.TabIndex = 106
+        '
+        'ledTTLe7C
+        '
+        CType(Me.ledTTLe7C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe7C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe7C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe7C.Location = New System.Drawing.Point(346, 139)
+        Me.ledTTLe7C.Name = "ledTTLe7C"
+        Me.ledTTLe7C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe7C.TabIndex = 121
+        '
+        'ledTTLeOut6
+        '
+        CType(Me.ledTTLeOut6, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut6.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut6.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut6.Location = New System.Drawing.Point(779, 268)
+        Me.ledTTLeOut6.Name = "ledTTLeOut6"
+        CType(Me.ledTTLeOut6, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut6, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut6.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut6.TabIndex = 128
+        '
+        'ledTTLe6C
+        '
+        CType(Me.ledTTLe6C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe6C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe6C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe6C.Location = New System.Drawing.Point(370, 139)
+        Me.ledTTLe6C.Name = "ledTTLe6C"
+        Me.ledTTLe6C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe6C.TabIndex = 120
+        '
+        'ledTTLeOut5
+        '
+        CType(Me.ledTTLeOut5, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut5.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut5.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut5.Location = New System.Drawing.Point(803, 268)
+        Me.ledTTLeOut5.Name = "ledTTLeOut5"
+        CType(Me.ledTTLeOut5, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut5, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut5.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut5.TabIndex = 127
+        '
+        'ledTTLe7A
+        '
+        CType(Me.ledTTLe7A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe7A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe7A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe7A.Location = New System.Drawing.Point(347, 77)
+        Me.ledTTLe7A.Name = "ledTTLe7A"
+        Me.ledTTLe7A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe7A.TabIndex = 105
+        '
+        'ledTTLeOut1
+        '
+        CType(Me.ledTTLeOut1, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut1.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut1.Location = New System.Drawing.Point(899, 268)
+        Me.ledTTLeOut1.Name = "ledTTLeOut1"
+        CType(Me.ledTTLeOut1, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut1, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut1.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut1.TabIndex = 123
+        '
+        'ledTTLe5C
+        '
+        CType(Me.ledTTLe5C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe5C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe5C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe5C.Location = New System.Drawing.Point(395, 139)
+        Me.ledTTLe5C.Name = "ledTTLe5C"
+        Me.ledTTLe5C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe5C.TabIndex = 119
+        '
+        'ledTTLe4C
+        '
+        CType(Me.ledTTLe4C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe4C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe4C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe4C.Location = New System.Drawing.Point(419, 139)
+        Me.ledTTLe4C.Name = "ledTTLe4C"
+        Me.ledTTLe4C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe4C.TabIndex = 118
+        '
+        'ledTTLeOut4
+        '
+        CType(Me.ledTTLeOut4, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut4.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut4.Location = New System.Drawing.Point(827, 268)
+        Me.ledTTLeOut4.Name = "ledTTLeOut4"
+        CType(Me.ledTTLeOut4, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut4, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut4.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut4.TabIndex = 126
+        '
+        'ledTTLe3C
+        '
+        CType(Me.ledTTLe3C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe3C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe3C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe3C.Location = New System.Drawing.Point(443, 139)
+        Me.ledTTLe3C.Name = "ledTTLe3C"
+        Me.ledTTLe3C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe3C.TabIndex = 117
+        '
+        'ledTTLeOut2
+        '
+        CType(Me.ledTTLeOut2, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut2.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut2.Location = New System.Drawing.Point(875, 268)
+        Me.ledTTLeOut2.Name = "ledTTLeOut2"
+        CType(Me.ledTTLeOut2, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut2, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut2.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut2.TabIndex = 124
+        '
+        'ledTTLe6A
+        '
+        CType(Me.ledTTLe6A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe6A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe6A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe6A.Location = New System.Drawing.Point(372, 77)
+        Me.ledTTLe6A.Name = "ledTTLe6A"
+        Me.ledTTLe6A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe6A.TabIndex = 104
+        '
+        'ledTTLe2C
+        '
+        CType(Me.ledTTLe2C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe2C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe2C.Location = New System.Drawing.Point(467, 139)
+        Me.ledTTLe2C.Name = "ledTTLe2C"
+        Me.ledTTLe2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe2C.TabIndex = 116
+        '
+        'ledTTLeOut3
+        '
+        CType(Me.ledTTLeOut3, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut3.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLeOut3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut3.Location = New System.Drawing.Point(851, 268)
+        Me.ledTTLeOut3.Name = "ledTTLeOut3"
+        CType(Me.ledTTLeOut3, NationalInstruments.UI.WindowsForms.Boolean).OffColor = System.Drawing.Color.DarkRed
+        CType(Me.ledTTLeOut3, NationalInstruments.UI.WindowsForms.Boolean).OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut3.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut3.TabIndex = 125
+        '
+        'ledTTLe1C
+        '
+        CType(Me.ledTTLe1C, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe1C.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe1C.Location = New System.Drawing.Point(491, 139)
+        Me.ledTTLe1C.Name = "ledTTLe1C"
+        Me.ledTTLe1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe1C.TabIndex = 115
+        '
+        'ledTTLe5A
+        '
+        CType(Me.ledTTLe5A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe5A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe5A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe5A.Location = New System.Drawing.Point(396, 77)
+        Me.ledTTLe5A.Name = "ledTTLe5A"
+        Me.ledTTLe5A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe5A.TabIndex = 103
+        '
+        'ledTTLe8B
+        '
+        CType(Me.ledTTLe8B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe8B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe8B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe8B.Location = New System.Drawing.Point(322, 109)
+        Me.ledTTLe8B.Name = "ledTTLe8B"
+        Me.ledTTLe8B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe8B.TabIndex = 114
+        '
+        'ledTTLe4A
+        '
+        CType(Me.ledTTLe4A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe4A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe4A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe4A.Location = New System.Drawing.Point(419, 77)
+        Me.ledTTLe4A.Name = "ledTTLe4A"
+        Me.ledTTLe4A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe4A.TabIndex = 102
+        '
+        'ledTTLe7B
+        '
+        CType(Me.ledTTLe7B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe7B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe7B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe7B.Location = New System.Drawing.Point(347, 109)
+        Me.ledTTLe7B.Name = "ledTTLe7B"
+        Me.ledTTLe7B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe7B.TabIndex = 113
+        '
+        'ledTTLe6B
+        '
+        CType(Me.ledTTLe6B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe6B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe6B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe6B.Location = New System.Drawing.Point(371, 109)
+        Me.ledTTLe6B.Name = "ledTTLe6B"
+        Me.ledTTLe6B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe6B.TabIndex = 112
+        '
+        'ledTTLe5B
+        '
+        CType(Me.ledTTLe5B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe5B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe5B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe5B.Location = New System.Drawing.Point(395, 109)
+        Me.ledTTLe5B.Name = "ledTTLe5B"
+        Me.ledTTLe5B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe5B.TabIndex = 111
+        '
+        'ledTTLe3A
+        '
+        CType(Me.ledTTLe3A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe3A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe3A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe3A.Location = New System.Drawing.Point(444, 77)
+        Me.ledTTLe3A.Name = "ledTTLe3A"
+        Me.ledTTLe3A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe3A.TabIndex = 101
+        '
+        'ledTTLe4B
+        '
+        CType(Me.ledTTLe4B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe4B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe4B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe4B.Location = New System.Drawing.Point(419, 109)
+        Me.ledTTLe4B.Name = "ledTTLe4B"
+        Me.ledTTLe4B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe4B.TabIndex = 110
+        '
+        'ledTTLe3B
+        '
+        CType(Me.ledTTLe3B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe3B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe3B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe3B.Location = New System.Drawing.Point(444, 109)
+        Me.ledTTLe3B.Name = "ledTTLe3B"
+        Me.ledTTLe3B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe3B.TabIndex = 109
+        '
+        'ledTTLe2A
+        '
+        CType(Me.ledTTLe2A, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe2A.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe2A.Location = New System.Drawing.Point(467, 77)
+        Me.ledTTLe2A.Name = "ledTTLe2A"
+        Me.ledTTLe2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe2A.TabIndex = 100
+        '
+        'ledTTLe2B
+        '
+        CType(Me.ledTTLe2B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledTTLe2B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledTTLe2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe2B.Location = New System.Drawing.Point(468, 109)
+        Me.ledTTLe2B.Name = "ledTTLe2B"
+        Me.ledTTLe2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe2B.TabIndex = 108
+        '
+        'ledOpto4B
+        '
+        CType(Me.ledOpto4B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledOpto4B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledOpto4B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto4B.Location = New System.Drawing.Point(130, 109)
+        Me.ledOpto4B.Name = "ledOpto4B"
+        Me.ledOpto4B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto4B.TabIndex = 62
+        '
+        'ledKeyPad1B
+        '
+        CType(Me.ledKeyPad1B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad1B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad1B.Location = New System.Drawing.Point(106, 109)
+        Me.ledKeyPad1B.Name = "ledKeyPad1B"
+        Me.ledKeyPad1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad1B.TabIndex = 61
+        '
+        'ledKeyPad2B
+        '
+        CType(Me.ledKeyPad2B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad2B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad2B.Location = New System.Drawing.Point(82, 109)
+        Me.ledKeyPad2B.Name = "ledKeyPad2B"
+        Me.ledKeyPad2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad2B.TabIndex = 60
+        '
+        'ledKeyPad4B
+        '
+        CType(Me.ledKeyPad4B, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledKeyPad4B.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledKeyPad4B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad4B.Location = New System.Drawing.Point(35, 109)
+        Me.ledKeyPad4B.Name = "ledKeyPad4B"
+        Me.ledKeyPad4B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad4B.TabIndex = 58
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.Location = New System.Drawing.Point(785, 417)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.Size = New System.Drawing.Size(90, 23)
+        Me.cmdCancel.TabIndex = 42
+        Me.cmdCancel.Text = "&Cancel"
+        Me.cmdCancel.UseVisualStyleBackColor = True
+        '
+        'cmdGenerate
+        '
+        Me.cmdGenerate.Location = New System.Drawing.Point(881, 417)
+        Me.cmdGenerate.Name = "cmdGenerate"
+        Me.cmdGenerate.Size = New System.Drawing.Size(89, 23)
+        Me.cmdGenerate.TabIndex = 37
+        Me.cmdGenerate.Text = "&Generate"
+        Me.cmdGenerate.UseVisualStyleBackColor = True
+        '
+        'ledASC1
+        '
+        CType(Me.ledASC1, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledASC1.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledASC1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC1.Location = New System.Drawing.Point(707, 268)
+        Me.ledASC1.Name = "ledASC1"
+        Me.ledASC1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC1.OnColor = System.Drawing.Color.Red
+        Me.ledASC1.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC1.TabIndex = 21
+        '
+        'ledASC3
+        '
+        CType(Me.ledASC3, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledASC3.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledASC3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC3.Location = New System.Drawing.Point(660, 268)
+        Me.ledASC3.Name = "ledASC3"
+        Me.ledASC3.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC3.OnColor = System.Drawing.Color.Red
+        Me.ledASC3.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC3.TabIndex = 23
+        '
+        'ledASC4
+        '
+        CType(Me.ledASC4, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledASC4.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledASC4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC4.Location = New System.Drawing.Point(636, 268)
+        Me.ledASC4.Name = "ledASC4"
+        Me.ledASC4.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC4.OnColor = System.Drawing.Color.Red
+        Me.ledASC4.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC4.TabIndex = 24
+        '
+        'ledAud1
+        '
+        CType(Me.ledAud1, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledAud1.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledAud1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledAud1.Location = New System.Drawing.Point(611, 268)
+        Me.ledAud1.Name = "ledAud1"
+        Me.ledAud1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledAud1.OnColor = System.Drawing.Color.Red
+        Me.ledAud1.Size = New System.Drawing.Size(28, 28)
+        Me.ledAud1.TabIndex = 25
+        '
+        'ledAud2
+        '
+        CType(Me.ledAud2, NationalInstruments.UI.WindowsForms.ControlBase).BackColor = System.Drawing.Color.White
+        Me.ledAud2.InteractionMode = CType(0, NationalInstruments.UI.BooleanInteractionMode)
+        Me.ledAud2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledAud2.Location = New System.Drawing.Point(587, 268)
+        Me.ledAud2.Name = "ledAud2"
+        Me.ledAud2.OffColor = System.Drawing.Color.DarkRed
+        Me.ledAud2.OnColor = System.Drawing.Color.Red
+        Me.ledAud2.Size = New System.Drawing.Size(28, 28)
+        Me.ledAud2.TabIndex = 26
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.BackColor = System.Drawing.Color.White
+        Me.PictureBox3.Image = CType(resources.GetObject("PictureBox3.Image"), System.Drawing.Image)
+        Me.PictureBox3.Location = New System.Drawing.Point(7, 20)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(963, 388)
+        Me.PictureBox3.TabIndex = 53
+        Me.PictureBox3.TabStop = False
+        '
+        'chkIndividualLine
+        '
+        Me.chkIndividualLine.AutoSize = True
+        Me.chkIndividualLine.BackColor = System.Drawing.SystemColors.Control
+        Me.chkIndividualLine.Location = New System.Drawing.Point(7, 394)
+        Me.chkIndividualLine.Name = "chkIndividualLine"
+        Me.chkIndividualLine.Size = New System.Drawing.Size(278, 17)
+        Me.chkIndividualLine.TabIndex = 82
+        Me.chkIndividualLine.Text = "Respond to individual lines within any stimulus &pattern"
+        Me.chkIndividualLine.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.chkIndividualLine.UseVisualStyleBackColor = False
+        '
+        'sprDSCAR
+        '
+        Me.sprDSCAR.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
+        Me.sprDSCAR.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.sprDSCAR.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.sprDSCAR.Location = New System.Drawing.Point(6, 19)
+        Me.sprDSCAR.Name = "sprDSCAR"
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.sprDSCAR.RowHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.sprDSCAR.RowHeadersWidth = 75
+        Me.sprDSCAR.Size = New System.Drawing.Size(570, 367)
+        Me.sprDSCAR.TabIndex = 44
+        '
+        'cmdAbort
+        '
+        Me.cmdAbort.Enabled = False
+        Me.cmdAbort.Location = New System.Drawing.Point(794, 490)
+        Me.cmdAbort.Name = "cmdAbort"
+        Me.cmdAbort.Size = New System.Drawing.Size(90, 23)
+        Me.cmdAbort.TabIndex = 90
+        Me.cmdAbort.Text = "&Abort"
+        Me.cmdAbort.UseVisualStyleBackColor = True
+        '
+        'tmrDone
+        '
+        Me.tmrDone.Interval = 250
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Controls.Add(Me.chkIndividualLine)
+        Me.GroupBox4.Controls.Add(Me.sprDSCAR)
+        Me.GroupBox4.Location = New System.Drawing.Point(6, 63)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(585, 418)
+        Me.GroupBox4.TabIndex = 87
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = "Stimulus-response sequence to generate"
+        '
+        'ToolStrip
+        '
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripButton, Me.OpenToolStripButton, Me.SaveToolStripButton, Me.ToolStripSeparator1, Me.PrintToolStripButton, Me.ToolStripSeparator8, Me.ASGToolStripButton, Me.ToolStripSeparator2, Me.HelpToolStripButton})
+        Me.ToolStrip.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip.Name = "ToolStrip"
+        Me.ToolStrip.Size = New System.Drawing.Size(988, 39)
+        Me.ToolStrip.TabIndex = 100
+        Me.ToolStrip.Text = "ToolStrip"
+        '
+        'NewToolStripButton
+        '
+        Me.NewToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.NewToolStripButton.Image = CType(resources.GetObject("NewToolStripButton.Image"), System.Drawing.Image)
+        Me.NewToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.NewToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.NewToolStripButton.Name = "NewToolStripButton"
+        Me.NewToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.NewToolStripButton.Text = "New (CTRL+N)"
+        '
+        'OpenToolStripButton
+        '
+        Me.OpenToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.OpenToolStripButton.Image = CType(resources.GetObject("OpenToolStripButton.Image"), System.Drawing.Image)
+        Me.OpenToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.OpenToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.OpenToolStripButton.Name = "OpenToolStripButton"
+        Me.OpenToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.OpenToolStripButton.Text = "Open (CTRL+)"
+        '
+        'SaveToolStripButton
+        '
+        Me.SaveToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SaveToolStripButton.Image = CType(resources.GetObject("SaveToolStripButton.Image"), System.Drawing.Image)
+        Me.SaveToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.SaveToolStripButton.Name = "SaveToolStripButton"
+        Me.SaveToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.SaveToolStripButton.Text = "Save (CTRL+S)"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 39)
+        '
+        'PrintToolStripButton
+        '
+        Me.PrintToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.PrintToolStripButton.Image = CType(resources.GetObject("PrintToolStripButton.Image"), System.Drawing.Image)
+        Me.PrintToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.PrintToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.PrintToolStripButton.Name = "PrintToolStripButton"
+        Me.PrintToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.PrintToolStripButton.Text = "Print (CTRL+P)"
+        Me.PrintToolStripButton.Visible = False
+        '
+        'ToolStripSeparator8
+        '
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 39)
+        Me.ToolStripSeparator8.Visible = False
+        '
+        'ASGToolStripButton
+        '
+        Me.ASGToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ASGToolStripButton.Image = CType(resources.GetObject("ASGToolStripButton.Image"), System.Drawing.Image)
+        Me.ASGToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.ASGToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ASGToolStripButton.Name = "ASGToolStripButton"
+        Me.ASGToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.ASGToolStripButton.Text = "Auto Response Generator"
+        Me.ASGToolStripButton.ToolTipText = "Auto Response Generator"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 39)
+        Me.ToolStripSeparator2.Visible = False
+        '
+        'HelpToolStripButton
+        '
+        Me.HelpToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.HelpToolStripButton.Image = CType(resources.GetObject("HelpToolStripButton.Image"), System.Drawing.Image)
+        Me.HelpToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.HelpToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.HelpToolStripButton.Name = "HelpToolStripButton"
+        Me.HelpToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.HelpToolStripButton.Text = "Video Help (F1)"
+        Me.HelpToolStripButton.Visible = False
+        '
+        'frmDSCARTTLe
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.CancelButton = Me.cmdDone
+        Me.ClientSize = New System.Drawing.Size(988, 542)
+        Me.Controls.Add(Me.grpASG)
+        Me.Controls.Add(Me.ToolStrip)
+        Me.Controls.Add(Me.StatusStrip)
+        Me.Controls.Add(Me.MenuStrip)
+        Me.Controls.Add(Me.GroupBox6)
+        Me.Controls.Add(Me.GroupBox5)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.cmdClearMemory)
+        Me.Controls.Add(Me.cmdStart)
+        Me.Controls.Add(Me.cmdAutoResponseGenerator)
+        Me.Controls.Add(Me.cmdProgramBBTK)
+        Me.Controls.Add(Me.cmdDone)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.rtfInstructions)
+        Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.cmdAbort)
+        Me.Controls.Add(Me.GroupBox4)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.HelpButton = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmDSCARTTLe"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Elite Digital Stimulus Capture And Response (DSCAR) settings"
+        Me.StatusStrip.ResumeLayout(False)
+        Me.StatusStrip.PerformLayout()
+        CType(Me.ledKeyPad4A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad3A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad2A, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuStrip.ResumeLayout(False)
+        Me.MenuStrip.PerformLayout()
+        CType(Me.ledKeyPad1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto4A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto3A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numNoOfActiveEvents, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTL1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        CType(Me.numRunTimeInSecs, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMemoryFull, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMemoryEmpty, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numRTDuration, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTL2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numRT, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto3C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto4C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad2C, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.ledKeyPad3B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numMins, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numHours, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numSecs, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad3C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad4C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn2B, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        CType(Me.ledOpto1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto2B, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        CType(Me.ledOpto3B, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpASG.ResumeLayout(False)
+        Me.grpASG.PerformLayout()
+        CType(Me.ledTTLe1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe8C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe8A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe7C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe6C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe7A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe5C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe4C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe3C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe6A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe5A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe8B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe4A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe7B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe6B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe5B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe3A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe4B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe3B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto4B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad4B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledAud1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledAud2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sprDSCAR, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        Me.ToolStrip.ResumeLayout(False)
+        Me.ToolStrip.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class

@@ -1,0 +1,1975 @@
+Partial Class frmDSResponseEchoTTLe
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDSResponseEchoTTLe))
+        Me.MenuStrip = New System.Windows.Forms.MenuStrip
+        Me.FileMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
+        Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
+        Me.PrintToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
+        Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.VideoHelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.IndexToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SearchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStrip = New System.Windows.Forms.ToolStrip
+        Me.OpenToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.NewToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.SaveToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.HelpToolStripButton = New System.Windows.Forms.ToolStripButton
+        Me.chkIndividualLine = New System.Windows.Forms.CheckBox
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox
+        Me.txtInPortValueC = New System.Windows.Forms.TextBox
+        Me.txtInPortValueB = New System.Windows.Forms.TextBox
+        Me.txtInPortValueA = New System.Windows.Forms.TextBox
+        Me.rtbReceived = New System.Windows.Forms.RichTextBox
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.cmdCopy = New System.Windows.Forms.Button
+        Me.txtOutPortValue = New System.Windows.Forms.TextBox
+        Me.cmdDone = New System.Windows.Forms.Button
+        Me.cmdAbort = New System.Windows.Forms.Button
+        Me.grpASG = New System.Windows.Forms.GroupBox
+        Me.ledTTLeOut8 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut7 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut6 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut5 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut1 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut4 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut2 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLeOut3 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe1B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe1A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe8C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe8A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe7C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe6C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe7A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe5C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe4C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe3C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe6A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe2C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe1C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe5A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe8B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe4A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe7B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe6B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe5B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe3A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe4B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe3B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe2A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLe2B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTL1 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTL2 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledAud2 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledAud1 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledASC4 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledASC3 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledASC2 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledASC1 = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad4A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad3A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad2A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad1A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto4A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto3A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto2A = New NationalInstruments.UI.WindowsForms.Led
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.numRTDuration = New System.Windows.Forms.NumericUpDown
+        Me.ledOpto1A = New NationalInstruments.UI.WindowsForms.Led
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.numRT = New System.Windows.Forms.NumericUpDown
+        Me.ledTTLIn2A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLIn1A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMic2A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMic1A = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMic1C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMic2C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLIn1C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLIn2C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto1C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto2C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto3C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto4C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad1C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad2C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad3C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad4C = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMic1B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMic2B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLIn1B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledTTLIn2B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto1B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto2B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto3B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledOpto4B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad1B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad2B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad3B = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledKeyPad4B = New NationalInstruments.UI.WindowsForms.Led
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.cmdStart = New System.Windows.Forms.Button
+        Me.cmdProgramJALROTEC = New System.Windows.Forms.Button
+        Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog
+        Me.comPort = New System.IO.Ports.SerialPort(Me.components)
+        Me.StatusStrip = New System.Windows.Forms.StatusStrip
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
+        Me.tooStatus = New System.Windows.Forms.ToolStripStatusLabel
+        Me.prgRunTime = New System.Windows.Forms.ToolStripProgressBar
+        Me.tmrRunTime = New System.Windows.Forms.Timer(Me.components)
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox
+        Me.numNoOfActiveEvents = New System.Windows.Forms.NumericUpDown
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.cmdDebug = New System.Windows.Forms.Button
+        Me.cmdGenerate = New System.Windows.Forms.Button
+        Me.cmdCancel = New System.Windows.Forms.Button
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.cmdClearMemory = New System.Windows.Forms.Button
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.ledMemoryFull = New NationalInstruments.UI.WindowsForms.Led
+        Me.ledMemoryEmpty = New NationalInstruments.UI.WindowsForms.Led
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.lblEventsToGenerate = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.cmdShowASG = New System.Windows.Forms.Button
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.numRunTimeInSecs = New System.Windows.Forms.NumericUpDown
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.lblEventsDetected = New System.Windows.Forms.Label
+        Me.lblCaptureRuntime = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.sprDSCAR = New System.Windows.Forms.DataGridView
+        Me.tmrSerialCheck = New System.Windows.Forms.Timer(Me.components)
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.MenuStrip.SuspendLayout()
+        Me.ToolStrip.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.grpASG.SuspendLayout()
+        CType(Me.ledTTLeOut8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLeOut3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe8C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe8A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe7C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe6C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe7A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe5C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe4C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe3C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe6A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe5A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe8B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe4A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe7B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe6B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe5B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe3A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe4B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe3B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLe2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTL1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTL2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledAud2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledAud1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledASC1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad4A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad3A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto4A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto3A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numRTDuration, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numRT, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic2A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic1A, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto3C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto4C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad1C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad2C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad3C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad4C, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMic2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledTTLIn2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto3B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledOpto4B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad1B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad2B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad3B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledKeyPad4B, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StatusStrip.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        CType(Me.numNoOfActiveEvents, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.ledMemoryFull, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledMemoryEmpty, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox3.SuspendLayout()
+        CType(Me.numRunTimeInSecs, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        CType(Me.sprDSCAR, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MenuStrip
+        '
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.HelpMenu})
+        Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip.Name = "MenuStrip"
+        Me.MenuStrip.Size = New System.Drawing.Size(988, 24)
+        Me.MenuStrip.TabIndex = 86
+        Me.MenuStrip.Text = "MenuStrip"
+        '
+        'FileMenu
+        '
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.OpenToolStripMenuItem, Me.ToolStripSeparator3, Me.SaveToolStripMenuItem, Me.SaveAsToolStripMenuItem, Me.ToolStripSeparator4, Me.PrintToolStripMenuItem, Me.ToolStripSeparator5, Me.CloseToolStripMenuItem})
+        Me.FileMenu.ImageTransparentColor = System.Drawing.SystemColors.ActiveBorder
+        Me.FileMenu.Name = "FileMenu"
+        Me.FileMenu.Size = New System.Drawing.Size(37, 20)
+        Me.FileMenu.Text = "&File"
+        '
+        'NewToolStripMenuItem
+        '
+        Me.NewToolStripMenuItem.Image = CType(resources.GetObject("NewToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.NewToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.NewToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
+        Me.NewToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.NewToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.NewToolStripMenuItem.Text = "&New"
+        '
+        'OpenToolStripMenuItem
+        '
+        Me.OpenToolStripMenuItem.Image = CType(resources.GetObject("OpenToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.OpenToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.OpenToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.OpenToolStripMenuItem.Name = "OpenToolStripMenuItem"
+        Me.OpenToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.OpenToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.OpenToolStripMenuItem.Text = "&Open"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(159, 6)
+        '
+        'SaveToolStripMenuItem
+        '
+        Me.SaveToolStripMenuItem.Image = CType(resources.GetObject("SaveToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SaveToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.SaveToolStripMenuItem.Name = "SaveToolStripMenuItem"
+        Me.SaveToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.SaveToolStripMenuItem.Text = "&Save"
+        '
+        'SaveAsToolStripMenuItem
+        '
+        Me.SaveAsToolStripMenuItem.Image = CType(resources.GetObject("SaveAsToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SaveAsToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveAsToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.SaveAsToolStripMenuItem.Name = "SaveAsToolStripMenuItem"
+        Me.SaveAsToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.SaveAsToolStripMenuItem.Text = "Save &As"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(159, 6)
+        '
+        'PrintToolStripMenuItem
+        '
+        Me.PrintToolStripMenuItem.Image = CType(resources.GetObject("PrintToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.PrintToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.PrintToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
+        Me.PrintToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.PrintToolStripMenuItem.Text = "&Print"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(159, 6)
+        '
+        'CloseToolStripMenuItem
+        '
+        Me.CloseToolStripMenuItem.Image = CType(resources.GetObject("CloseToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.CloseToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.CloseToolStripMenuItem.Name = "CloseToolStripMenuItem"
+        Me.CloseToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.F4), System.Windows.Forms.Keys)
+        Me.CloseToolStripMenuItem.Size = New System.Drawing.Size(162, 38)
+        Me.CloseToolStripMenuItem.Text = "&Close"
+        '
+        'HelpMenu
+        '
+        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VideoHelpToolStripMenuItem, Me.ToolStripSeparator2, Me.IndexToolStripMenuItem, Me.SearchToolStripMenuItem})
+        Me.HelpMenu.Name = "HelpMenu"
+        Me.HelpMenu.Size = New System.Drawing.Size(44, 20)
+        Me.HelpMenu.Text = "&Help"
+        '
+        'VideoHelpToolStripMenuItem
+        '
+        Me.VideoHelpToolStripMenuItem.Image = CType(resources.GetObject("VideoHelpToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.VideoHelpToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.VideoHelpToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.VideoHelpToolStripMenuItem.Name = "VideoHelpToolStripMenuItem"
+        Me.VideoHelpToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.VideoHelpToolStripMenuItem.Size = New System.Drawing.Size(233, 38)
+        Me.VideoHelpToolStripMenuItem.Text = "Video Help"
+        Me.VideoHelpToolStripMenuItem.Visible = False
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(230, 6)
+        Me.ToolStripSeparator2.Visible = False
+        '
+        'IndexToolStripMenuItem
+        '
+        Me.IndexToolStripMenuItem.Image = CType(resources.GetObject("IndexToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.IndexToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.IndexToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.IndexToolStripMenuItem.Name = "IndexToolStripMenuItem"
+        Me.IndexToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.IndexToolStripMenuItem.Size = New System.Drawing.Size(233, 38)
+        Me.IndexToolStripMenuItem.Text = "Printed Documentation"
+        '
+        'SearchToolStripMenuItem
+        '
+        Me.SearchToolStripMenuItem.Image = CType(resources.GetObject("SearchToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SearchToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SearchToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.SearchToolStripMenuItem.Name = "SearchToolStripMenuItem"
+        Me.SearchToolStripMenuItem.Size = New System.Drawing.Size(233, 38)
+        Me.SearchToolStripMenuItem.Text = "Black Box Website"
+        '
+        'ToolStrip
+        '
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripButton, Me.NewToolStripButton, Me.SaveToolStripButton, Me.ToolStripSeparator1, Me.HelpToolStripButton})
+        Me.ToolStrip.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip.Name = "ToolStrip"
+        Me.ToolStrip.Size = New System.Drawing.Size(988, 39)
+        Me.ToolStrip.TabIndex = 87
+        Me.ToolStrip.Text = "ToolStrip"
+        '
+        'OpenToolStripButton
+        '
+        Me.OpenToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.OpenToolStripButton.Image = CType(resources.GetObject("OpenToolStripButton.Image"), System.Drawing.Image)
+        Me.OpenToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.OpenToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.OpenToolStripButton.Name = "OpenToolStripButton"
+        Me.OpenToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.OpenToolStripButton.Text = "Open (CTRL+O)"
+        '
+        'NewToolStripButton
+        '
+        Me.NewToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.NewToolStripButton.Image = CType(resources.GetObject("NewToolStripButton.Image"), System.Drawing.Image)
+        Me.NewToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.NewToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.NewToolStripButton.Name = "NewToolStripButton"
+        Me.NewToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.NewToolStripButton.Text = "New (CTRL+N)"
+        '
+        'SaveToolStripButton
+        '
+        Me.SaveToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SaveToolStripButton.Image = CType(resources.GetObject("SaveToolStripButton.Image"), System.Drawing.Image)
+        Me.SaveToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveToolStripButton.ImageTransparentColor = System.Drawing.Color.Fuchsia
+        Me.SaveToolStripButton.Name = "SaveToolStripButton"
+        Me.SaveToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.SaveToolStripButton.Text = "Save (CTRL+S)"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 39)
+        Me.ToolStripSeparator1.Visible = False
+        '
+        'HelpToolStripButton
+        '
+        Me.HelpToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.HelpToolStripButton.Image = CType(resources.GetObject("HelpToolStripButton.Image"), System.Drawing.Image)
+        Me.HelpToolStripButton.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.HelpToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.HelpToolStripButton.Name = "HelpToolStripButton"
+        Me.HelpToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.HelpToolStripButton.Text = "Video Help (F1)"
+        Me.HelpToolStripButton.Visible = False
+        '
+        'chkIndividualLine
+        '
+        Me.chkIndividualLine.AutoSize = True
+        Me.chkIndividualLine.BackColor = System.Drawing.SystemColors.Control
+        Me.chkIndividualLine.Location = New System.Drawing.Point(7, 394)
+        Me.chkIndividualLine.Name = "chkIndividualLine"
+        Me.chkIndividualLine.Size = New System.Drawing.Size(278, 17)
+        Me.chkIndividualLine.TabIndex = 95
+        Me.chkIndividualLine.Text = "Respond to individual stimulus lines within any &pattern"
+        Me.chkIndividualLine.UseVisualStyleBackColor = False
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.Controls.Add(Me.txtInPortValueC)
+        Me.GroupBox6.Controls.Add(Me.txtInPortValueB)
+        Me.GroupBox6.Controls.Add(Me.txtInPortValueA)
+        Me.GroupBox6.Controls.Add(Me.rtbReceived)
+        Me.GroupBox6.Controls.Add(Me.Button1)
+        Me.GroupBox6.Controls.Add(Me.cmdCopy)
+        Me.GroupBox6.Controls.Add(Me.txtOutPortValue)
+        Me.GroupBox6.Location = New System.Drawing.Point(994, 63)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(265, 452)
+        Me.GroupBox6.TabIndex = 94
+        Me.GroupBox6.TabStop = False
+        Me.GroupBox6.Text = "Debugging information"
+        '
+        'txtInPortValueC
+        '
+        Me.txtInPortValueC.Location = New System.Drawing.Point(6, 70)
+        Me.txtInPortValueC.Name = "txtInPortValueC"
+        Me.txtInPortValueC.Size = New System.Drawing.Size(253, 20)
+        Me.txtInPortValueC.TabIndex = 66
+        Me.txtInPortValueC.Text = "00000000000000000000"
+        Me.txtInPortValueC.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'txtInPortValueB
+        '
+        Me.txtInPortValueB.Location = New System.Drawing.Point(6, 44)
+        Me.txtInPortValueB.Name = "txtInPortValueB"
+        Me.txtInPortValueB.Size = New System.Drawing.Size(253, 20)
+        Me.txtInPortValueB.TabIndex = 65
+        Me.txtInPortValueB.Text = "00000000000000000000"
+        Me.txtInPortValueB.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'txtInPortValueA
+        '
+        Me.txtInPortValueA.Location = New System.Drawing.Point(6, 18)
+        Me.txtInPortValueA.Name = "txtInPortValueA"
+        Me.txtInPortValueA.Size = New System.Drawing.Size(253, 20)
+        Me.txtInPortValueA.TabIndex = 55
+        Me.txtInPortValueA.Text = "00000000000000000000"
+        Me.txtInPortValueA.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'rtbReceived
+        '
+        Me.rtbReceived.Location = New System.Drawing.Point(6, 134)
+        Me.rtbReceived.Name = "rtbReceived"
+        Me.rtbReceived.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
+        Me.rtbReceived.Size = New System.Drawing.Size(253, 277)
+        Me.rtbReceived.TabIndex = 52
+        Me.rtbReceived.Text = ""
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(6, 417)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(90, 23)
+        Me.Button1.TabIndex = 64
+        Me.Button1.Text = "Debug"
+        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.Visible = False
+        '
+        'cmdCopy
+        '
+        Me.cmdCopy.Location = New System.Drawing.Point(102, 417)
+        Me.cmdCopy.Name = "cmdCopy"
+        Me.cmdCopy.Size = New System.Drawing.Size(157, 23)
+        Me.cmdCopy.TabIndex = 62
+        Me.cmdCopy.Text = "Copy Debug Info To clipboard"
+        Me.cmdCopy.UseVisualStyleBackColor = True
+        '
+        'txtOutPortValue
+        '
+        Me.txtOutPortValue.Location = New System.Drawing.Point(6, 104)
+        Me.txtOutPortValue.Name = "txtOutPortValue"
+        Me.txtOutPortValue.Size = New System.Drawing.Size(253, 20)
+        Me.txtOutPortValue.TabIndex = 30
+        Me.txtOutPortValue.Text = "0000000000000000"
+        Me.txtOutPortValue.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'cmdDone
+        '
+        Me.cmdDone.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdDone.Location = New System.Drawing.Point(884, 490)
+        Me.cmdDone.Name = "cmdDone"
+        Me.cmdDone.Size = New System.Drawing.Size(90, 23)
+        Me.cmdDone.TabIndex = 0
+        Me.cmdDone.Text = "&Done"
+        Me.cmdDone.UseVisualStyleBackColor = True
+        '
+        'cmdAbort
+        '
+        Me.cmdAbort.Enabled = False
+        Me.cmdAbort.Location = New System.Drawing.Point(788, 490)
+        Me.cmdAbort.Name = "cmdAbort"
+        Me.cmdAbort.Size = New System.Drawing.Size(90, 23)
+        Me.cmdAbort.TabIndex = 89
+        Me.cmdAbort.Text = "&Abort"
+        Me.cmdAbort.UseVisualStyleBackColor = True
+        '
+        'grpASG
+        '
+        Me.grpASG.Controls.Add(Me.ledTTLeOut8)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut7)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut6)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut5)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut1)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut4)
+        Me.grpASG.Controls.Add(Me.chkIndividualLine)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut2)
+        Me.grpASG.Controls.Add(Me.ledTTLeOut3)
+        Me.grpASG.Controls.Add(Me.ledTTLe1B)
+        Me.grpASG.Controls.Add(Me.ledTTLe1A)
+        Me.grpASG.Controls.Add(Me.ledTTLe8C)
+        Me.grpASG.Controls.Add(Me.ledTTLe8A)
+        Me.grpASG.Controls.Add(Me.ledTTLe7C)
+        Me.grpASG.Controls.Add(Me.ledTTLe6C)
+        Me.grpASG.Controls.Add(Me.ledTTLe7A)
+        Me.grpASG.Controls.Add(Me.ledTTLe5C)
+        Me.grpASG.Controls.Add(Me.ledTTLe4C)
+        Me.grpASG.Controls.Add(Me.ledTTLe3C)
+        Me.grpASG.Controls.Add(Me.ledTTLe6A)
+        Me.grpASG.Controls.Add(Me.ledTTLe2C)
+        Me.grpASG.Controls.Add(Me.ledTTLe1C)
+        Me.grpASG.Controls.Add(Me.ledTTLe5A)
+        Me.grpASG.Controls.Add(Me.ledTTLe8B)
+        Me.grpASG.Controls.Add(Me.ledTTLe4A)
+        Me.grpASG.Controls.Add(Me.ledTTLe7B)
+        Me.grpASG.Controls.Add(Me.ledTTLe6B)
+        Me.grpASG.Controls.Add(Me.ledTTLe5B)
+        Me.grpASG.Controls.Add(Me.ledTTLe3A)
+        Me.grpASG.Controls.Add(Me.ledTTLe4B)
+        Me.grpASG.Controls.Add(Me.ledTTLe3B)
+        Me.grpASG.Controls.Add(Me.ledTTLe2A)
+        Me.grpASG.Controls.Add(Me.ledTTLe2B)
+        Me.grpASG.Controls.Add(Me.ledTTL1)
+        Me.grpASG.Controls.Add(Me.ledTTL2)
+        Me.grpASG.Controls.Add(Me.ledAud2)
+        Me.grpASG.Controls.Add(Me.ledAud1)
+        Me.grpASG.Controls.Add(Me.ledASC4)
+        Me.grpASG.Controls.Add(Me.ledASC3)
+        Me.grpASG.Controls.Add(Me.ledASC2)
+        Me.grpASG.Controls.Add(Me.ledASC1)
+        Me.grpASG.Controls.Add(Me.ledKeyPad4A)
+        Me.grpASG.Controls.Add(Me.ledKeyPad3A)
+        Me.grpASG.Controls.Add(Me.ledKeyPad2A)
+        Me.grpASG.Controls.Add(Me.ledKeyPad1A)
+        Me.grpASG.Controls.Add(Me.ledOpto4A)
+        Me.grpASG.Controls.Add(Me.ledOpto3A)
+        Me.grpASG.Controls.Add(Me.ledOpto2A)
+        Me.grpASG.Controls.Add(Me.Label3)
+        Me.grpASG.Controls.Add(Me.numRTDuration)
+        Me.grpASG.Controls.Add(Me.ledOpto1A)
+        Me.grpASG.Controls.Add(Me.Label2)
+        Me.grpASG.Controls.Add(Me.numRT)
+        Me.grpASG.Controls.Add(Me.ledTTLIn2A)
+        Me.grpASG.Controls.Add(Me.ledTTLIn1A)
+        Me.grpASG.Controls.Add(Me.ledMic2A)
+        Me.grpASG.Controls.Add(Me.ledMic1A)
+        Me.grpASG.Controls.Add(Me.ledMic1C)
+        Me.grpASG.Controls.Add(Me.ledMic2C)
+        Me.grpASG.Controls.Add(Me.ledTTLIn1C)
+        Me.grpASG.Controls.Add(Me.ledTTLIn2C)
+        Me.grpASG.Controls.Add(Me.ledOpto1C)
+        Me.grpASG.Controls.Add(Me.ledOpto2C)
+        Me.grpASG.Controls.Add(Me.ledOpto3C)
+        Me.grpASG.Controls.Add(Me.ledOpto4C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad1C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad2C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad3C)
+        Me.grpASG.Controls.Add(Me.ledKeyPad4C)
+        Me.grpASG.Controls.Add(Me.ledMic1B)
+        Me.grpASG.Controls.Add(Me.ledMic2B)
+        Me.grpASG.Controls.Add(Me.ledTTLIn1B)
+        Me.grpASG.Controls.Add(Me.ledTTLIn2B)
+        Me.grpASG.Controls.Add(Me.ledOpto1B)
+        Me.grpASG.Controls.Add(Me.ledOpto2B)
+        Me.grpASG.Controls.Add(Me.ledOpto3B)
+        Me.grpASG.Controls.Add(Me.ledOpto4B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad1B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad2B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad3B)
+        Me.grpASG.Controls.Add(Me.ledKeyPad4B)
+        Me.grpASG.Controls.Add(Me.PictureBox1)
+        Me.grpASG.Location = New System.Drawing.Point(6, 63)
+        Me.grpASG.Name = "grpASG"
+        Me.grpASG.Size = New System.Drawing.Size(977, 418)
+        Me.grpASG.TabIndex = 93
+        Me.grpASG.TabStop = False
+        Me.grpASG.Text = "Stimulus to generate a response echo to"
+        '
+        'ledTTLeOut8
+        '
+        Me.ledTTLeOut8.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut8.Enabled = False
+        Me.ledTTLeOut8.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut8.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut8.Location = New System.Drawing.Point(731, 268)
+        Me.ledTTLeOut8.Name = "ledTTLeOut8"
+        Me.ledTTLeOut8.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut8.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut8.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut8.TabIndex = 154
+        '
+        'ledTTLeOut7
+        '
+        Me.ledTTLeOut7.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut7.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut7.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut7.Location = New System.Drawing.Point(755, 268)
+        Me.ledTTLeOut7.Name = "ledTTLeOut7"
+        Me.ledTTLeOut7.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut7.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut7.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut7.TabIndex = 153
+        '
+        'ledTTLeOut6
+        '
+        Me.ledTTLeOut6.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut6.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut6.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut6.Location = New System.Drawing.Point(779, 268)
+        Me.ledTTLeOut6.Name = "ledTTLeOut6"
+        Me.ledTTLeOut6.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut6.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut6.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut6.TabIndex = 152
+        '
+        'ledTTLeOut5
+        '
+        Me.ledTTLeOut5.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut5.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut5.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut5.Location = New System.Drawing.Point(803, 268)
+        Me.ledTTLeOut5.Name = "ledTTLeOut5"
+        Me.ledTTLeOut5.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut5.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut5.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut5.TabIndex = 151
+        '
+        'ledTTLeOut1
+        '
+        Me.ledTTLeOut1.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut1.Location = New System.Drawing.Point(899, 268)
+        Me.ledTTLeOut1.Name = "ledTTLeOut1"
+        Me.ledTTLeOut1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut1.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut1.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut1.TabIndex = 147
+        '
+        'ledTTLeOut4
+        '
+        Me.ledTTLeOut4.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut4.Location = New System.Drawing.Point(827, 268)
+        Me.ledTTLeOut4.Name = "ledTTLeOut4"
+        Me.ledTTLeOut4.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut4.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut4.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut4.TabIndex = 150
+        '
+        'ledTTLeOut2
+        '
+        Me.ledTTLeOut2.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut2.Location = New System.Drawing.Point(875, 268)
+        Me.ledTTLeOut2.Name = "ledTTLeOut2"
+        Me.ledTTLeOut2.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut2.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut2.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut2.TabIndex = 148
+        '
+        'ledTTLeOut3
+        '
+        Me.ledTTLeOut3.BackColor = System.Drawing.Color.White
+        Me.ledTTLeOut3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLeOut3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLeOut3.Location = New System.Drawing.Point(851, 268)
+        Me.ledTTLeOut3.Name = "ledTTLeOut3"
+        Me.ledTTLeOut3.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTLeOut3.OnColor = System.Drawing.Color.Red
+        Me.ledTTLeOut3.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLeOut3.TabIndex = 149
+        '
+        'ledTTLe1B
+        '
+        Me.ledTTLe1B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe1B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe1B.Location = New System.Drawing.Point(490, 112)
+        Me.ledTTLe1B.Name = "ledTTLe1B"
+        Me.ledTTLe1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe1B.TabIndex = 131
+        '
+        'ledTTLe1A
+        '
+        Me.ledTTLe1A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe1A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe1A.Location = New System.Drawing.Point(490, 80)
+        Me.ledTTLe1A.Name = "ledTTLe1A"
+        Me.ledTTLe1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe1A.TabIndex = 123
+        '
+        'ledTTLe8C
+        '
+        Me.ledTTLe8C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe8C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe8C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe8C.Location = New System.Drawing.Point(321, 144)
+        Me.ledTTLe8C.Name = "ledTTLe8C"
+        Me.ledTTLe8C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe8C.TabIndex = 146
+        '
+        'ledTTLe8A
+        '
+        Me.ledTTLe8A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe8A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe8A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe8A.Location = New System.Drawing.Point(322, 80)
+        Me.ledTTLe8A.Name = "ledTTLe8A"
+        Me.ledTTLe8A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe8A.TabIndex = 130
+        '
+        'ledTTLe7C
+        '
+        Me.ledTTLe7C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe7C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe7C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe7C.Location = New System.Drawing.Point(346, 144)
+        Me.ledTTLe7C.Name = "ledTTLe7C"
+        Me.ledTTLe7C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe7C.TabIndex = 145
+        '
+        'ledTTLe6C
+        '
+        Me.ledTTLe6C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe6C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe6C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe6C.Location = New System.Drawing.Point(370, 144)
+        Me.ledTTLe6C.Name = "ledTTLe6C"
+        Me.ledTTLe6C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe6C.TabIndex = 144
+        '
+        'ledTTLe7A
+        '
+        Me.ledTTLe7A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe7A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe7A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe7A.Location = New System.Drawing.Point(346, 80)
+        Me.ledTTLe7A.Name = "ledTTLe7A"
+        Me.ledTTLe7A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe7A.TabIndex = 129
+        '
+        'ledTTLe5C
+        '
+        Me.ledTTLe5C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe5C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe5C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe5C.Location = New System.Drawing.Point(394, 144)
+        Me.ledTTLe5C.Name = "ledTTLe5C"
+        Me.ledTTLe5C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe5C.TabIndex = 143
+        '
+        'ledTTLe4C
+        '
+        Me.ledTTLe4C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe4C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe4C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe4C.Location = New System.Drawing.Point(418, 144)
+        Me.ledTTLe4C.Name = "ledTTLe4C"
+        Me.ledTTLe4C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe4C.TabIndex = 142
+        '
+        'ledTTLe3C
+        '
+        Me.ledTTLe3C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe3C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe3C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe3C.Location = New System.Drawing.Point(442, 144)
+        Me.ledTTLe3C.Name = "ledTTLe3C"
+        Me.ledTTLe3C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe3C.TabIndex = 141
+        '
+        'ledTTLe6A
+        '
+        Me.ledTTLe6A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe6A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe6A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe6A.Location = New System.Drawing.Point(370, 80)
+        Me.ledTTLe6A.Name = "ledTTLe6A"
+        Me.ledTTLe6A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe6A.TabIndex = 128
+        '
+        'ledTTLe2C
+        '
+        Me.ledTTLe2C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe2C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe2C.Location = New System.Drawing.Point(466, 144)
+        Me.ledTTLe2C.Name = "ledTTLe2C"
+        Me.ledTTLe2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe2C.TabIndex = 140
+        '
+        'ledTTLe1C
+        '
+        Me.ledTTLe1C.BackColor = System.Drawing.Color.White
+        Me.ledTTLe1C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe1C.Location = New System.Drawing.Point(490, 144)
+        Me.ledTTLe1C.Name = "ledTTLe1C"
+        Me.ledTTLe1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe1C.TabIndex = 139
+        '
+        'ledTTLe5A
+        '
+        Me.ledTTLe5A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe5A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe5A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe5A.Location = New System.Drawing.Point(395, 80)
+        Me.ledTTLe5A.Name = "ledTTLe5A"
+        Me.ledTTLe5A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe5A.TabIndex = 127
+        '
+        'ledTTLe8B
+        '
+        Me.ledTTLe8B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe8B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe8B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe8B.Location = New System.Drawing.Point(321, 112)
+        Me.ledTTLe8B.Name = "ledTTLe8B"
+        Me.ledTTLe8B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe8B.TabIndex = 138
+        '
+        'ledTTLe4A
+        '
+        Me.ledTTLe4A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe4A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe4A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe4A.Location = New System.Drawing.Point(419, 80)
+        Me.ledTTLe4A.Name = "ledTTLe4A"
+        Me.ledTTLe4A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe4A.TabIndex = 126
+        '
+        'ledTTLe7B
+        '
+        Me.ledTTLe7B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe7B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe7B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe7B.Location = New System.Drawing.Point(346, 112)
+        Me.ledTTLe7B.Name = "ledTTLe7B"
+        Me.ledTTLe7B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe7B.TabIndex = 137
+        '
+        'ledTTLe6B
+        '
+        Me.ledTTLe6B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe6B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe6B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe6B.Location = New System.Drawing.Point(370, 112)
+        Me.ledTTLe6B.Name = "ledTTLe6B"
+        Me.ledTTLe6B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe6B.TabIndex = 136
+        '
+        'ledTTLe5B
+        '
+        Me.ledTTLe5B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe5B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe5B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe5B.Location = New System.Drawing.Point(394, 112)
+        Me.ledTTLe5B.Name = "ledTTLe5B"
+        Me.ledTTLe5B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe5B.TabIndex = 135
+        '
+        'ledTTLe3A
+        '
+        Me.ledTTLe3A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe3A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe3A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe3A.Location = New System.Drawing.Point(443, 80)
+        Me.ledTTLe3A.Name = "ledTTLe3A"
+        Me.ledTTLe3A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe3A.TabIndex = 125
+        '
+        'ledTTLe4B
+        '
+        Me.ledTTLe4B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe4B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe4B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe4B.Location = New System.Drawing.Point(418, 112)
+        Me.ledTTLe4B.Name = "ledTTLe4B"
+        Me.ledTTLe4B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe4B.TabIndex = 134
+        '
+        'ledTTLe3B
+        '
+        Me.ledTTLe3B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe3B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe3B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe3B.Location = New System.Drawing.Point(442, 112)
+        Me.ledTTLe3B.Name = "ledTTLe3B"
+        Me.ledTTLe3B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe3B.TabIndex = 133
+        '
+        'ledTTLe2A
+        '
+        Me.ledTTLe2A.BackColor = System.Drawing.Color.White
+        Me.ledTTLe2A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe2A.Location = New System.Drawing.Point(467, 80)
+        Me.ledTTLe2A.Name = "ledTTLe2A"
+        Me.ledTTLe2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe2A.TabIndex = 124
+        '
+        'ledTTLe2B
+        '
+        Me.ledTTLe2B.BackColor = System.Drawing.Color.White
+        Me.ledTTLe2B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLe2B.Location = New System.Drawing.Point(466, 112)
+        Me.ledTTLe2B.Name = "ledTTLe2B"
+        Me.ledTTLe2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLe2B.TabIndex = 132
+        '
+        'ledTTL1
+        '
+        Me.ledTTL1.BackColor = System.Drawing.Color.White
+        Me.ledTTL1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTL1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTL1.Location = New System.Drawing.Point(564, 268)
+        Me.ledTTL1.Name = "ledTTL1"
+        Me.ledTTL1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTL1.OnColor = System.Drawing.Color.Red
+        Me.ledTTL1.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTL1.TabIndex = 27
+        '
+        'ledTTL2
+        '
+        Me.ledTTL2.BackColor = System.Drawing.Color.White
+        Me.ledTTL2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTL2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTL2.Location = New System.Drawing.Point(541, 268)
+        Me.ledTTL2.Name = "ledTTL2"
+        Me.ledTTL2.OffColor = System.Drawing.Color.DarkRed
+        Me.ledTTL2.OnColor = System.Drawing.Color.Red
+        Me.ledTTL2.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTL2.TabIndex = 28
+        '
+        'ledAud2
+        '
+        Me.ledAud2.BackColor = System.Drawing.Color.White
+        Me.ledAud2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledAud2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledAud2.Location = New System.Drawing.Point(588, 268)
+        Me.ledAud2.Name = "ledAud2"
+        Me.ledAud2.OffColor = System.Drawing.Color.DarkRed
+        Me.ledAud2.OnColor = System.Drawing.Color.Red
+        Me.ledAud2.Size = New System.Drawing.Size(28, 28)
+        Me.ledAud2.TabIndex = 26
+        '
+        'ledAud1
+        '
+        Me.ledAud1.BackColor = System.Drawing.Color.White
+        Me.ledAud1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledAud1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledAud1.Location = New System.Drawing.Point(611, 268)
+        Me.ledAud1.Name = "ledAud1"
+        Me.ledAud1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledAud1.OnColor = System.Drawing.Color.Red
+        Me.ledAud1.Size = New System.Drawing.Size(28, 28)
+        Me.ledAud1.TabIndex = 25
+        '
+        'ledASC4
+        '
+        Me.ledASC4.BackColor = System.Drawing.Color.White
+        Me.ledASC4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC4.Location = New System.Drawing.Point(635, 268)
+        Me.ledASC4.Name = "ledASC4"
+        Me.ledASC4.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC4.OnColor = System.Drawing.Color.Red
+        Me.ledASC4.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC4.TabIndex = 24
+        '
+        'ledASC3
+        '
+        Me.ledASC3.BackColor = System.Drawing.Color.White
+        Me.ledASC3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC3.Location = New System.Drawing.Point(659, 268)
+        Me.ledASC3.Name = "ledASC3"
+        Me.ledASC3.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC3.OnColor = System.Drawing.Color.Red
+        Me.ledASC3.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC3.TabIndex = 23
+        '
+        'ledASC2
+        '
+        Me.ledASC2.BackColor = System.Drawing.Color.White
+        Me.ledASC2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC2.Location = New System.Drawing.Point(683, 268)
+        Me.ledASC2.Name = "ledASC2"
+        Me.ledASC2.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC2.OnColor = System.Drawing.Color.Red
+        Me.ledASC2.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC2.TabIndex = 22
+        '
+        'ledASC1
+        '
+        Me.ledASC1.BackColor = System.Drawing.Color.White
+        Me.ledASC1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledASC1.Location = New System.Drawing.Point(708, 268)
+        Me.ledASC1.Name = "ledASC1"
+        Me.ledASC1.OffColor = System.Drawing.Color.DarkRed
+        Me.ledASC1.OnColor = System.Drawing.Color.Red
+        Me.ledASC1.Size = New System.Drawing.Size(28, 28)
+        Me.ledASC1.TabIndex = 21
+        '
+        'ledKeyPad4A
+        '
+        Me.ledKeyPad4A.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad4A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad4A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad4A.Location = New System.Drawing.Point(33, 80)
+        Me.ledKeyPad4A.Name = "ledKeyPad4A"
+        Me.ledKeyPad4A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad4A.TabIndex = 49
+        '
+        'ledKeyPad3A
+        '
+        Me.ledKeyPad3A.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad3A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad3A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad3A.Location = New System.Drawing.Point(57, 80)
+        Me.ledKeyPad3A.Name = "ledKeyPad3A"
+        Me.ledKeyPad3A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad3A.TabIndex = 48
+        '
+        'ledKeyPad2A
+        '
+        Me.ledKeyPad2A.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad2A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad2A.Location = New System.Drawing.Point(82, 80)
+        Me.ledKeyPad2A.Name = "ledKeyPad2A"
+        Me.ledKeyPad2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad2A.TabIndex = 47
+        '
+        'ledKeyPad1A
+        '
+        Me.ledKeyPad1A.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad1A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad1A.Location = New System.Drawing.Point(106, 80)
+        Me.ledKeyPad1A.Name = "ledKeyPad1A"
+        Me.ledKeyPad1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad1A.TabIndex = 46
+        '
+        'ledOpto4A
+        '
+        Me.ledOpto4A.BackColor = System.Drawing.Color.White
+        Me.ledOpto4A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto4A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto4A.Location = New System.Drawing.Point(129, 80)
+        Me.ledOpto4A.Name = "ledOpto4A"
+        Me.ledOpto4A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto4A.TabIndex = 52
+        '
+        'ledOpto3A
+        '
+        Me.ledOpto3A.BackColor = System.Drawing.Color.White
+        Me.ledOpto3A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto3A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto3A.Location = New System.Drawing.Point(154, 80)
+        Me.ledOpto3A.Name = "ledOpto3A"
+        Me.ledOpto3A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto3A.TabIndex = 51
+        '
+        'ledOpto2A
+        '
+        Me.ledOpto2A.BackColor = System.Drawing.Color.White
+        Me.ledOpto2A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto2A.Location = New System.Drawing.Point(178, 80)
+        Me.ledOpto2A.Name = "ledOpto2A"
+        Me.ledOpto2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto2A.TabIndex = 45
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BackColor = System.Drawing.Color.White
+        Me.Label3.Location = New System.Drawing.Point(668, 334)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(126, 13)
+        Me.Label3.TabIndex = 56
+        Me.Label3.Text = "Max 600,000 mS | 10 min"
+        '
+        'numRTDuration
+        '
+        Me.numRTDuration.Location = New System.Drawing.Point(670, 311)
+        Me.numRTDuration.Maximum = New Decimal(New Integer() {600000, 0, 0, 0})
+        Me.numRTDuration.Name = "numRTDuration"
+        Me.numRTDuration.Size = New System.Drawing.Size(120, 20)
+        Me.numRTDuration.TabIndex = 41
+        Me.numRTDuration.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.numRTDuration.Value = New Decimal(New Integer() {100, 0, 0, 0})
+        '
+        'ledOpto1A
+        '
+        Me.ledOpto1A.BackColor = System.Drawing.Color.White
+        Me.ledOpto1A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto1A.Location = New System.Drawing.Point(202, 80)
+        Me.ledOpto1A.Name = "ledOpto1A"
+        Me.ledOpto1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto1A.TabIndex = 44
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.White
+        Me.Label2.Location = New System.Drawing.Point(215, 308)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(126, 13)
+        Me.Label2.TabIndex = 55
+        Me.Label2.Text = "Max 600,000 mS | 10 min"
+        '
+        'numRT
+        '
+        Me.numRT.Location = New System.Drawing.Point(218, 285)
+        Me.numRT.Maximum = New Decimal(New Integer() {600000, 0, 0, 0})
+        Me.numRT.Name = "numRT"
+        Me.numRT.Size = New System.Drawing.Size(120, 20)
+        Me.numRT.TabIndex = 40
+        Me.numRT.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.numRT.Value = New Decimal(New Integer() {300, 0, 0, 0})
+        '
+        'ledTTLIn2A
+        '
+        Me.ledTTLIn2A.BackColor = System.Drawing.Color.White
+        Me.ledTTLIn2A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLIn2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn2A.Location = New System.Drawing.Point(226, 80)
+        Me.ledTTLIn2A.Name = "ledTTLIn2A"
+        Me.ledTTLIn2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn2A.TabIndex = 53
+        '
+        'ledTTLIn1A
+        '
+        Me.ledTTLIn1A.BackColor = System.Drawing.Color.White
+        Me.ledTTLIn1A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLIn1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn1A.Location = New System.Drawing.Point(251, 80)
+        Me.ledTTLIn1A.Name = "ledTTLIn1A"
+        Me.ledTTLIn1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn1A.TabIndex = 54
+        '
+        'ledMic2A
+        '
+        Me.ledMic2A.BackColor = System.Drawing.Color.White
+        Me.ledMic2A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMic2A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic2A.Location = New System.Drawing.Point(274, 80)
+        Me.ledMic2A.Name = "ledMic2A"
+        Me.ledMic2A.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic2A.TabIndex = 43
+        '
+        'ledMic1A
+        '
+        Me.ledMic1A.BackColor = System.Drawing.Color.White
+        Me.ledMic1A.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMic1A.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic1A.Location = New System.Drawing.Point(298, 80)
+        Me.ledMic1A.Name = "ledMic1A"
+        Me.ledMic1A.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic1A.TabIndex = 50
+        '
+        'ledMic1C
+        '
+        Me.ledMic1C.BackColor = System.Drawing.Color.White
+        Me.ledMic1C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMic1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic1C.Location = New System.Drawing.Point(298, 144)
+        Me.ledMic1C.Name = "ledMic1C"
+        Me.ledMic1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic1C.TabIndex = 105
+        '
+        'ledMic2C
+        '
+        Me.ledMic2C.BackColor = System.Drawing.Color.White
+        Me.ledMic2C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMic2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic2C.Location = New System.Drawing.Point(274, 144)
+        Me.ledMic2C.Name = "ledMic2C"
+        Me.ledMic2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic2C.TabIndex = 104
+        '
+        'ledTTLIn1C
+        '
+        Me.ledTTLIn1C.BackColor = System.Drawing.Color.White
+        Me.ledTTLIn1C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLIn1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn1C.Location = New System.Drawing.Point(251, 144)
+        Me.ledTTLIn1C.Name = "ledTTLIn1C"
+        Me.ledTTLIn1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn1C.TabIndex = 103
+        '
+        'ledTTLIn2C
+        '
+        Me.ledTTLIn2C.BackColor = System.Drawing.Color.White
+        Me.ledTTLIn2C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLIn2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn2C.Location = New System.Drawing.Point(226, 144)
+        Me.ledTTLIn2C.Name = "ledTTLIn2C"
+        Me.ledTTLIn2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn2C.TabIndex = 102
+        '
+        'ledOpto1C
+        '
+        Me.ledOpto1C.BackColor = System.Drawing.Color.White
+        Me.ledOpto1C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto1C.Location = New System.Drawing.Point(202, 144)
+        Me.ledOpto1C.Name = "ledOpto1C"
+        Me.ledOpto1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto1C.TabIndex = 101
+        '
+        'ledOpto2C
+        '
+        Me.ledOpto2C.BackColor = System.Drawing.Color.White
+        Me.ledOpto2C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto2C.Location = New System.Drawing.Point(178, 144)
+        Me.ledOpto2C.Name = "ledOpto2C"
+        Me.ledOpto2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto2C.TabIndex = 100
+        '
+        'ledOpto3C
+        '
+        Me.ledOpto3C.BackColor = System.Drawing.Color.White
+        Me.ledOpto3C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto3C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto3C.Location = New System.Drawing.Point(154, 144)
+        Me.ledOpto3C.Name = "ledOpto3C"
+        Me.ledOpto3C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto3C.TabIndex = 99
+        '
+        'ledOpto4C
+        '
+        Me.ledOpto4C.BackColor = System.Drawing.Color.White
+        Me.ledOpto4C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto4C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto4C.Location = New System.Drawing.Point(129, 144)
+        Me.ledOpto4C.Name = "ledOpto4C"
+        Me.ledOpto4C.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto4C.TabIndex = 98
+        '
+        'ledKeyPad1C
+        '
+        Me.ledKeyPad1C.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad1C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad1C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad1C.Location = New System.Drawing.Point(106, 144)
+        Me.ledKeyPad1C.Name = "ledKeyPad1C"
+        Me.ledKeyPad1C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad1C.TabIndex = 97
+        '
+        'ledKeyPad2C
+        '
+        Me.ledKeyPad2C.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad2C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad2C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad2C.Location = New System.Drawing.Point(82, 144)
+        Me.ledKeyPad2C.Name = "ledKeyPad2C"
+        Me.ledKeyPad2C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad2C.TabIndex = 96
+        '
+        'ledKeyPad3C
+        '
+        Me.ledKeyPad3C.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad3C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad3C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad3C.Location = New System.Drawing.Point(57, 144)
+        Me.ledKeyPad3C.Name = "ledKeyPad3C"
+        Me.ledKeyPad3C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad3C.TabIndex = 95
+        '
+        'ledKeyPad4C
+        '
+        Me.ledKeyPad4C.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad4C.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad4C.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad4C.Location = New System.Drawing.Point(33, 144)
+        Me.ledKeyPad4C.Name = "ledKeyPad4C"
+        Me.ledKeyPad4C.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad4C.TabIndex = 94
+        '
+        'ledMic1B
+        '
+        Me.ledMic1B.BackColor = System.Drawing.Color.White
+        Me.ledMic1B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMic1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic1B.Location = New System.Drawing.Point(298, 113)
+        Me.ledMic1B.Name = "ledMic1B"
+        Me.ledMic1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic1B.TabIndex = 93
+        '
+        'ledMic2B
+        '
+        Me.ledMic2B.BackColor = System.Drawing.Color.White
+        Me.ledMic2B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMic2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMic2B.Location = New System.Drawing.Point(274, 113)
+        Me.ledMic2B.Name = "ledMic2B"
+        Me.ledMic2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledMic2B.TabIndex = 92
+        '
+        'ledTTLIn1B
+        '
+        Me.ledTTLIn1B.BackColor = System.Drawing.Color.White
+        Me.ledTTLIn1B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLIn1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn1B.Location = New System.Drawing.Point(251, 113)
+        Me.ledTTLIn1B.Name = "ledTTLIn1B"
+        Me.ledTTLIn1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn1B.TabIndex = 91
+        '
+        'ledTTLIn2B
+        '
+        Me.ledTTLIn2B.BackColor = System.Drawing.Color.White
+        Me.ledTTLIn2B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLIn2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledTTLIn2B.Location = New System.Drawing.Point(226, 113)
+        Me.ledTTLIn2B.Name = "ledTTLIn2B"
+        Me.ledTTLIn2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledTTLIn2B.TabIndex = 90
+        '
+        'ledOpto1B
+        '
+        Me.ledOpto1B.BackColor = System.Drawing.Color.White
+        Me.ledOpto1B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto1B.Location = New System.Drawing.Point(202, 113)
+        Me.ledOpto1B.Name = "ledOpto1B"
+        Me.ledOpto1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto1B.TabIndex = 89
+        '
+        'ledOpto2B
+        '
+        Me.ledOpto2B.BackColor = System.Drawing.Color.White
+        Me.ledOpto2B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto2B.Location = New System.Drawing.Point(178, 113)
+        Me.ledOpto2B.Name = "ledOpto2B"
+        Me.ledOpto2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto2B.TabIndex = 88
+        '
+        'ledOpto3B
+        '
+        Me.ledOpto3B.BackColor = System.Drawing.Color.White
+        Me.ledOpto3B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto3B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto3B.Location = New System.Drawing.Point(154, 113)
+        Me.ledOpto3B.Name = "ledOpto3B"
+        Me.ledOpto3B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto3B.TabIndex = 87
+        '
+        'ledOpto4B
+        '
+        Me.ledOpto4B.BackColor = System.Drawing.Color.White
+        Me.ledOpto4B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledOpto4B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledOpto4B.Location = New System.Drawing.Point(129, 113)
+        Me.ledOpto4B.Name = "ledOpto4B"
+        Me.ledOpto4B.Size = New System.Drawing.Size(28, 28)
+        Me.ledOpto4B.TabIndex = 86
+        '
+        'ledKeyPad1B
+        '
+        Me.ledKeyPad1B.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad1B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad1B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad1B.Location = New System.Drawing.Point(106, 113)
+        Me.ledKeyPad1B.Name = "ledKeyPad1B"
+        Me.ledKeyPad1B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad1B.TabIndex = 85
+        '
+        'ledKeyPad2B
+        '
+        Me.ledKeyPad2B.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad2B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad2B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad2B.Location = New System.Drawing.Point(82, 113)
+        Me.ledKeyPad2B.Name = "ledKeyPad2B"
+        Me.ledKeyPad2B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad2B.TabIndex = 84
+        '
+        'ledKeyPad3B
+        '
+        Me.ledKeyPad3B.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad3B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad3B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad3B.Location = New System.Drawing.Point(57, 113)
+        Me.ledKeyPad3B.Name = "ledKeyPad3B"
+        Me.ledKeyPad3B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad3B.TabIndex = 83
+        '
+        'ledKeyPad4B
+        '
+        Me.ledKeyPad4B.BackColor = System.Drawing.Color.White
+        Me.ledKeyPad4B.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledKeyPad4B.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledKeyPad4B.Location = New System.Drawing.Point(33, 113)
+        Me.ledKeyPad4B.Name = "ledKeyPad4B"
+        Me.ledKeyPad4B.Size = New System.Drawing.Size(28, 28)
+        Me.ledKeyPad4B.TabIndex = 82
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.BackColor = System.Drawing.Color.White
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(7, 20)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(961, 368)
+        Me.PictureBox1.TabIndex = 29
+        Me.PictureBox1.TabStop = False
+        '
+        'cmdStart
+        '
+        Me.cmdStart.Enabled = False
+        Me.cmdStart.Location = New System.Drawing.Point(682, 490)
+        Me.cmdStart.Name = "cmdStart"
+        Me.cmdStart.Size = New System.Drawing.Size(90, 23)
+        Me.cmdStart.TabIndex = 88
+        Me.cmdStart.Text = "&Start"
+        Me.cmdStart.UseVisualStyleBackColor = True
+        '
+        'cmdProgramJALROTEC
+        '
+        Me.cmdProgramJALROTEC.Location = New System.Drawing.Point(586, 490)
+        Me.cmdProgramJALROTEC.Name = "cmdProgramJALROTEC"
+        Me.cmdProgramJALROTEC.Size = New System.Drawing.Size(90, 23)
+        Me.cmdProgramJALROTEC.TabIndex = 91
+        Me.cmdProgramJALROTEC.Text = "&Program JALROTEC"
+        Me.cmdProgramJALROTEC.UseVisualStyleBackColor = True
+        '
+        'comPort
+        '
+        Me.comPort.BaudRate = 19200
+        '
+        'StatusStrip
+        '
+        Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.tooStatus, Me.prgRunTime})
+        Me.StatusStrip.Location = New System.Drawing.Point(0, 520)
+        Me.StatusStrip.Name = "StatusStrip"
+        Me.StatusStrip.Size = New System.Drawing.Size(988, 22)
+        Me.StatusStrip.TabIndex = 97
+        Me.StatusStrip.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(42, 17)
+        Me.ToolStripStatusLabel1.Text = "Status:"
+        '
+        'tooStatus
+        '
+        Me.tooStatus.Name = "tooStatus"
+        Me.tooStatus.Size = New System.Drawing.Size(756, 17)
+        Me.tooStatus.Spring = True
+        Me.tooStatus.Text = "Ready"
+        Me.tooStatus.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'prgRunTime
+        '
+        Me.prgRunTime.Name = "prgRunTime"
+        Me.prgRunTime.Size = New System.Drawing.Size(600, 16)
+        '
+        'tmrRunTime
+        '
+        Me.tmrRunTime.Interval = 1000
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.numNoOfActiveEvents)
+        Me.GroupBox5.Controls.Add(Me.Label1)
+        Me.GroupBox5.Controls.Add(Me.cmdDebug)
+        Me.GroupBox5.Controls.Add(Me.cmdGenerate)
+        Me.GroupBox5.Controls.Add(Me.cmdCancel)
+        Me.GroupBox5.Location = New System.Drawing.Point(1275, 69)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(493, 146)
+        Me.GroupBox5.TabIndex = 102
+        Me.GroupBox5.TabStop = False
+        Me.GroupBox5.Text = "Stuff to hide"
+        '
+        'numNoOfActiveEvents
+        '
+        Me.numNoOfActiveEvents.Location = New System.Drawing.Point(356, 19)
+        Me.numNoOfActiveEvents.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
+        Me.numNoOfActiveEvents.Name = "numNoOfActiveEvents"
+        Me.numNoOfActiveEvents.Size = New System.Drawing.Size(120, 20)
+        Me.numNoOfActiveEvents.TabIndex = 39
+        Me.numNoOfActiveEvents.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(17, 26)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(320, 13)
+        Me.Label1.TabIndex = 32
+        Me.Label1.Text = "How many response events would you like to generate? (max 250)"
+        '
+        'cmdDebug
+        '
+        Me.cmdDebug.Location = New System.Drawing.Point(14, 57)
+        Me.cmdDebug.Name = "cmdDebug"
+        Me.cmdDebug.Size = New System.Drawing.Size(186, 23)
+        Me.cmdDebug.TabIndex = 53
+        Me.cmdDebug.Text = "Debug"
+        Me.cmdDebug.UseVisualStyleBackColor = True
+        '
+        'cmdGenerate
+        '
+        Me.cmdGenerate.Location = New System.Drawing.Point(14, 86)
+        Me.cmdGenerate.Name = "cmdGenerate"
+        Me.cmdGenerate.Size = New System.Drawing.Size(75, 23)
+        Me.cmdGenerate.TabIndex = 37
+        Me.cmdGenerate.Text = "Generate"
+        Me.cmdGenerate.UseVisualStyleBackColor = True
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.Location = New System.Drawing.Point(14, 115)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.Size = New System.Drawing.Size(75, 23)
+        Me.cmdCancel.TabIndex = 42
+        Me.cmdCancel.Text = "Cancel"
+        Me.cmdCancel.UseVisualStyleBackColor = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.cmdClearMemory)
+        Me.GroupBox1.Controls.Add(Me.Label10)
+        Me.GroupBox1.Controls.Add(Me.Label11)
+        Me.GroupBox1.Controls.Add(Me.ledMemoryFull)
+        Me.GroupBox1.Controls.Add(Me.ledMemoryEmpty)
+        Me.GroupBox1.Controls.Add(Me.Label12)
+        Me.GroupBox1.Location = New System.Drawing.Point(1280, 444)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(479, 57)
+        Me.GroupBox1.TabIndex = 101
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "JALROTEC internal memory status"
+        '
+        'cmdClearMemory
+        '
+        Me.cmdClearMemory.Location = New System.Drawing.Point(384, 19)
+        Me.cmdClearMemory.Name = "cmdClearMemory"
+        Me.cmdClearMemory.Size = New System.Drawing.Size(90, 23)
+        Me.cmdClearMemory.TabIndex = 47
+        Me.cmdClearMemory.Text = "Clear"
+        Me.cmdClearMemory.UseVisualStyleBackColor = True
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(215, 24)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(38, 13)
+        Me.Label10.TabIndex = 46
+        Me.Label10.Text = "Ready"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(153, 24)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(23, 13)
+        Me.Label11.TabIndex = 45
+        Me.Label11.Text = "Full"
+        '
+        'ledMemoryFull
+        '
+        Me.ledMemoryFull.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMemoryFull.Location = New System.Drawing.Point(126, 16)
+        Me.ledMemoryFull.Name = "ledMemoryFull"
+        Me.ledMemoryFull.OffColor = System.Drawing.Color.DarkRed
+        Me.ledMemoryFull.OnColor = System.Drawing.Color.Red
+        Me.ledMemoryFull.Size = New System.Drawing.Size(30, 30)
+        Me.ledMemoryFull.TabIndex = 44
+        Me.ledMemoryFull.Value = True
+        '
+        'ledMemoryEmpty
+        '
+        Me.ledMemoryEmpty.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledMemoryEmpty.LedStyle = NationalInstruments.UI.LedStyle.Round3D
+        Me.ledMemoryEmpty.Location = New System.Drawing.Point(189, 16)
+        Me.ledMemoryEmpty.Name = "ledMemoryEmpty"
+        Me.ledMemoryEmpty.Size = New System.Drawing.Size(30, 30)
+        Me.ledMemoryEmpty.TabIndex = 43
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(7, 22)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(44, 13)
+        Me.Label12.TabIndex = 42
+        Me.Label12.Text = "Memory"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.lblEventsToGenerate)
+        Me.GroupBox3.Controls.Add(Me.Label9)
+        Me.GroupBox3.Controls.Add(Me.cmdShowASG)
+        Me.GroupBox3.Controls.Add(Me.Label5)
+        Me.GroupBox3.Controls.Add(Me.Label6)
+        Me.GroupBox3.Controls.Add(Me.numRunTimeInSecs)
+        Me.GroupBox3.Location = New System.Drawing.Point(1280, 277)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(500, 161)
+        Me.GroupBox3.TabIndex = 99
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "Settings for this sequence"
+        '
+        'lblEventsToGenerate
+        '
+        Me.lblEventsToGenerate.AutoSize = True
+        Me.lblEventsToGenerate.Location = New System.Drawing.Point(233, 72)
+        Me.lblEventsToGenerate.Name = "lblEventsToGenerate"
+        Me.lblEventsToGenerate.Size = New System.Drawing.Size(13, 13)
+        Me.lblEventsToGenerate.TabIndex = 48
+        Me.lblEventsToGenerate.Text = "0"
+        Me.lblEventsToGenerate.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(6, 72)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(68, 13)
+        Me.Label9.TabIndex = 47
+        Me.Label9.Text = "No of events"
+        '
+        'cmdShowASG
+        '
+        Me.cmdShowASG.Location = New System.Drawing.Point(9, 132)
+        Me.cmdShowASG.Name = "cmdShowASG"
+        Me.cmdShowASG.Size = New System.Drawing.Size(186, 23)
+        Me.cmdShowASG.TabIndex = 46
+        Me.cmdShowASG.Text = "Auto Response Generator"
+        Me.cmdShowASG.UseVisualStyleBackColor = True
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(268, 28)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(103, 13)
+        Me.Label5.TabIndex = 41
+        Me.Label5.Text = "86400 Secs | 24 Hrs"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(6, 30)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(69, 26)
+        Me.Label6.TabIndex = 40
+        Me.Label6.Text = "Run time limit" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(Secs)"
+        '
+        'numRunTimeInSecs
+        '
+        Me.numRunTimeInSecs.Location = New System.Drawing.Point(129, 28)
+        Me.numRunTimeInSecs.Maximum = New Decimal(New Integer() {86400, 0, 0, 0})
+        Me.numRunTimeInSecs.Name = "numRunTimeInSecs"
+        Me.numRunTimeInSecs.Size = New System.Drawing.Size(120, 20)
+        Me.numRunTimeInSecs.TabIndex = 39
+        Me.numRunTimeInSecs.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.lblEventsDetected)
+        Me.GroupBox2.Controls.Add(Me.lblCaptureRuntime)
+        Me.GroupBox2.Controls.Add(Me.Label7)
+        Me.GroupBox2.Controls.Add(Me.Label8)
+        Me.GroupBox2.Location = New System.Drawing.Point(1275, 221)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(500, 50)
+        Me.GroupBox2.TabIndex = 98
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Last response sequence statistics"
+        '
+        'lblEventsDetected
+        '
+        Me.lblEventsDetected.Location = New System.Drawing.Point(348, 26)
+        Me.lblEventsDetected.Name = "lblEventsDetected"
+        Me.lblEventsDetected.Size = New System.Drawing.Size(93, 13)
+        Me.lblEventsDetected.TabIndex = 3
+        Me.lblEventsDetected.Text = "0"
+        Me.lblEventsDetected.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lblCaptureRuntime
+        '
+        Me.lblCaptureRuntime.Location = New System.Drawing.Point(126, 26)
+        Me.lblCaptureRuntime.Name = "lblCaptureRuntime"
+        Me.lblCaptureRuntime.Size = New System.Drawing.Size(120, 13)
+        Me.lblCaptureRuntime.TabIndex = 2
+        Me.lblCaptureRuntime.Text = "0"
+        Me.lblCaptureRuntime.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(257, 26)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(91, 13)
+        Me.Label7.TabIndex = 1
+        Me.Label7.Text = "Events generated"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(6, 26)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(115, 13)
+        Me.Label8.TabIndex = 0
+        Me.Label8.Text = "Sequence runtime (uS)"
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Controls.Add(Me.sprDSCAR)
+        Me.GroupBox4.Location = New System.Drawing.Point(1280, 507)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(733, 321)
+        Me.GroupBox4.TabIndex = 100
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = "Response sequence to generate"
+        '
+        'sprDSCAR
+        '
+        Me.sprDSCAR.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.sprDSCAR.Location = New System.Drawing.Point(6, 21)
+        Me.sprDSCAR.Name = "sprDSCAR"
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.sprDSCAR.RowHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.sprDSCAR.RowHeadersWidth = 75
+        Me.sprDSCAR.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.sprDSCAR.Size = New System.Drawing.Size(717, 294)
+        Me.sprDSCAR.TabIndex = 44
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(6, 499)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(577, 13)
+        Me.Label4.TabIndex = 103
+        Me.Label4.Text = "*Note: When you use DSRE no timing data will be recorded. If you wish to record t" & _
+            "iming data please use DSCAR instead."
+        '
+        'frmDSResponseEchoTTLe
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.CancelButton = Me.cmdDone
+        Me.ClientSize = New System.Drawing.Size(988, 542)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.GroupBox6)
+        Me.Controls.Add(Me.GroupBox5)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.StatusStrip)
+        Me.Controls.Add(Me.cmdDone)
+        Me.Controls.Add(Me.cmdAbort)
+        Me.Controls.Add(Me.grpASG)
+        Me.Controls.Add(Me.cmdStart)
+        Me.Controls.Add(Me.cmdProgramJALROTEC)
+        Me.Controls.Add(Me.ToolStrip)
+        Me.Controls.Add(Me.MenuStrip)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.HelpButton = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmDSResponseEchoTTLe"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Elite Digital Stimulus Response Echo (DSRE) settings"
+        Me.MenuStrip.ResumeLayout(False)
+        Me.MenuStrip.PerformLayout()
+        Me.ToolStrip.ResumeLayout(False)
+        Me.ToolStrip.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.grpASG.ResumeLayout(False)
+        Me.grpASG.PerformLayout()
+        CType(Me.ledTTLeOut8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLeOut3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe8C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe8A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe7C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe6C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe7A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe5C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe4C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe3C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe6A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe5A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe8B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe4A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe7B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe6B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe5B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe3A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe4B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe3B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLe2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTL1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTL2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledAud2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledAud1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledASC1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad4A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad3A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto4A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto3A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numRTDuration, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numRT, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic2A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic1A, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto3C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto4C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad1C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad2C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad3C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad4C, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMic2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledTTLIn2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto3B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledOpto4B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad1B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad2B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad3B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledKeyPad4B, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StatusStrip.ResumeLayout(False)
+        Me.StatusStrip.PerformLayout()
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        CType(Me.numNoOfActiveEvents, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.ledMemoryFull, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledMemoryEmpty, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        CType(Me.numRunTimeInSecs, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.GroupBox4.ResumeLayout(False)
+        CType(Me.sprDSCAR, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmEGTTLe
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -2,13 +2,13 @@ Imports FarPoint.Win.Spread
 
 ''' <summary>
 ''' Shows the onset, offset and duration of each pulse found in the raw capture on frmRawData.
-''' Layout, analysis and corrections all branch on strBBTKMode, which must be set before
+''' Layout, analysis and corrections all branch on strJALROTECMode, which must be set before
 ''' Prepare_Analysis_Spreadsheet and Analyze run.
 ''' </summary>
 Public Class frmAnalysis
 
     ''' <summary>
-    ''' The column layout is built when the form loads, so a later change of strBBTKMode needs
+    ''' The column layout is built when the form loads, so a later change of strJALROTECMode needs
     ''' another call to Prepare_Analysis_Spreadsheet.
     ''' </summary>
     Private Sub frmAnalysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -31,13 +31,13 @@ Public Class frmAnalysis
     End Sub
 
     ''' <summary>
-    ''' Sets the columns of fpLineByLine for the current strBBTKMode, three per line (onset, offset,
+    ''' Sets the columns of fpLineByLine for the current strJALROTECMode, three per line (onset, offset,
     ''' duration), in the order Analyze scans the raw columns. Any other mode keeps the 108 columns
     ''' set in the designer.
     ''' </summary>
     Public Sub Prepare_Analysis_Spreadsheet()
 
-        If strBBTKMode = "BBTKv2ELITE" Then
+        If strJALROTECMode = "BBTKv2ELITE" Then
             'Set number of columns
             fpLineByLine.Sheets(0).ColumnCount = 108
 
@@ -154,7 +154,7 @@ Public Class frmAnalysis
 
         ' PRO and ENTRY use only the first 20 lines, 60 columns, at the same positions as ELITE,
         ' so the shared analysis writes to the same columns.
-        If strBBTKMode = "BBTKv2PRO" Or strBBTKMode = "BBTKv2ENTRY" Then
+        If strJALROTECMode = "BBTKv2PRO" Or strJALROTECMode = "BBTKv2ENTRY" Then
             'Set number of columns
             fpLineByLine.Sheets(0).ColumnCount = 60
 
@@ -235,7 +235,7 @@ Public Class frmAnalysis
 
         Dim grayStyle As New DataGridViewCellStyle, redStyle As New DataGridViewCellStyle
 
-        If strBBTKMode = "BBTKv2ELITE" Then
+        If strJALROTECMode = "BBTKv2ELITE" Then
             'Set number of columns
             fpLineByLine.Sheets(0).ColumnCount = 108
 
@@ -357,7 +357,7 @@ Public Class frmAnalysis
 
         Dim grayStyle As New DataGridViewCellStyle, redStyle As New DataGridViewCellStyle
 
-        If strBBTKMode = "BBTKv2ELITE" Then
+        If strJALROTECMode = "BBTKv2ELITE" Then
             'Set column names
             Dim intCount, intColCount As Integer
             Dim strColName As String
@@ -450,7 +450,7 @@ Public Class frmAnalysis
 
         End If
 
-        If strBBTKMode = "BBTKv2PRO" Or strBBTKMode = "BBTKv2ENTRY" Then
+        If strJALROTECMode = "BBTKv2PRO" Or strJALROTECMode = "BBTKv2ENTRY" Then
             'Set column names
             Dim intCount, intColCount As Integer
             Dim strColName As String
@@ -509,7 +509,7 @@ Public Class frmAnalysis
 
         End If
 
-        If strBBTKMode = "mBBTKv2" Then
+        If strJALROTECMode = "mBBTKv2" Then
             'Set column names
             Dim intCount, intColCount As Integer
             Dim strColName As String
@@ -590,7 +590,7 @@ Public Class frmAnalysis
         Dim intLineCounter, intRowArrayCount As Integer
 
         'Analyze line changes
-        If strBBTKMode = "BBTKv2ELITE" Or strBBTKMode = "BBTKv2PRO" Or strBBTKMode = "BBTKv2ENTRY" Then
+        If strJALROTECMode = "BBTKv2ELITE" Or strJALROTECMode = "BBTKv2PRO" Or strJALROTECMode = "BBTKv2ENTRY" Then
             'Inform user
             frmMain.lblStatusBarText.Text = "Detecting individual line changes"
             frmMain.lblStatusBarText.Invalidate()
@@ -608,7 +608,7 @@ Public Class frmAnalysis
 
         ' ELITE runs both passes. The TTLe pass compares against the row maximum left by the first
         ' pass, so it only adds rows beyond those already created.
-        If strBBTKMode = "BBTKv2ELITE" Then
+        If strJALROTECMode = "BBTKv2ELITE" Then
             'Inform user
             frmMain.lblStatusBarText.Text = "Detecting individual TTLe line changes"
             frmMain.lblStatusBarText.Invalidate()
@@ -626,7 +626,7 @@ Public Class frmAnalysis
 
         ' mBBTKv2 fills fpLineByLine the same way, then numbers the row headers of sprLineByLine
         ' from 1.
-        If strBBTKMode = "mBBTKv2" Then
+        If strJALROTECMode = "mBBTKv2" Then
             'Inform user
             frmMain.lblStatusBarText.Text = "Detecting individual line changes"
             frmMain.lblStatusBarText.Invalidate()
@@ -1065,7 +1065,7 @@ Public Class frmAnalysis
             frmMain.lblStatusBarText.Invalidate()
             Application.DoEvents()
 
-            If strBBTKMode = "BBTKv2ELITE" Or strBBTKMode = "BBTKv2PRO" Or strBBTKMode = "BBTKv2ENTRY" Then
+            If strJALROTECMode = "BBTKv2ELITE" Or strJALROTECMode = "BBTKv2PRO" Or strJALROTECMode = "BBTKv2ENTRY" Then
                 If booOpto1CorrectionOn = True Then OptoLineToCorrect(21, 22, 23)
                 If booOpto2CorrectionOn = True Then OptoLineToCorrect(18, 19, 20)
                 If booOpto3CorrectionOn = True Then OptoLineToCorrect(15, 16, 17)
@@ -1074,7 +1074,7 @@ Public Class frmAnalysis
                 If booAudio1CorrectionOn = True Then AudioLineToCorrect(33, 34, 35)
             End If
 
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 ' In mBBTKv2 mode the opto flags act on columns 24 to 29.
                 If booOpto1CorrectionOn = True Then OptoLineToCorrect(24, 25, 26)
                 If booOpto2CorrectionOn = True Then OptoLineToCorrect(27, 28, 29)
@@ -1089,7 +1089,7 @@ Public Class frmAnalysis
             frmMain.lblStatusBarText.Invalidate()
             Application.DoEvents()
 
-            If strBBTKMode = "BBTKv2ELITE" Or strBBTKMode = "BBTKv2PRO" Or strBBTKMode = "BBTKv2ENTRY" Then
+            If strJALROTECMode = "BBTKv2ELITE" Or strJALROTECMode = "BBTKv2PRO" Or strJALROTECMode = "BBTKv2ENTRY" Then
                 If booRTLOpto1CorrectionOn = True Then OptoLineToCorrect(21, 22, 23)
                 If booRTLOpto2CorrectionOn = True Then OptoLineToCorrect(18, 19, 20)
                 If booRTLOpto3CorrectionOn = True Then OptoLineToCorrect(15, 16, 17)
@@ -1098,7 +1098,7 @@ Public Class frmAnalysis
                 If booAudio1CorrectionOn = True Then AudioLineToCorrect(33, 34, 35)
             End If
 
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 If booOpto1CorrectionOn = True Then OptoLineToCorrect(24, 25, 26)
                 If booOpto2CorrectionOn = True Then OptoLineToCorrect(27, 28, 29)
                 If booAudio2CorrectionOn = True Then AudioLineToCorrect(30, 31, 32)

@@ -36,7 +36,7 @@ Partial Class frmDSCARTTLe
     Friend WithEvents tmrRunTime As System.Windows.Forms.Timer
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents cmdProgramBBTK As System.Windows.Forms.Button
+    Friend WithEvents cmdProgramJALROTEC As System.Windows.Forms.Button
     Friend WithEvents ledKeyPad3C As NationalInstruments.UI.WindowsForms.Led
     Friend WithEvents ledKeyPad4C As NationalInstruments.UI.WindowsForms.Led
     Friend WithEvents ledMic1B As NationalInstruments.UI.WindowsForms.Led

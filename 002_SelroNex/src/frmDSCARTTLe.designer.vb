@@ -108,7 +108,7 @@ Partial Class frmDSCARTTLe
         Me.tmrRunTime = New System.Windows.Forms.Timer(Me.components)
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.cmdProgramBBTK = New System.Windows.Forms.Button()
+        Me.cmdProgramJALROTEC = New System.Windows.Forms.Button()
         Me.ledKeyPad3C = New NationalInstruments.UI.WindowsForms.Led()
         Me.ledKeyPad4C = New NationalInstruments.UI.WindowsForms.Led()
         Me.ledMic1B = New NationalInstruments.UI.WindowsForms.Led()
@@ -1184,15 +1184,15 @@ Partial Class frmDSCARTTLe
         Me.Label14.TabIndex = 51
         Me.Label14.Text = "Mins"
         '
-        'cmdProgramBBTK
+        'cmdProgramJALROTEC
         '
-        Me.cmdProgramBBTK.Enabled = False
-        Me.cmdProgramBBTK.Location = New System.Drawing.Point(396, 490)
-        Me.cmdProgramBBTK.Name = "cmdProgramBBTK"
-        Me.cmdProgramBBTK.Size = New System.Drawing.Size(90, 23)
-        Me.cmdProgramBBTK.TabIndex = 93
-        Me.cmdProgramBBTK.Text = "&Program BBTK"
-        Me.cmdProgramBBTK.UseVisualStyleBackColor = True
+        Me.cmdProgramJALROTEC.Enabled = False
+        Me.cmdProgramJALROTEC.Location = New System.Drawing.Point(396, 490)
+        Me.cmdProgramJALROTEC.Name = "cmdProgramJALROTEC"
+        Me.cmdProgramJALROTEC.Size = New System.Drawing.Size(90, 23)
+        Me.cmdProgramJALROTEC.TabIndex = 93
+        Me.cmdProgramJALROTEC.Text = "&Program BBTK"
+        Me.cmdProgramJALROTEC.UseVisualStyleBackColor = True
         '
         'ledKeyPad3C
         '
@@ -2082,7 +2082,7 @@ Partial Class frmDSCARTTLe
         Me.Controls.Add(Me.cmdClearMemory)
         Me.Controls.Add(Me.cmdStart)
         Me.Controls.Add(Me.cmdAutoResponseGenerator)
-        Me.Controls.Add(Me.cmdProgramBBTK)
+        Me.Controls.Add(Me.cmdProgramJALROTEC)
         Me.Controls.Add(Me.cmdDone)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.rtfInstructions)

@@ -226,7 +226,7 @@ Partial Public Class frmDSResponseEcho
 
             comPort.Write("TIML" & Chr(10))
             rtbReceived.Text &= "TIML" & vbNewLine
-            comPort.Write(strCommandPrefix & lngTimeLimitInuS & Chr(10))
+            comPort.Write("" & lngTimeLimitInuS & Chr(10))
             rtbReceived.Text &= lngTimeLimitInuS & vbNewLine
 
             ' These overwrite the visible text boxes. A later programming pass therefore sees

@@ -12,7 +12,7 @@ Partial Public Class frmDSResponseEchoTTLe
         ' finishes. Closing in that window (Abort during a run, for example) reopens
         ' frmRotaryEncoder. Closing through Done, after a finished programming pass, does not.
         If booDoneEnabled = False Then
-            If booCOMPortOrBBTKConnected Then
+            If booCOMPortOrJALROTECConnected Then
                 ' ShowDialog is modal, so the Dispose below runs only after frmRotaryEncoder has
                 ' been closed.
                 frmRotaryEncoder.ShowDialog() 'Return to previous form
@@ -53,7 +53,7 @@ Partial Public Class frmDSResponseEchoTTLe
 
         ' The port is set up and opened only when this flag is set. Each handler below checks the
         ' same flag before it writes.
-        If booCOMPortOrBBTKConnected Then
+        If booCOMPortOrJALROTECConnected Then
 
             comPort.PortName = strCOMPort
             ' strBaudRate is a String assigned to an Integer property. VB converts it implicitly,
@@ -83,13 +83,13 @@ Partial Public Class frmDSResponseEchoTTLe
     ''' followed by the limit in microseconds; the pattern line; PCCR. Every command ends with vbLf.
     ''' The log shows the same text, ending with vbNewLine.
     ''' </summary>
-    Private Sub cmdProgramBBTK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProgramBBTK.Click
+    Private Sub cmdProgramBBTK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProgramJALROTEC.Click
 
         ' This exits only when all three trigger fields are all zeros. If just one or two are
         ' zero, the code goes on, and those fields are replaced with nines further down.
         If txtInPortValueA.Text = "00000000000000000000" And txtInPortValueB.Text = "00000000000000000000" And txtInPortValueC.Text = "00000000000000000000" Then Exit Sub
 
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
 
             ' DoEvents lets the status text repaint before the serial writes and Waits below hold
             ' the UI thread.
@@ -100,7 +100,7 @@ Partial Public Class frmDSResponseEchoTTLe
             Me.Cursor = Cursors.WaitCursor
             ' The inputs stay disabled until the whole sequence has been sent, so the patterns and
             ' times cannot change partway through.
-            cmdProgramBBTK.Enabled = False
+            cmdProgramJALROTEC.Enabled = False
             ledKeyPad4A.Enabled = False
             ledKeyPad3A.Enabled = False
             ledKeyPad2A.Enabled = False
@@ -286,7 +286,7 @@ Partial Public Class frmDSResponseEchoTTLe
             ' Start is enabled here, after the whole command sequence has been sent.
             cmdStart.Enabled = True
             Me.Cursor = Cursors.Default
-            cmdProgramBBTK.Enabled = True
+            cmdProgramJALROTEC.Enabled = True
             ledKeyPad4A.Enabled = True
             ledKeyPad3A.Enabled = True
             ledKeyPad2A.Enabled = True
@@ -383,7 +383,7 @@ Partial Public Class frmDSResponseEchoTTLe
 
     Private Sub cmdStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStart.Click
 
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
 
             ' Counters and the log are reset for each run. Programming output from before is
             ' cleared from rtbReceived.
@@ -394,7 +394,7 @@ Partial Public Class frmDSResponseEchoTTLe
             'Disable buttons during run cycle
             cmdStart.Enabled = False
             cmdDone.Enabled = False
-            cmdProgramBBTK.Enabled = False
+            cmdProgramJALROTEC.Enabled = False
             cmdGenerate.Enabled = False
             ' Abort is the only exit left enabled during a run. It only closes the form; the
             ' return to the previous form happens in FormClosed.

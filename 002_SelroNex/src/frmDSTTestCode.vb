@@ -304,9 +304,9 @@ Public Class frmDSTTestCode
                 strBuffer = strBuffer.Replace(";", "")
 
                 strBuffer = Trim(strBuffer)
-                strBuffer = Right(strBuffer, Len(strBuffer) - 2)
+                strBuffer = Microsoft.VisualBasic.Right(strBuffer, Len(strBuffer) - 2)
 
-                strBuffer = Left(strBuffer, Len(strBuffer) - 1)
+                strBuffer = Microsoft.VisualBasic.Left(strBuffer, Len(strBuffer) - 1)
 
                 intHdrPos = InStr(strBuffer, vbLf)
                 Dim lngEvents As Integer = Mid(strBuffer, 1, intHdrPos)
@@ -662,7 +662,7 @@ Public Class frmDSTTestCode
         Else
             ' Removing the short name leaves the folder with its trailing backslash.
             ' strShortDSCFilename is updated only when the name contains a backslash.
-            strLastDirectory = Left(strDSCFilename, Len(strDSCFilename) - Len(strShortDSCFilename))
+            strLastDirectory = Microsoft.VisualBasic.Left(strDSCFilename, Len(strDSCFilename) - Len(strShortDSCFilename))
             SaveFileDialog.InitialDirectory = strLastDirectory
         End If
 
@@ -673,7 +673,7 @@ Public Class frmDSTTestCode
 
             intBackSlashPos = InStrRev(strDSCFilename, "\")
             If intBackSlashPos <> 0 Then
-                strShortDSCFilename = Right(strDSCFilename, Len(strDSCFilename) - intBackSlashPos)
+                strShortDSCFilename = Microsoft.VisualBasic.Right(strDSCFilename, Len(strDSCFilename) - intBackSlashPos)
             End If
 
             ' FileMode.Create overwrites an existing file. The section headers must match the
@@ -752,7 +752,7 @@ Public Class frmDSTTestCode
 
             intBackSlashPos = InStrRev(strDSCFilename, "\")
             If intBackSlashPos <> 0 Then
-                strShortDSCFilename = Right(strDSCFilename, Len(strDSCFilename) - intBackSlashPos)
+                strShortDSCFilename = Microsoft.VisualBasic.Right(strDSCFilename, Len(strDSCFilename) - intBackSlashPos)
             End If
 
             Me.Text = "Elite Digital Stimulus Capture (DSC) settings - " & strShortDSCFilename

@@ -15,9 +15,9 @@ Partial Public Class frmLineArranger
 
         'Purpose: This subroutine decides which data columns to plot for a line label and assigns the y axis region to be plotted.
 
-        If strBBTKMode = "BBTKv2ELITE" Or _
-            strBBTKMode = "BBTKv2PRO" Or _
-            strBBTKMode = "BBTKv2ENTRY" Then
+        If strJALROTECMode = "BBTKv2ELITE" Or _
+            strJALROTECMode = "BBTKv2PRO" Or _
+            strJALROTECMode = "BBTKv2ENTRY" Then
 
             ' In every Case the onset column is 3*k+1 and the offset column is 3*k+2, where k is
             ' intDataPointCount. For example, "Opto 4" has k=4, so columns 13 and 14. Every third
@@ -172,7 +172,7 @@ Partial Public Class frmLineArranger
 
         ' This mode reuses some label names with different columns. "Opto 2" gives 25/26 here but
         ' 19/20 in the modes above, so the mode string must be set before plotting.
-        If strBBTKMode = "mBBTKv2" Then
+        If strJALROTECMode = "mBBTKv2" Then
 
             ' Labels are compared as exact strings, so a division label spelled any other way
             ' falls through with no change.

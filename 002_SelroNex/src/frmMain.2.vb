@@ -49,8 +49,8 @@ Partial Public Class frmMain
             Sfstream.WriteLine("[PC Software Version]")
             Sfstream.WriteLine("" & intRTLPCDate)
 
-            ' The tag text includes strBBTKMode, so this header line differs between device modes.
-            Sfstream.WriteLine("[" & strBBTKMode & " ARM Firmware Version]")
+            ' The tag text includes strJALROTECMode, so this header line differs between device modes.
+            Sfstream.WriteLine("[" & strJALROTECMode & " ARM Firmware Version]")
             Sfstream.WriteLine("" & intRTLARMDate)
 
             Sfstream.WriteLine("[Capture Date]")
@@ -407,23 +407,23 @@ Partial Public Class frmMain
         SaveAsToolStripMenuItem.Text = "Save As..."
 
         'Load config settings for mBBTK
-        If strBBTKMode = "mBBTKv2" Then
+        If strJALROTECMode = "mBBTKv2" Then
             ' Uses the mode in force when New or Close was chosen, since the mode is switched back
             ' to the startup mode only below.
-            Call LoadConfigSettings_mBBTK()
+            Call LoadConfigSettings_mJALROTEC()
         End If
 
         ' If the device type was changed since startup, the interface is rebuilt for the startup
         ' type. Both branches clear the same three grids, but only this one rebuilds the analysis
         ' sheet.
-        If strLastIterfaceType <> strStartupBBTKMode Then
+        If strLastIterfaceType <> strStartupJALROTECMode Then
 
             'Set interface to original start up bbtk type selection
-            strBBTKMode = strStartupBBTKMode
+            strJALROTECMode = strStartupJALROTECMode
             ' All three mode variables are made equal, so CheckInterfaceType finds no mismatch
             ' afterwards.
-            strLastIterfaceType = strBBTKMode
-            strInterfaceType = strBBTKMode
+            strLastIterfaceType = strJALROTECMode
+            strInterfaceType = strJALROTECMode
 
             'Show interface for current device type
             frmRawData.Show_Interface_For_BBTK_Type()
@@ -493,7 +493,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub CheckInterfaceType()
         'See if interface type of data grid is that of what configured bbtk type - if not reconfigure for correct type of device
-        If strLastIterfaceType <> strBBTKMode Then
+        If strLastIterfaceType <> strJALROTECMode Then
 
             'Show interface for current device type
             frmRawData.Show_Interface_For_BBTK_Type()
@@ -501,7 +501,7 @@ Partial Public Class frmMain
             'Reload analysis spreadsheet
             frmAnalysis.Prepare_Analysis_Spreadsheet()
 
-            strLastIterfaceType = strBBTKMode
+            strLastIterfaceType = strJALROTECMode
 
         End If
 

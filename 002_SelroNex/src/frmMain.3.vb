@@ -25,7 +25,7 @@ Partial Public Class frmMain
             ' path. For example, "C:\Data\run1.rtl" minus "run1.rtl" gives "C:\Data\". The short
             ' name must not be longer than the full name, or Left is given a negative length and
             ' throws ArgumentException.
-            frsSave.InitialDirectory = Left(strRTLFilename, Len(strRTLFilename) - Len(strShortRTLFilename))
+            frsSave.InitialDirectory = Microsoft.VisualBasic.Left(strRTLFilename, Len(strRTLFilename) - Len(strShortRTLFilename))
         End If
         frsSave.Filter = "Tab Delimited Files (*.txt)|*.txt|All Files (*.*)|*.*"
         If (frsSave.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK) Then
@@ -98,7 +98,7 @@ Partial Public Class frmMain
         If Len(strRTLFilename) < 1 Then
             frsSave.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         Else
-            frsSave.InitialDirectory = Left(strRTLFilename, Len(strRTLFilename) - Len(strShortRTLFilename))
+            frsSave.InitialDirectory = Microsoft.VisualBasic.Left(strRTLFilename, Len(strRTLFilename) - Len(strShortRTLFilename))
         End If
         frsSave.Filter = "Tab Delimited Files (*.txt)|*.txt|All Files (*.*)|*.*"
         If (frsSave.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK) Then
@@ -209,7 +209,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub FormatBBTKMemoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormatBBTKMemoryToolStripMenuItem.Click
 
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             lblStatusBarText.Text = "Formatting BBTK Internal Memory"
             ' The interface is disabled and the wait cursor set before the command is sent.
             ' Nothing in this handler restores either one.
@@ -226,7 +226,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub ResetARMToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetARMToolStripMenuItem.Click
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             Reset_BBTK()
         End If
 
@@ -235,7 +235,7 @@ Partial Public Class frmMain
 
         ' The connection is checked here as well as by the callers, so the toolbar reset, which
         ' calls this without a check, still skips the port when nothing is connected.
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             comPort.PortName = strCOMPort
             comPort.Open()
             ' Setting BreakState True and then False puts a break condition on the line and then
@@ -251,14 +251,14 @@ Partial Public Class frmMain
     End Sub
     Private Sub DEBUGToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DEBUGToolStripMenuItem.Click
 
-        frmDebug.ShowDialog()
+        frmDebugTest.ShowDialog()
 
     End Sub
     Private Sub DigitalStimulusCaptureDSCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DigitalStimulusCaptureDSCToolStripMenuItem.Click
         ' The buttons are updated before ShowDialog, because the modal dialog blocks this handler
         ' until it closes.
         DisableModuleButtons("DSC")
-        frmTestCode.ShowDialog()
+        frmDSTTestCode.ShowDialog()
     End Sub
     Private Sub EventGenerationEGToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EventGenerationEGToolStripMenuItem.Click
         DisableModuleButtons("EG")
@@ -274,7 +274,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub EventGenerationPulseTrainEGPTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EventGenerationPulseTrainEGPTToolStripMenuItem.Click
         DisableModuleButtons("EGPT")
-        frmEGPluseTrain.ShowDialog()
+        frmEGPluseTrainTTLe.ShowDialog()
 
     End Sub
     Private Sub DigitalStimulusResponseEchoDSREToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DigitalStimulusResponseEchoDSREToolStripMenuItem.Click
@@ -294,7 +294,7 @@ Partial Public Class frmMain
 
     Private Sub DSCToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DSCToolStripButton.Click
         DisableModuleButtons("DSC")
-        frmTestCode.ShowDialog()
+        frmDSTTestCode.ShowDialog()
     End Sub
 
     Private Sub EGToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EGToolStripButton.Click
@@ -309,7 +309,7 @@ Partial Public Class frmMain
 
     Private Sub EGPTToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EGPTToolStripButton.Click
         DisableModuleButtons("EGPT")
-        frmEGPluseTrain.ShowDialog()
+        frmEGPluseTrainTTLe.ShowDialog()
     End Sub
 
     Private Sub DSREToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DSREToolStripButton.Click
@@ -329,7 +329,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub DebugToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DebugToolStripButton.Click
 
-        frmDebug.ShowDialog()
+        frmDebugTest.ShowDialog()
     End Sub
 
 
@@ -346,6 +346,17 @@ Partial Public Class frmMain
 
     Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
         strVideoHelpURL = "analyse.mp4"
+    End Sub
+
+    ''' <summary>Turns the main window's menu and tool bar off during long file and unit operations.</summary>
+    Public Sub Disable_Main_Interface()
+        MenuStrip.Enabled = False
+        ToolStrip.Enabled = False
+    End Sub
+
+    Public Sub Enable_Main_Interface()
+        MenuStrip.Enabled = True
+        ToolStrip.Enabled = True
     End Sub
 
     ''' <summary>
@@ -383,7 +394,7 @@ Partial Public Class frmMain
                 ActiveModuleToolStripMenuItem.Image = DSCToolStripButton.Image
                 ActiveModuleToolStripMenuItem.Visible = True
                 ActiveModuleToolStripMenuItem.Tag = "DSC"
-                frmTestCode.Focus()
+                frmDSTTestCode.Focus()
             Case "EG"
                 EGToolStripButton.Enabled = True
                 EventGenerationEGToolStripMenuItem.Enabled = True
@@ -408,7 +419,7 @@ Partial Public Class frmMain
                 ActiveModuleToolStripMenuItem.Image = EGPTToolStripButton.Image
                 ActiveModuleToolStripMenuItem.Visible = True
                 ActiveModuleToolStripMenuItem.Tag = "EGPT"
-                frmEGPluseTrain.Focus()
+                frmEGPluseTrainTTLe.Focus()
 
             Case "DSRE"
                 DSREToolStripButton.Enabled = True
@@ -494,7 +505,7 @@ Partial Public Class frmMain
         ' The buffer and the received-text box are cleared before the connection check, so they
         ' are emptied even when nothing is sent.
         rtbReceived.Text = ""
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             comPort.PortName = strCOMPort
             ' The port is opened and closed around each command here. It must be closed
             ' beforehand, since SerialPort.Open on a port that is already open throws
@@ -635,7 +646,7 @@ Partial Public Class frmMain
 
     Private Sub FlushUSBBufferToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlushUSBBufferToolStripMenuItem1.Click
         ' The port is opened and closed within this handler, and no reply is read.
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             comPort.PortName = strCOMPort
             comPort.Open()
             comPort.Write("FLUS" & vbLf)
@@ -687,7 +698,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub BBTKMemoryDiagnosticCheckToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BBTKMemoryDiagnosticCheckToolStripMenuItem.Click
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             ' The default button is Cancel, and only Yes starts the check. No and Cancel both
             ' leave the device untouched.
             If MessageBox.Show("Are you sure you want to check your BBTK's internal memory? This will take approximately 2 minutes.", "BBTK Memory Check", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = System.Windows.Forms.DialogResult.Yes Then

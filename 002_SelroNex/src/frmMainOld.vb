@@ -78,7 +78,7 @@ Partial Public Class frmMain
         Dim tmpFIRM As String
 
         'Send FIRM command to get BBTK version
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             strBuffer = ""            'Clear buffer
             rtbReceived.Text = ""     'Remove all text from the rich text box
             comPort.Open()
@@ -104,7 +104,7 @@ Partial Public Class frmMain
         intARMDate = CInt(txtARMVer.Text)       'Convert to interger
         intPCDate = CInt(txtPCVer.Text)         'Convert to interger
         booAutomaticUpdateCheck = False         'Normal update check
-        wwwUpdateCheck.Navigate("http://" & strBBTKUpdateServer & "/bbtk_update_check/update.php?pc=" & CStr(intPCDate) & "&arm=" & CStr(intARMDate) & "&serial=" & strBBTKSerial)
+        wwwUpdateCheck.Navigate("http://" & strJALROTECUpdateServer & "/bbtk_update_check/update.php?pc=" & CStr(intPCDate) & "&arm=" & CStr(intARMDate) & "&serial=" & strJALROTECSerial)
         tmrUpdateCheck.Enabled = True           'Start the timer to check progress
         comPort.Close()
 
@@ -237,7 +237,7 @@ Partial Public Class frmMain
             intUpdateCount = 0
             strUpdateMessage = ""
             booAutomaticUpdateCheck = True
-            wwwUpdateCheck.Navigate("http://" & strBBTKUpdateServer & "/bbtk_update_check/update.php?pc=" & CStr(intPCDate) & "&arm=" & CStr(intARMDate) & "&serial=" & strBBTKSerial)
+            wwwUpdateCheck.Navigate("http://" & strJALROTECUpdateServer & "/bbtk_update_check/update.php?pc=" & CStr(intPCDate) & "&arm=" & CStr(intARMDate) & "&serial=" & strJALROTECSerial)
             tmrUpdateCheck.Enabled = True                           'Start the timer to check progress
 
         Catch exc As Exception

@@ -77,21 +77,21 @@ Partial Public Class frmOptions
 
         ' Set default start up mode'
         cboStartupMode.Items.Add("BBTK v2 Entry")
-        ' These entry texts must match the strings chosen from strBBTKMode below exactly, since
+        ' These entry texts must match the strings chosen from strJALROTECMode below exactly, since
         ' the choice is made by text and not by position.
         cboStartupMode.Items.Add("BBTK v2 Pro")
         cboStartupMode.Items.Add("BBTK v2 Elite")
 
         ' Which mode did the user bring this form up in
-        If strBBTKMode = "BBTKv2ENTRY" Then
+        If strJALROTECMode = "BBTKv2ENTRY" Then
             ' The mode is matched to a list entry by its text, with three separate tests. A
-            ' strBBTKMode that matches none of them leaves no entry chosen.
+            ' strJALROTECMode that matches none of them leaves no entry chosen.
             cboStartupMode.SelectedText = "BBTK v2 Entry"
         End If
-        If strBBTKMode = "BBTKv2PRO" Then
+        If strJALROTECMode = "BBTKv2PRO" Then
             cboStartupMode.SelectedText = "BBTK v2 Pro"
         End If
-        If strBBTKMode = "BBTKv2ELITE" Then
+        If strJALROTECMode = "BBTKv2ELITE" Then
             cboStartupMode.SelectedText = "BBTK v2 Elite"
         End If
 

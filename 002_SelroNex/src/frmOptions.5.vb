@@ -48,7 +48,7 @@ Partial Public Class frmOptions
 
         ' Only sends when the application already considers a port or device connected. It uses
         ' the saved port and baud rate, not the combo box.
-        If booCOMPortOrBBTKConnected = True Then
+        If booCOMPortOrJALROTECConnected = True Then
             comPort.PortName = strCOMPort
             ' strBaudRate is a string assigned to an Integer property. VB converts it implicitly,
             ' and text that is not a number throws here.

@@ -294,7 +294,7 @@ Partial Public Class frmRawData
         MyToolTip.SetToolTip(fpRawDataTTL, "Right click for toolbox")
 
         'Re-label the table as required for RTL/Config files
-        Relabel_Raw_Data_For_JALROTEC_Type()
+        Relabel_Raw_Data_For_BBTK_Type()
 
     End Sub
 

@@ -46,30 +46,30 @@ Partial Public Class frmRawData
         ' Read some bookkeeping data from the file header
         intRTLPCDate = objReader.ReadLine() ' Line 2
         'Read the interface type from the file
-        strLastFileBBTKMode = objReader.ReadLine() ' Line 3
+        strLastFileJALROTECMode = objReader.ReadLine() ' Line 3
         Dim strArrayTemp() As String
-        strArrayTemp = Split(strLastFileBBTKMode, " ", -1)
+        strArrayTemp = Split(strLastFileJALROTECMode, " ", -1)
         ' Keeps the first space-separated word minus its first character, so a first word such as
         ' "xBBTKv2ELITE" gives "BBTKv2ELITE"; the Select below only matches the result exactly.
-        strLastFileBBTKMode = Mid(strArrayTemp(0), 2, strArrayTemp(0).Length - 1)
-        Select Case strLastFileBBTKMode
+        strLastFileJALROTECMode = Mid(strArrayTemp(0), 2, strArrayTemp(0).Length - 1)
+        Select Case strLastFileJALROTECMode
             Case "BBTKv2ENTRY"
-                strBBTKMode = "BBTKv2ENTRY"
-                strInterfaceType = strBBTKMode
+                strJALROTECMode = "BBTKv2ENTRY"
+                strInterfaceType = strJALROTECMode
             Case "BBTKv2PRO"
-                strBBTKMode = "BBTKv2PRO"
-                strInterfaceType = strBBTKMode
+                strJALROTECMode = "BBTKv2PRO"
+                strInterfaceType = strJALROTECMode
             Case "BBTKv2ELITE"
-                strBBTKMode = "BBTKv2ELITE"
-                strInterfaceType = strBBTKMode
+                strJALROTECMode = "BBTKv2ELITE"
+                strInterfaceType = strJALROTECMode
             Case "mBBTKv2"
-                strBBTKMode = "mBBTKv2"
-                strInterfaceType = strBBTKMode
+                strJALROTECMode = "mBBTKv2"
+                strInterfaceType = strJALROTECMode
             ' Any unrecognised or empty model name falls back to BBTKv2PRO, so a load never leaves
             ' the interface type unset.
             Case Else
-                strBBTKMode = "BBTKv2PRO"
-                strInterfaceType = strBBTKMode
+                strJALROTECMode = "BBTKv2PRO"
+                strInterfaceType = strJALROTECMode
         End Select
         ' Must run after strInterfaceType is set above, since it acts on the model just read.
         Call frmMain.CheckInterfaceType()

@@ -405,7 +405,7 @@ Partial Public Class frmScope
     Private Sub WhatToPlot(ByVal strPlotLabel As String, ByVal intPlotLinePosition As Integer)
 
         ' Column pairs advance in steps of 3: the k-th label (from 0) uses columns 3k+1 and 3k+2.
-        If strBBTKMode = "BBTKv2ELITE" Or strBBTKMode = "BBTKv2PRO" Or strBBTKMode = "BBTKv2ENTRY" Then
+        If strJALROTECMode = "BBTKv2ELITE" Or strJALROTECMode = "BBTKv2PRO" Or strJALROTECMode = "BBTKv2ENTRY" Then
             Select Case strPlotLabel
                 Case "Keypad 4"
                     'row is cell coordinates on grid of 1st point of set
@@ -555,7 +555,7 @@ Partial Public Class frmScope
         End If
 
         ' The same 3-column layout applies in this mode, but the labels differ.
-        If strBBTKMode = "mBBTKv2" Then
+        If strJALROTECMode = "mBBTKv2" Then
             Select Case strPlotLabel
                 Case "Button 8"
                     'row is cell coordinates on grid of 1st point of set

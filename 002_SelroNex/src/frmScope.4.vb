@@ -39,7 +39,7 @@ Partial Public Class frmScope
 
             ' In mBBTKv2 mode the output rows are still added, showing "N/A", so the row count and
             ' order stay the same in every mode.
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 scopeLVI = lstRTLStatistics.Items.Add("Audio out 1")
                 scopeLVI.SubItems.Add("N/A")
                 scopeLVI = lstRTLStatistics.Items.Add("Audio out 2")
@@ -55,7 +55,7 @@ Partial Public Class frmScope
             scopeLVI.SubItems.Add("" & intSTMOpto1)
             scopeLVI = lstRTLStatistics.Items.Add("Opto 2")
             scopeLVI.SubItems.Add("" & intSTMOpto2)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 scopeLVI = lstRTLStatistics.Items.Add("Opto 3")
                 scopeLVI.SubItems.Add("N/A")
                 scopeLVI = lstRTLStatistics.Items.Add("Opto 4")
@@ -85,7 +85,7 @@ Partial Public Class frmScope
             scopeLVI = lstRTLStatistics.Items.Add("Mic 2 smoothing")
             scopeLVI.SubItems.Add("" & booRTLAudio2CorrectionOn)
 
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 scopeLVI = lstRTLStatistics.Items.Add("Audio out 1")
                 scopeLVI.SubItems.Add("N/A")
                 scopeLVI = lstRTLStatistics.Items.Add("Audio out 2")
@@ -101,7 +101,7 @@ Partial Public Class frmScope
             scopeLVI.SubItems.Add("" & intRTLSTMOpto1)
             scopeLVI = lstRTLStatistics.Items.Add("Opto 2")
             scopeLVI.SubItems.Add("" & intRTLSTMOpto2)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 scopeLVI = lstRTLStatistics.Items.Add("Opto 3")
                 scopeLVI.SubItems.Add("N/A")
                 scopeLVI = lstRTLStatistics.Items.Add("Opto 4")

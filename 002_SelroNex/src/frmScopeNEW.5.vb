@@ -146,7 +146,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & booAudio2CorrectionOn)
             ' In this mode the sounder rows get other captions and show "N/A", so both modes still
             ' list the same number of rows in the same positions.
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Audio out 1")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Audio out 2")
@@ -162,7 +162,7 @@ Partial Public Class frmScopeNEW
             item = lstRTLStatistics.Items.Add("Opto 2")
             item.SubItems.Add("" & intSTMOpto2)
             ' Here the captions stay "Opto 3" and "Opto 4" and only the values become "N/A".
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Opto 3")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Opto 4")
@@ -190,7 +190,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & booRTLAudio1CorrectionOn)
             item = lstRTLStatistics.Items.Add("Mic 2 smoothing")
             item.SubItems.Add("" & booRTLAudio2CorrectionOn)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Audio out 1")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Audio out 2")
@@ -205,7 +205,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & intRTLSTMOpto1)
             item = lstRTLStatistics.Items.Add("Opto 2")
             item.SubItems.Add("" & intRTLSTMOpto2)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Opto 3")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Opto 4")
@@ -261,7 +261,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & booAudio1CorrectionOn)
             item = lstRTLStatistics.Items.Add("Mic 2 smoothing")
             item.SubItems.Add("" & booAudio2CorrectionOn)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Audio out 1")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Audio out 2")
@@ -276,7 +276,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & intSTMOpto1)
             item = lstRTLStatistics.Items.Add("Opto 2")
             item.SubItems.Add("" & intSTMOpto2)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Opto 3")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Opto 4")
@@ -304,7 +304,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & booRTLAudio1CorrectionOn)
             item = lstRTLStatistics.Items.Add("Mic 2 smoothing")
             item.SubItems.Add("" & booRTLAudio2CorrectionOn)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Audio out 1")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Audio out 2")
@@ -319,7 +319,7 @@ Partial Public Class frmScopeNEW
             item.SubItems.Add("" & intRTLSTMOpto1)
             item = lstRTLStatistics.Items.Add("Opto 2")
             item.SubItems.Add("" & intRTLSTMOpto2)
-            If strBBTKMode = "mBBTKv2" Then
+            If strJALROTECMode = "mBBTKv2" Then
                 item = lstRTLStatistics.Items.Add("Opto 3")
                 item.SubItems.Add("N/A")
                 item = lstRTLStatistics.Items.Add("Opto 4")

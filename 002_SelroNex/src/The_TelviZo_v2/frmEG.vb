@@ -1,7 +1,6 @@
 Imports SelroNex
 Imports NationalInstruments.UI.WindowsForms
 
-Namespace Global.The_TelviZo_v2
 Partial Public Class frmEG
     Inherits System.Windows.Forms.Form
 
@@ -686,6 +685,18 @@ Partial Public Class frmEG
 
     End Sub
 
+    Private Sub LocalProgressBar(ByVal lngProgressValue, ByVal lngProgressOutOf)
+        'Pass the value and the outof data as a percentage
+        intProgressPercentage = Int((lngProgressValue / lngProgressOutOf) * 100)
+        If intProgressPercentage <> intProgressPercentageLastVal And intProgressPercentage <= 100 Then
+            prgRunTime.Value = intProgressPercentage
+            intProgressPercentageLastVal = intProgressPercentage
+            prgRunTime.Invalidate()
+            Call Application.DoEvents()
+            If intProgressPercentage = 100 Then Call Wait(600)
+        End If
+    End Sub
+
 #End Region
 
 #Region "EG port values"
@@ -853,4 +864,3 @@ Partial Public Class frmEG
 #End Region
 
 End Class
-End Namespace

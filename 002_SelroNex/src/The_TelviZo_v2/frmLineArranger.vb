@@ -1,5 +1,4 @@
 Imports SelroNex
-Namespace Global.The_TelviZo_v2
 Partial Public Class frmLineArranger
     Inherits System.Windows.Forms.Form
 
@@ -7,31 +6,10 @@ Partial Public Class frmLineArranger
     ''' Cancel reads indices 0 to 19 of this array, so it must hold twenty labels before Cancel is
     ''' clicked. If it is Nothing or shorter, Cancel throws before the plot is redrawn.
     ''' </summary>
-    Dim strCurrentLineLabels() As String
 
     ''' <summary>
     ''' The number in each box name is the index of the CustomDivisions entry it sets, from 0 to 19.
     ''' </summary>
-    Friend WithEvents cboCustomDiv19 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv18 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv17 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv16 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv15 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv14 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv13 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv12 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv11 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv10 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv9 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv8 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv7 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv6 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv5 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv4 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv3 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv2 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv1 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCustomDiv0 As System.Windows.Forms.ComboBox
 
     ''' <summary>
     ''' Input lines are drawn green and output lines red. The text must match one of these labels
@@ -322,4 +300,3 @@ Partial Public Class frmLineArranger
     End Sub
 
 End Class
-End Namespace

@@ -5,16 +5,13 @@ Imports FarPoint
 Imports NationalInstruments.UI
 Imports NationalInstruments.UI.WindowsForms
 
-Namespace Global.The_TelviZo_v2
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' SaveAsRTLFile reads this item's Enabled state to choose which set of values to write, and
     ''' renames it to show the current file.
     ''' </summary>
-    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Private Sub SaveAsRTLFile()
 
@@ -458,4 +455,3 @@ Partial Public Class frmMain
     End Sub
 
 End Class
-End Namespace

@@ -1,0 +1,3 @@
+Public Class frmNotes
+
+End Class

@@ -393,7 +393,7 @@ Partial Public Class frmMain
         DisableModuleButtons("RKA")
     End Sub
 
-    Private Sub DigitalStimulusCaptureDSCToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DigitalStimulusCaptureDSCToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DigitalStimulusCaptureDSCToolStripMenuItem1.Click
         DisableModuleButtons("DSC")
         frmDSTTestCode.ShowDialog()
     End Sub

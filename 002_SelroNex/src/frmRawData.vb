@@ -288,6 +288,13 @@ Partial Public Class frmRawData
             ' Browse spreadsheet will not let you save TTLe data, BBTK Elite only
             frmMain.CopyRawTTLeSpreadsheetToClipboardToolStripMenuItem.Enabled = True
             frmMain.ExportRawTTLeDataToTABFileToolStripMenuItem.Enabled = True
+            frmMain.DigitalStimulusCaptureDSCToolStripMenuItem1.Enabled = True
+            frmMain.EliteEventGenerationEGToolStripMenuItem.Enabled = True
+            frmMain.EliteDigitalStimulusCaptureAndResponseDSCARToolStripMenuItem.Enabled = True
+            frmMain.EventGenerationPulseTrainEGPTToolStripMenuItem1.Enabled = True
+            frmMain.DigitalStimulusResponseEchoDSREToolStripMenuItem1.Enabled = True
+            frmMain.EliteInputLineCheckToolStripMenuItem.Enabled = True
+            frmMain.EliteOutputLineCheckToolStripMenuItem.Enabled = True
             fpRawDataTTL.Visible = True
             Resize_Raw_Data_And_TTLe()
             Relabel_Raw_Data_For_BBTK_Type()

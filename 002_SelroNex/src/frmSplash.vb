@@ -32,6 +32,7 @@ Public Class frmSplash
     Dim strLastPot As String
     Dim strLastPotSelected As String
     Private Sub frmSplash_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        LoadConfigSettings()
         strJALROTECUser = Configuration.ConfigurationManager.AppSettings("JALROTECUser")
         strJALROTECOrg = Configuration.ConfigurationManager.AppSettings("JALROTECOrg")
         strJALROTECSerial = Configuration.ConfigurationManager.AppSettings("JALROTECSerial")
@@ -47,6 +48,7 @@ Public Class frmSplash
         If intSplashCount = 5000 Then
             tmrSplash.Enabled = False
             comPort.Close()
+            frmMain.CheckInterfaceType()
             frmMain.Show()
             Me.Hide()
         End If

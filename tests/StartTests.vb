@@ -1,0 +1,73 @@
+''' <summary>The program's start and the main window's own menus.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub SplashLoadsTheSettingsAndShowsTheMainWindow()
+        Dim objSplash As frmSplash = Forms.frmSplash
+        objSplash.Show()
+        Assert.Equal("Keypad 4", strScopeLabelDefaults(0))
+        Assert.Equal("Sounder 1", strScopeLabelDefaults(19))
+        Assert.Equal("BBTKv2PRO", strJALROTECMode)
+        Assert.True(WaitFor(Function() Not objSplash.Visible, 15))
+        Assert.True(Forms.frmMain.Visible)
+        Forms.frmMain.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesTheHiddenSplashThatRunsTheProgram()
+        Dim objSplash As frmSplash = Forms.frmSplash, objMain As frmMain = Forms.frmMain
+        objSplash.Show()
+        objMain.Show()
+        objMain.ExitToolStripMenuItem.PerformClick()
+        Assert.True(objMain.IsDisposed)
+        Assert.True(objSplash.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub WindowMenuTilesAndClosesTheChildWindows()
+        Dim objMain As frmMain = Forms.frmMain
+        objMain.Show()
+        Forms.frmRawData.MdiParent = objMain
+        Forms.frmNotes.MdiParent = objMain
+        Forms.frmRawData.Show()
+        Forms.frmNotes.Show()
+        objMain.TileVerticalToolStripMenuItem.PerformClick()
+        WaitFor(Function() False, 1)
+        Assert.Equal(Forms.frmRawData.Top, Forms.frmNotes.Top)
+        Assert.NotEqual(Forms.frmRawData.Left, Forms.frmNotes.Left)
+        objMain.TileHorizontalToolStripMenuItem.PerformClick()
+        WaitFor(Function() False, 1)
+        Assert.Equal(Forms.frmRawData.Left, Forms.frmNotes.Left)
+        Assert.NotEqual(Forms.frmRawData.Top, Forms.frmNotes.Top)
+        objMain.CloseAllToolStripMenuItem.PerformClick()
+        Assert.Empty(objMain.MdiChildren)
+        objMain.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ViewMenuHidesAndShowsTheToolAndStatusBars()
+        Dim objMain As frmMain = Forms.frmMain
+        objMain.Show()
+        objMain.ToolBarToolStripMenuItem.PerformClick()
+        objMain.StatusBarToolStripMenuItem.PerformClick()
+        Assert.False(objMain.ToolStrip.Visible)
+        Assert.False(objMain.StatusStrip.Visible)
+        objMain.ToolBarToolStripMenuItem.PerformClick()
+        Assert.True(objMain.ToolStrip.Visible)
+        Assert.True(objMain.ToolBarToolStripMenuItem.Checked)
+        objMain.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EliteModeEnablesTheEliteModules()
+        Dim objMain As frmMain = Forms.frmMain
+        Assert.False(objMain.EliteEventGenerationEGToolStripMenuItem.Enabled)
+        strInterfaceType = "BBTKv2ELITE"
+        Forms.frmRawData.Show_Interface_For_BBTK_Type()
+        Assert.True(objMain.EliteEventGenerationEGToolStripMenuItem.Enabled)
+        Assert.True(objMain.EliteInputLineCheckToolStripMenuItem.Enabled)
+        strInterfaceType = "BBTKv2PRO"
+        objMain.Close()
+    End Sub
+
+End Class

@@ -15,6 +15,16 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>A file the tests ship under data/.</summary>
+    Friend Function DataFile(ByVal strName As String) As String
+        Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", strName)
+    End Function
+
+    ''' <summary>Clicks a control as the user does: its OnClick runs, and with it the control's own click logic.</summary>
+    Friend Sub Click(ByVal objControl As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(objControl, New Object() {EventArgs.Empty})
+    End Sub
+
     Friend Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal intSeconds As Integer = 20) As Boolean
         Dim dtmEnd As Date = Now.AddSeconds(intSeconds)
         While Now < dtmEnd

@@ -58,9 +58,14 @@ Namespace NationalInstruments.UI.WindowsForms
         End Sub
     End Class
 
+    ''' <summary>An LED shows state unless its designer makes it a switch.</summary>
     Public Class Led
         Inherits [Boolean]
         Public Property LedStyle As LedStyle
+
+        Public Sub New()
+            InteractionMode = BooleanInteractionMode.Indicator
+        End Sub
     End Class
 
     Public Class Switch

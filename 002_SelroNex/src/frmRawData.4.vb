@@ -237,6 +237,10 @@ Partial Public Class frmRawData
         ' Lets the status text paint before the loop holds the UI thread.
         Application.DoEvents()
 
+        ' The records also stand as text in the raw-data boxes, which Copy Raw Data and Print take.
+        txtRawData.Text = String.Join(vbCrLf, strRawData.Skip(1).Take(intLineCounter))
+        txtRawDataTTL.Text = String.Join(vbCrLf, strRawDataTTLe.Skip(1).Take(intLineCounterTTLe))
+
         'Read delays
         fpRawData.Sheets(0).Rows.Clear()
         ' The row count must be set before the loop, because Cells(y, ...) addresses rows that

@@ -184,6 +184,8 @@ Partial Public Class frmRawData
                 strOrmNotesRaw = strOrmNotesRaw & strOtherStuff & vbNewLine
             End If
         End While
+        ' The writer ends the notes with a line break of its own, so the last one read is dropped.
+        If strOrmNotesRaw.EndsWith(vbNewLine) Then strOrmNotesRaw = strOrmNotesRaw.Substring(0, strOrmNotesRaw.Length - vbNewLine.Length)
 
         frmNotes.txtNotes.Text = strOrmNotesRaw
         frmNotes.txtNotes.Refresh()

@@ -313,7 +313,7 @@ Namespace FarPoint.Win.Spread
             Changed()
         End Sub
 
-        ''' <summary>Puts the selected cells on the clipboard, one line a row, cells separated by tabs.</summary>
+        ''' <summary>Puts the selected cells on the clipboard, one line a row, cells separated by tabs (a line break in a cell becomes a space).</summary>
         Public Sub ClipboardCopy(ByVal options As ClipboardCopyOptions)
             Dim objRange As Model.CellRange = GetSelection(0)
             Dim objText As New StringBuilder
@@ -333,7 +333,7 @@ Namespace FarPoint.Win.Spread
             For c As Integer = objRange.Column To objRange.Column + objRange.ColumnCount - 1
                 Dim objCell As Cell = objFrom.Find(intRow, c)
                 If c > objRange.Column Then objText.Append(vbTab)
-                If objCell IsNot Nothing Then objText.Append(objCell.Text)
+                If objCell IsNot Nothing Then objText.Append(objCell.Text.Replace(vbCrLf, " ").Replace(vbLf, " "))
             Next
             objText.Append(vbCrLf)
         End Sub

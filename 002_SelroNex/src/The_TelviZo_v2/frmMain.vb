@@ -388,8 +388,8 @@ Partial Public Class frmMain
         MyStreamWriter.WriteLine("" & booOpto4CorrectionOn)
 
         'Smoothing was introduced for Audio In in ARM b466 11-Oct-2012
-        If intARMDate > 20120901 Then
-            ' Whether these two sections appear depends on the live intARMDate.
+        If intRTLARMDate > 20120901 Then
+            ' The sections follow the firmware date written in the header, as the reader expects.
             MyStreamWriter.WriteLine("[Audio In 1 Smoothing]")
             MyStreamWriter.WriteLine("" & booRTLAudio1CorrectionOn)
             MyStreamWriter.WriteLine("[Audio In 2 Smoothing]")

@@ -91,4 +91,22 @@ Public Class CaptureFileTests
         Assert.Contains("00010000000000000000000000001000", Clipboard.GetText)
     End Sub
 
+    <Fact>
+    Public Sub PrintWritesTheRawDataTextToThePrinter()
+        OpenCapture(DataFile("capture.rtl"))
+        Dim strOutput As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim dtmStart As Date = Now
+        Forms.frmMain.PrintToolStripMenuItem.PerformClick()
+        Dim strPdf As String = Nothing
+        Assert.True(WaitFor(Function()
+                                strPdf = If(Directory.Exists(strOutput), Directory.GetFiles(strOutput, "*.pdf").FirstOrDefault(Function(f) File.GetLastWriteTime(f) >= dtmStart.AddSeconds(-1)), Nothing)
+                                Return strPdf IsNot Nothing
+                            End Function, 60))
+        Threading.Thread.Sleep(1000)
+        Dim objText As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & strPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim strText As String = objText.StandardOutput.ReadToEnd
+        objText.WaitForExit()
+        Assert.Contains("00010000000000000000000000001000", strText)
+    End Sub
+
 End Class

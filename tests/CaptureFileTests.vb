@@ -33,19 +33,21 @@ Public Class CaptureFileTests
         OpenCapture(DataFile("capture.rtl"))
         Dim lstRaw As List(Of String) = RawRows(), lstLabels As List(Of String) = Labels()
         Dim strNotes As String = Forms.frmNotes.txtNotes.Text
+        Dim intThreshold As Integer = intRTLSTMOpto2
         Assert.Contains("Keypad 1 pressed", strNotes)
 
+        ' A capture that was opened is saved with Save As (Save stays off until it changes).
         Dim strSaved As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".rtl")
-        strRTLFilename = strSaved
-        Forms.frmMain.SaveRTLFile()
-        OpenCapture(strSaved)
-        Forms.frmMain.SaveRTLFile()
+        Forms.frmMain.SaveToolStripMenuItem.Enabled = False
+        AnswerFileDialog(strSaved)
+        Forms.frmMain.SaveAsToolStripMenuItem.PerformClick()
         OpenCapture(strSaved)
 
         Assert.Equal(lstRaw, RawRows())
         Assert.Equal(lstLabels, Labels())
         Assert.Equal(strNotes, Forms.frmNotes.txtNotes.Text)
         Assert.Equal("Keypad4 line", strRTLKeypad4Description)
+        Assert.Equal(intThreshold, intRTLSTMOpto2)
     End Sub
 
     <Fact>

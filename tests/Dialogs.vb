@@ -16,4 +16,24 @@ Friend Module Dialogs
         objTimer.Start()
     End Sub
 
+
+    ''' <summary>
+    ''' Answers every message box the program shows from now on with the given button, and keeps
+    ''' what each said ("caption: text") in the list returned.
+    ''' </summary>
+    Friend Function AnswerMessageBoxes(ByVal intAnswer As DialogResult) As List(Of String)
+        Dim lstSeen As New List(Of String)
+        Dim objTimer As New Timer With {.Interval = 100}
+        AddHandler objTimer.Tick, Sub()
+                                      For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                          If Not objForm.GetType.Name.Contains("MessageBoxForm") OrElse Not objForm.Visible Then Continue For
+                                          Dim objField As Reflection.FieldInfo = objForm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                          lstSeen.Add(objForm.Text & ": " & CStr(objField.GetValue(objForm)))
+                                          objForm.DialogResult = intAnswer
+                                      Next
+                                  End Sub
+        objTimer.Start()
+        Return lstSeen
+    End Function
+
 End Module

@@ -169,6 +169,30 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Shows what the unit says of itself: the firmware version it answers to FIRM, with the mode
+    ''' and port in use.
+    ''' </summary>
+    Private Sub AboutHardwareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutHardwareToolStripMenuItem.Click
+        Dim strFirmware As String = "no unit connected"
+
+        If booCOMPortOrJALROTECConnected = True Then
+            strBuffer = ""
+            rtbReceived.Text = ""
+            comPort.PortName = strCOMPort
+            comPort.Open()
+            comPort.Write("FIRM" & Chr(10))
+            Wait(200)
+            If InStr(strBuffer, ";") Then
+                strFirmware = Mid(strBuffer, 1, 8)
+            End If
+            comPort.Close()
+        End If
+
+        MessageBox.Show("JALROTEC " & strJALROTECMode & vbCrLf & "Port: " & strCOMPort & vbCrLf & "Firmware version: " & strFirmware, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+    End Sub
+
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         frmAbout.ShowDialog()
 

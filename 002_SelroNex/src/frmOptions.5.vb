@@ -127,6 +127,21 @@ Partial Public Class frmOptions
 
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
+        Dim booDetected_ As Boolean = DetectJALROTEC(cboComPort.Text)
+        Me.Cursor = Cursors.Default
+        If booDetected_ = True Then
+            MessageBox.Show("A BBTK v2 has been detected on USB/Serial Port: " & cboComPort.Text & "." & vbCrLf & vbCrLf & "To choose this BBTK and port click on Apply to save as default.", "BBTK Detected", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+        If booDetected_ = False Then
+            MessageBox.Show("A BBTK v2 has not been detected." & vbCrLf & vbCrLf & "Please ensure that you have installed the USB/Serial Port drivers and that your BBTK v2 is plugged in and powered on. Click Rescan, select a COM port and Check For BBTK." & vbCrLf & vbCrLf & "For further troubleshooting help please consult the user guide.", "BBTK Not Detected", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The COM-port check: sends CONN on the port and looks for the unit's name in the reply. The
+    ''' program also runs it at start on the configured port.
+    ''' </summary>
+    Public Function DetectJALROTEC(ByVal strPort As String) As Boolean
         ' The buffer is cleared before every probe so that text left over from an earlier search
         ' cannot be taken as a reply from the port now being tested.
         strBuffer = ""
@@ -136,7 +151,7 @@ Partial Public Class frmOptions
             'Initialize the COMPort object
             'Re-initialize the port again, in case it has not been opened for a long time, or that the cable was un-plugged.
 
-            comPort.PortName = cboComPort.Text
+            comPort.PortName = strPort
             comPort.BaudRate = strBaudRate
             comPort.Parity = IO.Ports.Parity.None
             comPort.StopBits = IO.Ports.StopBits.One
@@ -157,22 +172,15 @@ Partial Public Class frmOptions
             ' InStr returns 0 when "BBTK" is absent, so an empty buffer or a reply without that
             ' text counts as not detected. The text may appear anywhere in whatever arrived.
             If InStr(strBuffer, "BBTK") <> 0 Then
-                Me.Cursor = Cursors.Default
                 booDetected_ = True
-                MessageBox.Show("A BBTK v2 has been detected on USB/Serial Port: " & cboComPort.Text & "." & vbCrLf & vbCrLf & "To choose this BBTK and port click on Apply to save as default.", "BBTK Detected", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
         End Try
         ' The port is closed after the Try block so it is released whether the probe found the
         ' device, found nothing or threw.
         comPort.Close()
-        ' This is needed as well as the reset above, because that one only runs on the detected
-        ' path.
-        Me.Cursor = Cursors.Default
-        If booDetected_ = False Then
-            MessageBox.Show("A BBTK v2 has not been detected." & vbCrLf & vbCrLf & "Please ensure that you have installed the USB/Serial Port drivers and that your BBTK v2 is plugged in and powered on. Click Rescan, select a COM port and Check For BBTK." & vbCrLf & vbCrLf & "For further troubleshooting help please consult the user guide.", "BBTK Not Detected", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End If
-    End Sub
+        Return booDetected_
+    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Column 1 holds the label text, and the row order is fixed: row n always maps to the key

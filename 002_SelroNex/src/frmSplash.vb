@@ -33,6 +33,9 @@ Public Class frmSplash
     Dim strLastPotSelected As String
     Private Sub frmSplash_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         LoadConfigSettings()
+        ' The unit counts as connected when it answers the COM-port check on the configured port.
+        booCOMPortOrJALROTECConnected = frmOptions.DetectJALROTEC(strCOMPort)
+        tmrStartInputLineCheck.Enabled = booCOMPortOrJALROTECConnected
         strJALROTECUser = Configuration.ConfigurationManager.AppSettings("JALROTECUser")
         strJALROTECOrg = Configuration.ConfigurationManager.AppSettings("JALROTECOrg")
         strJALROTECSerial = Configuration.ConfigurationManager.AppSettings("JALROTECSerial")

@@ -1,0 +1,48 @@
+''' <summary>The DSC capture module (frmDSTTestCode) against the unit stand-in.</summary>
+Public Class DscTests
+
+    <Fact>
+    Public Sub CaptureLandsTheStimulusChangesInTheRawSheet()
+        Using objUnit As New UnitStandIn("100000 Opto1 1", "150000 Opto1 0", "200000 Mic1 1", "300000 Mic1 0")
+            AnswerMessageBoxes(DialogResult.OK)
+            strJALROTECMode = "BBTKv2PRO"
+            Dim objDSC As frmDSTTestCode = Forms.frmDSTTestCode
+            objDSC.Show()
+            objDSC.numSecs.Value = 2
+            objDSC.cmdClearMemory.PerformClick()
+            Assert.True(WaitFor(Function() objDSC.cmdStart.Enabled, 10))
+            objDSC.cmdStart.PerformClick()
+            Assert.True(WaitFor(Function() objDSC.cmdDone.Enabled, 15))
+            Assert.Equal("4", objDSC.lblEventsDetected.Text)
+            objDSC.cmdDone.PerformClick()
+
+            Assert.Contains("CMD DSCT" & vbLf & "CMD TIML" & vbLf & "CMD 2000000" & vbLf & "CMD RUDT", objUnit.Log)
+            Dim objRaw As FarPoint.Win.Spread.SheetView = Forms.frmRawData.fpRawData.Sheets(0)
+            Assert.Equal(4, objRaw.RowCount)
+            Assert.Equal({100000L, 150000L, 200000L, 300000L}, Enumerable.Range(0, 4).Select(Function(r) CLng(objRaw.Cells(r, 20).Value)))
+            Assert.Equal(1, CInt(objRaw.Cells(0, 7).Value))
+            Assert.Equal(1, CInt(objRaw.Cells(2, 11).Value))
+            ' Mic 1 (raw column 11) in the analysis: its pulse starts at 200 ms.
+            Assert.Equal("200.00", Forms.frmAnalysis.fpLineByLine.Sheets(0).Cells(0, 33).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DamagedUploadIsReportedLineByLine()
+        Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
+        Dim strDetails As String = Nothing
+        Dim objTimer As New Timer With {.Interval = 100}
+        AddHandler objTimer.Tick, Sub()
+                                      If Not Forms.frmMessage.Visible Then Return
+                                      strDetails = Forms.frmMessage.txtMessage.Text
+                                      Forms.frmMessage.Close()
+                                      objTimer.Stop()
+                                  End Sub
+        objTimer.Start()
+        strBuffer = "  HELO;" & vbLf & "SDAT;" & vbLf & "3;" & vbLf & "2000000;" & vbLf & "2000000;" & vbLf & "00000001000000000000000000100000;" & vbLf & "00000000000000000000000000150000;" & vbLf & "0000000000000000000000250000;" & vbLf & "EDAT;" & vbLf & New String(" "c, 33)
+        Forms.frmDSTTestCode.VerifyUploadedData()
+        Assert.Contains(lstMessages, Function(m) m.Contains("data transfer parity error"))
+        Assert.Contains("Error at line (7): 0000000000000000000000250000;", strDetails)
+    End Sub
+
+End Class

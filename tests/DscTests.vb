@@ -45,4 +45,37 @@ Public Class DscTests
         Assert.Contains("Error at line (7): 0000000000000000000000250000;", strDetails)
     End Sub
 
+
+    <Fact>
+    Public Sub SettingsFileKeepsTheTimeLimitAndAbortBreaksTheRun()
+        Using objUnit As New UnitStandIn()
+            AnswerMessageBoxes(DialogResult.OK)
+            Dim strFile As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".dsce")
+            Dim objDSC As frmDSTTestCode = Forms.frmDSTTestCode
+            objDSC.Show()
+            objDSC.numMins.Value = 12
+            objDSC.numSecs.Value = 34
+            AnswerFileDialog(strFile)
+            objDSC.SaveAsToolStripMenuItem.PerformClick()
+            objDSC.NewToolStripMenuItem.PerformClick()
+            AnswerFileDialog(strFile)
+            objDSC.OpenToolStripMenuItem.PerformClick()
+            Assert.Equal(12D, objDSC.numMins.Value)
+            Assert.Equal(34D, objDSC.numSecs.Value)
+
+            objDSC.cmdClearMemory.PerformClick()
+            Assert.True(WaitFor(Function() objDSC.cmdStart.Enabled, 10))
+            objDSC.cmdStart.PerformClick()
+            Dim objCloser As New Timer With {.Interval = 500}
+            AddHandler objCloser.Tick, Sub()
+                                           objCloser.Stop()
+                                           Forms.frmRotaryEncoder.Close()
+                                       End Sub
+            objCloser.Start()
+            objDSC.cmdAbort.PerformClick()
+            Assert.True(WaitFor(Function() objUnit.Log.Contains("BREAK"), 5))
+            Assert.Contains("RUN RUDT until 754000000", objUnit.Log)
+        End Using
+    End Sub
+
 End Class

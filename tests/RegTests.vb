@@ -14,9 +14,11 @@ Public Class RegTests
 
         Dim objStart As New ProcessStartInfo("mono", """" & Path.Combine(strHere, "Reg.exe") & """ /USER=Ann Lee /ORG=Vision Lab /SERIAL=abcde-fghij-12345-klmno-67890 /PATH=" & strFolder)
         objStart.UseShellExecute = False
+        objStart.RedirectStandardError = True
         Using objReg As Process = Process.Start(objStart)
+            Dim strErrors As String = objReg.StandardError.ReadToEnd
             Assert.True(objReg.WaitForExit(60000))
-            Assert.Equal(0, objReg.ExitCode)
+            Assert.True(objReg.ExitCode = 0, strErrors)
         End Using
 
         Dim strConfig As String = strFolder & "SelroNex.exe.config"

@@ -78,4 +78,24 @@ Public Class DscTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DoneEndsTheDialogTheMainWindowOpened()
+        AnswerMessageBoxes(DialogResult.OK)
+        Dim objDone As New Timer With {.Interval = 1000}
+        AddHandler objDone.Tick, Sub()
+                                     objDone.Stop()
+                                     Forms.frmDSTTestCode.cmdDone.PerformClick()
+                                 End Sub
+        ' Should the dialog not end, this throws out of its message loop and fails the test.
+        Dim objGuard As New Timer With {.Interval = 6000}
+        AddHandler objGuard.Tick, Sub()
+                                      objGuard.Stop()
+                                      Throw New TimeoutException("Done did not end the DSC dialog.")
+                                  End Sub
+        objDone.Start()
+        objGuard.Start()
+        Forms.frmMain.DigitalStimulusCaptureDSCToolStripMenuItem.PerformClick()
+        objGuard.Stop()
+    End Sub
+
 End Class

@@ -172,6 +172,9 @@ Public Class frmDSTTestCode
     Private Sub frmDSCProgram_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.KeyPreview = True
+        ' Done closes the form itself. As the Cancel button it would also end the dialog as soon as its
+        ' handler lets messages through (Application.DoEvents), before the handler is done.
+        cmdDone.DialogResult = DialogResult.None
 
         strDSCFilename = ""
         numRunTimeInSecs.Value = optDefaultDSCTimeLimit

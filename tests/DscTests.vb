@@ -79,7 +79,7 @@ Public Class DscTests
     End Sub
 
     <Fact>
-    Public Sub DoneEndsTheDialogTheMainWindowOpened()
+    Public Sub DoneEndsTheDialogAndGivesBackTheMainWindow()
         AnswerMessageBoxes(DialogResult.OK)
         Dim objDone As New Timer With {.Interval = 1000}
         AddHandler objDone.Tick, Sub()
@@ -94,8 +94,11 @@ Public Class DscTests
                                   End Sub
         objDone.Start()
         objGuard.Start()
+        Forms.frmMain.Show()
         Forms.frmMain.DigitalStimulusCaptureDSCToolStripMenuItem.PerformClick()
         objGuard.Stop()
+        Assert.True(Forms.frmMain.Enabled)
+        Forms.frmMain.Close()
     End Sub
 
 End Class

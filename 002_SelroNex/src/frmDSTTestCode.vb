@@ -172,8 +172,9 @@ Public Class frmDSTTestCode
     Private Sub frmDSCProgram_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.KeyPreview = True
-        ' Done closes the form itself. As the Cancel button it would also end the dialog as soon as its
-        ' handler lets messages through (Application.DoEvents), before the handler is done.
+        ' Done closes the form itself (its window is not destroyed first: the dialog would then
+        ' never return and leave the main window disabled). As the Cancel button it would also end
+        ' the dialog as soon as its handler lets messages through (Application.DoEvents).
         cmdDone.DialogResult = DialogResult.None
 
         strDSCFilename = ""
@@ -344,7 +345,6 @@ Public Class frmDSTTestCode
 
         EnableModuleButtons()
 
-        Me.DestroyHandle()
         Me.Close()
 
     End Sub
@@ -802,7 +802,6 @@ Public Class frmDSTTestCode
 
         EnableModuleButtons()
 
-        Me.DestroyHandle()
         Me.Close()
 
     End Sub

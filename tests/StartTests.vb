@@ -10,6 +10,7 @@ Public Class StartTests
         Assert.Equal("BBTKv2PRO", strJALROTECMode)
         Assert.True(WaitFor(Function() Not objSplash.Visible, 15))
         Assert.True(Forms.frmMain.Visible)
+        Assert.Equal("Keypad 4", Forms.frmScopeNEW.yAxis.CustomDivisions(0).Text)
         Forms.frmMain.Close()
     End Sub
 

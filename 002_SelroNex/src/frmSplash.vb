@@ -52,6 +52,8 @@ Public Class frmSplash
             tmrSplash.Enabled = False
             comPort.Close()
             frmMain.CheckInterfaceType()
+            ' The logic analyser starts with the default line labels, as after File > New.
+            frmScopeNEW.Format_Y_axis()
             frmMain.Show()
             Me.Hide()
         End If

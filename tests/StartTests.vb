@@ -71,4 +71,16 @@ Public Class StartTests
         objMain.Close()
     End Sub
 
+    <Fact>
+    Public Sub EveryFormOpens()
+        ' The splash starts the program (tested above); the summary report reads its template beside the exe.
+        For Each objType As Type In GetType(frmMain).Assembly.GetTypes.Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso t.Name <> "frmSplash" AndAlso t.Name <> "frmSummaryReport")
+            Dim objForm As Form = CType(Activator.CreateInstance(objType), Form)
+            objForm.Show()
+            WaitFor(Function() False, 0)
+            objForm.Hide()
+            objForm.Dispose()
+        Next
+    End Sub
+
 End Class

@@ -25,7 +25,7 @@ Public Class frmDebugTest
         comPort.Parity = IO.Ports.Parity.None
         comPort.StopBits = IO.Ports.StopBits.One
         comPort.DataBits = 8
-        comPort.Open()
+        If booCOMPortOrJALROTECConnected Then comPort.Open()
     End Sub
 
     Private Sub cmdDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDone.Click
@@ -37,7 +37,7 @@ Public Class frmDebugTest
     Private Sub cmdSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSend.Click
 
         ' Each command ends with a line feed, as FIRM does.
-        comPort.Write("" & txtSend.Text & Chr(&HA))
+        If booCOMPortOrJALROTECConnected Then comPort.Write("" & txtSend.Text & Chr(&HA))
 
         txtSend.Text = ""
     End Sub
@@ -162,7 +162,7 @@ Public Class frmDebugTest
 
         ' The firmware reply arrives through ReceivedText into rtbReceived, so the box is cleared
         ' first and read after the wait.
-        comPort.Write("FIRM" & Chr(&HA))
+        If booCOMPortOrJALROTECConnected Then comPort.Write("FIRM" & Chr(&HA))
         Wait(100)
 
         Dim str As String = rtbReceived.Text

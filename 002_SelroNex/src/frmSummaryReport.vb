@@ -187,7 +187,7 @@ Public Class frmSummaryReport
         strHTML = Replace(strHTML, "@graphfilename@", strGraphFile)
 
         'Copy stopwatchlogo file to temp directory
-        Dim intPos As Integer = InStrRev(strGraphFile, "\")
+        Dim intPos As Integer = InStrRev(strGraphFile, Path.DirectorySeparatorChar)
         Dim strGraphPath As String = Mid(strGraphFile, 1, intPos)
         ' Puts the logo in the same temp folder as the report HTML written below. Overwrite is on
         ' so repeat reports don't fail.

@@ -131,8 +131,7 @@ Partial Public Class frmOptions
         Me.Cursor = Cursors.Default
         If booDetected_ = True Then
             MessageBox.Show("A BBTK v2 has been detected on USB/Serial Port: " & cboComPort.Text & "." & vbCrLf & vbCrLf & "To choose this BBTK and port click on Apply to save as default.", "BBTK Detected", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
-        If booDetected_ = False Then
+        Else
             MessageBox.Show("A BBTK v2 has not been detected." & vbCrLf & vbCrLf & "Please ensure that you have installed the USB/Serial Port drivers and that your BBTK v2 is plugged in and powered on. Click Rescan, select a COM port and Check For BBTK." & vbCrLf & vbCrLf & "For further troubleshooting help please consult the user guide.", "BBTK Not Detected", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub

@@ -35,4 +35,47 @@ Friend Module Ui
         Return condition()
     End Function
 
+    ''' <summary>
+    ''' Opens a module from the main window as the user does (the item's click, which shows it as a dialog),
+    ''' runs the job inside it once it shows, and fails should the dialog not end or leave the main window disabled.
+    ''' </summary>
+    Friend Sub InDialog(ByVal objItem As ToolStripItem, ByVal getForm As Func(Of Form), ByVal job As Action, Optional ByVal intSeconds As Integer = 60)
+        Dim objError As Exception = Nothing
+        Dim objTimer As New Timer With {.Interval = 200}
+        AddHandler objTimer.Tick, Sub()
+                                      If Not getForm().Visible Then Return
+                                      objTimer.Stop()
+                                      Try
+                                          job()
+                                      Catch ex As Exception
+                                          objError = ex
+                                          getForm().Close()
+                                      End Try
+                                  End Sub
+        Dim objGuard As New Timer With {.Interval = intSeconds * 1000}
+        AddHandler objGuard.Tick, Sub()
+                                      objGuard.Stop()
+                                      Throw New TimeoutException(objItem.Text & " did not end.")
+                                  End Sub
+        objTimer.Start()
+        objGuard.Start()
+        Forms.frmMain.Show()
+        objItem.PerformClick()
+        objGuard.Stop()
+        If objError IsNot Nothing Then Throw New Exception("In the dialog: " & objError.Message, objError)
+        Assert.True(Forms.frmMain.Enabled)
+        Forms.frmMain.Close()
+    End Sub
+
+    ''' <summary>Closes the window (e.g. the threshold manager a module hands over to) as soon as it shows.</summary>
+    Friend Sub CloseWhenShown(ByVal getForm As Func(Of Form))
+        Dim objTimer As New Timer With {.Interval = 200}
+        AddHandler objTimer.Tick, Sub()
+                                      If Not getForm().Visible Then Return
+                                      objTimer.Stop()
+                                      getForm().Close()
+                                  End Sub
+        objTimer.Start()
+    End Sub
+
 End Module

@@ -40,11 +40,12 @@ Friend Module Ui
     ''' runs the job inside it once it shows, and fails should the dialog not end or leave the main window disabled.
     ''' </summary>
     Friend Sub InDialog(ByVal objItem As ToolStripItem, ByVal getForm As Func(Of Form), ByVal job As Action, Optional ByVal intSeconds As Integer = 60)
-        Dim objError As Exception = Nothing
+        Dim objError As Exception = Nothing, blnShown As Boolean
         Dim objTimer As New Timer With {.Interval = 200}
         AddHandler objTimer.Tick, Sub()
                                       If Not getForm().Visible Then Return
                                       objTimer.Stop()
+                                      blnShown = True
                                       Try
                                           job()
                                       Catch ex As Exception
@@ -62,9 +63,21 @@ Friend Module Ui
         Forms.frmMain.Show()
         objItem.PerformClick()
         objGuard.Stop()
+        objTimer.Stop()
+        Assert.True(blnShown, objItem.Text & " opened nothing.")
         If objError IsNot Nothing Then Throw New Exception("In the dialog: " & objError.Message, objError)
         Assert.True(Forms.frmMain.Enabled)
         Forms.frmMain.Close()
+        strInterfaceType = "BBTKv2PRO"
+        strJALROTECMode = "BBTKv2PRO"
+    End Sub
+
+    ''' <summary>Shows the main window as an Elite unit leaves it: the Elite modules enabled (InDialog goes back to Pro).</summary>
+    Friend Sub EliteMode()
+        strInterfaceType = "BBTKv2ELITE"
+        strJALROTECMode = "BBTKv2ELITE"
+        Forms.frmMain.Show()
+        Forms.frmRawData.Show_Interface_For_BBTK_Type()
     End Sub
 
     ''' <summary>Closes the window (e.g. the threshold manager a module hands over to) as soon as it shows.</summary>

@@ -249,13 +249,14 @@ Partial Public Class frmDSResponseEcho
             strCommandToSend &= txtInPortValueA.Text & ","
             strCommandToSend &= txtInPortValueB.Text & ","
             strCommandToSend &= txtInPortValueC.Text & ","
-            strCommandToSend &= numRT.Value & ","
+            strCommandToSend &= numRT.Value * 1000 & ","
             strCommandToSend &= txtOutPortValue.Text & ","
-            strCommandToSend &= numRTDuration.Value
+            strCommandToSend &= numRTDuration.Value * 1000
             Wait(20)
           
             ' Sent as six comma-separated fields: port A, port B, port C, RT, output port, RT
-            ' duration. For example: "999999999999,000000000001,999999999999,50,000000000010,20".
+            ' duration, the times in microseconds as the Elite form sends them. For example:
+            ' "999999999999,000000000001,999999999999,50000,00000010,20000".
             comPort.Write(strCommandToSend & Chr(10))
             rtbReceived.Text &= strCommandToSend & vbNewLine
           

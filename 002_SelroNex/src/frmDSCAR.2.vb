@@ -93,6 +93,9 @@ Partial Public Class frmDSCAR
         ' Without this, key presses go to the focused control and the form's KeyDown never sees
         ' the width toggle.
         Me.KeyPreview = True
+        ' Done closes the form itself once the upload is processed. As the Cancel button it would
+        ' also end the dialog as soon as its handler lets messages through (Application.DoEvents).
+        cmdDone.DialogResult = DialogResult.None
 
         'time limit (seconds)
         numRunTimeInSecs.Value = optDefaultDSCARTimeLimit

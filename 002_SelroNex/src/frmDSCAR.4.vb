@@ -119,7 +119,7 @@ Partial Public Class frmDSCAR
         grpASG.Visible = True
         cmdAutoResponseGenerator.Visible = False
         cmdClearMemory.Visible = False
-        cmdProgramBBTK.Visible = False
+        cmdProgramJALROTEC.Visible = False
         cmdStart.Visible = False
     End Sub
     ''' <summary>
@@ -159,14 +159,14 @@ Partial Public Class frmDSCAR
         'Enable/disable fields
         cmdStart.Enabled = False
         cmdDone.Enabled = True
-        cmdProgramBBTK.Enabled = False
+        cmdProgramJALROTEC.Enabled = False
         cmdAbort.Enabled = False
         cmdClearMemory.Enabled = True
 
         'Enable/disable buttons
         cmdAutoResponseGenerator.Visible = True
         cmdStart.Visible = True
-        cmdProgramBBTK.Visible = True
+        cmdProgramJALROTEC.Visible = True
         cmdAbort.Visible = True
         cmdClearMemory.Visible = True
 
@@ -315,7 +315,6 @@ Partial Public Class frmDSCAR
 
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         EnableModuleButtons()
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 #End Region
@@ -332,7 +331,7 @@ Partial Public Class frmDSCAR
         grpASG.Visible = True
         cmdAutoResponseGenerator.Visible = False
         cmdClearMemory.Visible = False
-        cmdProgramBBTK.Visible = False
+        cmdProgramJALROTEC.Visible = False
         cmdStart.Visible = False
     End Sub
 #End Region
@@ -471,7 +470,7 @@ Partial Public Class frmDSCAR
         cmdAbort.Enabled = False
         cmdStart.Enabled = False
         cmdClearMemory.Enabled = True
-        cmdProgramBBTK.Enabled = False
+        cmdProgramJALROTEC.Enabled = False
 
         cmdDone.Enabled = True
         booDoneEnabled = True

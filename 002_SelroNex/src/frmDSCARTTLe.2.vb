@@ -77,6 +77,9 @@ Partial Public Class frmDSCARTTLe
 
         'load default time limit, and convert to hour / min / sec format.
         Me.KeyPreview = True 'for pressing of delvery button. 
+        ' Done closes the form itself once the upload is processed. As the Cancel button it would
+        ' also end the dialog as soon as its handler lets messages through (Application.DoEvents).
+        cmdDone.DialogResult = DialogResult.None
 
         numRunTimeInSecs.Value = optDefaultDSCARTimeLimit
         ' For 3725 s this gives 1 hour.
@@ -468,7 +471,6 @@ Partial Public Class frmDSCARTTLe
 
         Cursor = Cursors.Default
         EnableModuleButtons()
-        Me.DestroyHandle()
 
         Me.Close()
 

@@ -269,7 +269,6 @@ Partial Public Class frmDSCARTTLe
 
         ' Module buttons are re-enabled before this form goes away.
         EnableModuleButtons()
-        Me.DestroyHandle()
         Me.Close()
     End Sub
     Private Sub tmrSerialCheck_Tick(sender As Object, e As EventArgs) Handles tmrSerialCheck.Tick

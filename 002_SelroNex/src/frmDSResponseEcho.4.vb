@@ -442,7 +442,6 @@ Partial Public Class frmDSResponseEcho
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
 
         EnableModuleButtons()
-        Me.DestroyHandle()
         Me.Close()
 
     End Sub

@@ -446,7 +446,6 @@ Partial Public Class frmDSResponseEchoTTLe
 
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         EnableModuleButtons()
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 

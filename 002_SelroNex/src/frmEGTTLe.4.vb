@@ -266,7 +266,6 @@ Partial Public Class frmEGTTLe
     Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         ' Module buttons are enabled again before this form closes.
         EnableModuleButtons()
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 

@@ -387,7 +387,6 @@ Partial Public Class frmRKACalibration
         If (rtbReceived.Text = "") Then
             ' Module buttons are re-enabled before the form goes away.
             EnableModuleButtons()
-            Me.DestroyHandle()
             Me.Close()
         End If
     End Sub

@@ -588,7 +588,6 @@ Partial Public Class frmEG
     Private Sub CloseToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CloseToolStripMenuItem.Click
 
         EnableModuleButtons()
-        Me.DestroyHandle()
         Close()
 
     End Sub

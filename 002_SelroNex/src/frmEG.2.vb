@@ -21,7 +21,7 @@ Partial Public Class frmEG
 
     Friend WithEvents cmdProgramBBTK As System.Windows.Forms.Button
 
-    Private Sub HelpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HelpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripButton.Click
         strVideoHelpURL = "help.mp4"
     End Sub
 
@@ -29,7 +29,7 @@ Partial Public Class frmEG
         NewOrClose()
     End Sub
 
-    Private Sub CopyToClipboardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyToClipboardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToClipboardToolStripMenuItem.Click
         ' GetClipboardContent copies only the selected cells, so everything is selected first.
         sprEG.SelectAll() 'Selects everything so that it can be copied to the clipboard
         Clipboard.SetDataObject(sprEG.GetClipboardContent)
@@ -37,7 +37,7 @@ Partial Public Class frmEG
         sprEG.ClearSelection() 'Unselect everything
     End Sub
 
-    Private Sub tmrSerialCheck_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrSerialCheck_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSerialCheck.Tick
         ' The header is parsed only while no events are known. An upload reporting 0 events is
         ' re-parsed on every tick.
         If intNoOfEventsDetected = 0 Then
@@ -73,7 +73,7 @@ Partial Public Class frmEG
         End If
     End Sub
 
-    Private Sub tmrDone_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrDone_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrDone.Tick
         tmrDone.Enabled = False
         rtbReceived.Text = ""
         rtbReceived.Text = strBuffer
@@ -134,7 +134,7 @@ Partial Public Class frmEG
         cmdDone.Enabled = True
         booDoneEnabled = True
         cmdClearMemory.Enabled = True
-        cmdProgramBBTK.Enabled = False
+        cmdProgramJALROTEC.Enabled = False
         cmdStart.Enabled = False
         cmdAutoSequenceGenerator.Enabled = True
         MenuStrip.Enabled = True
@@ -213,35 +213,35 @@ Partial Public Class frmEG
         CheckLEDs()
     End Sub
 
-    Private Sub Led7_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led7_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led7.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub Led6_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led6_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led6.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub Led5_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led5_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led5.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub Led4_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led4_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led4.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub Led3_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led3_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led3.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub Led2_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led2_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led2.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub Led1_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub Led1_StateChanged(ByVal sender As System.Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles Led1.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
 
     End Sub
 

@@ -124,7 +124,7 @@ Partial Public Class frmEGTTLe
 
         cmdAutoSequenceGenerator.Enabled = True
         cmdClearMemory.Enabled = True
-        cmdProgramJALROTEC.Enabled = False
+        cmdProgramBBTK.Enabled = False
         cmdStart.Enabled = False
         cmdAbort.Enabled = False
         intRowIndex = 0
@@ -201,7 +201,7 @@ Partial Public Class frmEGTTLe
     Private Sub NewOrClose()
         cmdStart.Enabled = False
         cmdDone.Enabled = True
-        cmdProgramJALROTEC.Enabled = False
+        cmdProgramBBTK.Enabled = False
         cmdAbort.Enabled = False
         cmdClearMemory.Enabled = True
         SaveToolStripMenuItem.Text = "&Save"
@@ -375,7 +375,7 @@ Partial Public Class frmEGTTLe
         ' Done are available.
         cmdStart.Enabled = False
         cmdDone.Enabled = True
-        cmdProgramJALROTEC.Enabled = False
+        cmdProgramBBTK.Enabled = False
         cmdGenerate.Enabled = False
         cmdAbort.Enabled = False
         cmdAutoSequenceGenerator.Enabled = True
@@ -474,85 +474,85 @@ Partial Public Class frmEGTTLe
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe8_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe8_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe8.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe7_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe7_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe7.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe6_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe6_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe6.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe5_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe5_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe5.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe4_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe4_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe4.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe3_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe3_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe3.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe2_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe2_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe2.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe1_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe1_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe1.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe8Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe8Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe8Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe7Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe7Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe7Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe6Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe6Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe6Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe5Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe5Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe5Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe4Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe4Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe4Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe3Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe3Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe3Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe2Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe2Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe2Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub ledTTLe1Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs)
+    Private Sub ledTTLe1Off_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles ledTTLe1Off.StateChanged
         CheckLEDs()
     End Sub
 
-    Private Sub NewToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripButton.Click
         NewOrClose()
     End Sub
 
-    Private Sub OpenToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripButton.Click
         OpenEGFile()
     End Sub
 
-    Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click
         SaveEGFile()
     End Sub
 
-    Private Sub ASGToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ASGToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ASGToolStripButton.Click
         ' Generate is offered only when a sequence is ready to program or a capture has finished.
-        If cmdProgramJALROTEC.Enabled = True Or cmdDone.Enabled = True Then
+        If cmdProgramBBTK.Enabled = True Or cmdDone.Enabled = True Then
             cmdGenerate.Enabled = True
         Else
             cmdGenerate.Enabled = False
@@ -561,11 +561,11 @@ Partial Public Class frmEGTTLe
         grpASG.Visible = True
         cmdAutoSequenceGenerator.Visible = False
         cmdClearMemory.Visible = False
-        cmdProgramJALROTEC.Visible = False
+        cmdProgramBBTK.Visible = False
         cmdStart.Visible = False
     End Sub
 
-    Private Sub HelpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HelpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripButton.Click
         strVideoHelpURL = "help.mp4"
     End Sub
 

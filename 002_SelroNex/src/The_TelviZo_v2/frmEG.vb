@@ -234,7 +234,7 @@ Partial Public Class frmEG
 
     End Sub
 
-    Private Sub cmdAutoSequenceGenerator_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdAutoSequenceGenerator_Click(sender As System.Object, e As System.EventArgs) Handles cmdAutoSequenceGenerator.Click
 
         If (cmdProgramJALROTEC.Enabled = True) Or (cmdDone.Enabled = True) Then
             cmdGenerate.Enabled = True
@@ -248,6 +248,207 @@ Partial Public Class frmEG
         cmdProgramJALROTEC.Visible = False
         cmdStart.Visible = False
 
+    End Sub
+
+#End Region
+
+#Region "Window and serial port"
+
+    Private Sub frmEG_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Left during a run (Abort): control passes back to the threshold manager, as the other modules do.
+        If booDoneEnabled = False Then
+            If booCOMPortOrJALROTECConnected Then
+                frmRotaryEncoder.ShowDialog()
+            End If
+        End If
+        Me.Dispose()
+    End Sub
+
+    Private Sub frmEG_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Cursor = Cursors.Default
+        Hide()
+        EnableModuleButtons()
+        If booDoneEnabled = False Then
+            If booCOMPortOrJALROTECConnected Then
+                'Keep the PC/JALROTEC aligned, just in case the next command it receives is an ASCII character
+                comPort.BreakState = True
+                comPort.BreakState = False
+                comPort.Close()
+            End If
+        End If
+    End Sub
+
+    Private Sub frmEG_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.F1
+                strVideoHelpURL = "help.mp4"
+            Case Keys.D
+                If Width = 1280 Then
+                    Width = 994
+                Else
+                    Width = 1280
+                End If
+                Left = (Screen.PrimaryScreen.WorkingArea.Width - Width) / 2
+                Top = (Screen.PrimaryScreen.WorkingArea.Height - Height) / 2
+        End Select
+    End Sub
+
+    Private Sub frmEG_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        KeyPreview = True
+        ' Done closes the form itself once the upload is processed. As the Cancel button it would
+        ' also end the dialog as soon as its handler lets messages through (Application.DoEvents).
+        cmdDone.DialogResult = DialogResult.None
+        numNoOfActiveEvents.Maximum = intEGMaxEvents
+        strEGFilename = ""
+        sprEG.Columns.Add("Onset", "Onset")
+        sprEG.Columns.Add("Offset", "Offset")
+        sprEG.Columns.Add("Port", "Port")
+        For intColumn As Integer = 0 To 2
+            sprEG.Columns(intColumn).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            sprEG.Columns(intColumn).SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
+        sprEG.RowHeadersWidth = 75
+        sprEG.Columns(0).Width = 100
+        sprEG.Columns(1).Width = 100
+        sprEG.Columns(2).Width = 140
+        sprEG.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        sprEG.Rows.Add("", "", "")
+
+        If booCOMPortOrJALROTECConnected Then
+            comPort.PortName = strCOMPort
+            comPort.BaudRate = strBaudRate
+            comPort.Parity = IO.Ports.Parity.None
+            comPort.StopBits = IO.Ports.StopBits.One
+            comPort.DataBits = 8
+            comPort.ReceivedBytesThreshold = 1
+            comPort.Open()
+            comPort.BaseStream.Flush()
+            comPort.DiscardInBuffer()
+            comPort.DiscardOutBuffer()
+        End If
+    End Sub
+
+    Private Sub comPort_DataReceived(sender As Object, e As System.IO.Ports.SerialDataReceivedEventArgs) Handles comPort.DataReceived
+        ReceivedText(comPort.ReadExisting)
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread: collects what the unit sent in strBuffer, which the clear-memory,
+    ''' serial-check and done timers read.
+    ''' </summary>
+    Private Sub ReceivedText(ByVal [text] As String)
+        If rtbReceived.InvokeRequired Then
+            Dim x As New SetTextCallback(AddressOf ReceivedText)
+            Invoke(x, New Object() {(text)})
+        Else
+            strBuffer = strBuffer & [text]
+            intBytesReceived = Len(strBuffer)
+            If intNoOfEventsDetected > 0 Then
+                intProgressBarValue = (intBytesReceived / 34)
+                LocalProgressBar(intProgressBarValue, intNoOfEventsDetected)
+            End If
+        End If
+    End Sub
+
+#End Region
+
+#Region "Program, start and abort"
+
+    ''' <summary>
+    ''' Sends the table: PRET, TIML with the run time in microseconds, one "onset,offset,port" line
+    ''' per row up to the first empty one (times in microseconds, the 8-character port pattern), then PCET.
+    ''' </summary>
+    Private Sub cmdProgramJALROTEC_Click(sender As System.Object, e As System.EventArgs) Handles cmdProgramJALROTEC.Click
+        If CStr(sprEG(0, 0).Value) = "" Then Exit Sub
+
+        If booCOMPortOrJALROTECConnected Then
+            tooStatus.Text = "Programming JALROTEC"
+            tooStatus.Invalidate()
+            System.Windows.Forms.Application.DoEvents()
+
+            cmdProgramJALROTEC.Enabled = False
+            Cursor = Cursors.WaitCursor
+            sprEG.Cursor = Cursors.WaitCursor
+            rtfInstructions.Cursor = Cursors.WaitCursor
+            MenuStrip.Enabled = False
+            ToolStrip.Enabled = False
+            cmdStart.Enabled = False
+            cmdDone.Enabled = False
+            sprEG.Enabled = False
+
+            comPort.Write("PRET" & vbLf)
+            rtbReceived.Text = "PRET" & vbCrLf
+            comPort.Write("TIML" & vbLf)
+            comPort.Write("" & lngTimeLimitInuS * 1000 & vbLf)
+
+            Dim strRow As String
+            For intRow As Integer = 0 To sprEG.Rows.Count - 1
+                If CStr(sprEG(0, intRow).Value) = "" Then Exit For
+                strRow = sprEG(0, intRow).Value * 1000 & "," & sprEG(1, intRow).Value * 1000 & "," & sprEG(2, intRow).Value
+                Wait(20)
+                comPort.Write(strRow & vbLf)
+                rtbReceived.Text = rtbReceived.Text & strRow & vbCrLf
+            Next intRow
+
+            comPort.Write("PCET" & vbLf)
+            rtbReceived.Text = rtbReceived.Text & "PCET" & vbCrLf
+
+            Wait(1000)
+            Cursor = Cursors.Default
+            sprEG.Cursor = Cursors.Default
+            rtfInstructions.Cursor = Cursors.Default
+            MenuStrip.Enabled = True
+            ToolStrip.Enabled = True
+            cmdStart.Enabled = True
+            cmdDone.Enabled = True
+            sprEG.Enabled = True
+            tooStatus.Text = "Ready"
+            tooStatus.Invalidate()
+            System.Windows.Forms.Application.DoEvents()
+        End If
+    End Sub
+
+    Private Sub cmdAbort_Click(sender As System.Object, e As System.EventArgs) Handles cmdAbort.Click
+        Close()
+    End Sub
+
+    Private Sub cmdStart_Click(sender As System.Object, e As System.EventArgs) Handles cmdStart.Click
+        strLastCaptureDate = Format(Now, "dd MMM yyyy")
+        strLastCaptureTime = Format(Now, "Long Time")
+        intRunTime = 0
+        intCommandCount = 0
+
+        cmdStart.Enabled = False
+        cmdDone.Enabled = False
+        booDoneEnabled = False
+        cmdProgramJALROTEC.Enabled = False
+        cmdGenerate.Enabled = False
+        cmdAbort.Enabled = True
+        cmdAutoSequenceGenerator.Enabled = False
+        MenuStrip.Enabled = False
+        ToolStrip.Enabled = False
+        sprEG.Enabled = False
+        Cursor = Cursors.AppStarting
+        rtfInstructions.Cursor = Cursors.AppStarting
+        sprEG.Cursor = Cursors.AppStarting
+
+        rtbReceived.Text = ""
+        strLastARMData = ""
+        intNoOfEventsDetected = 0
+        intProgressBarValue = 0
+        ' The serial check reads the upload from strBuffer, which starts with two spaces and a
+        ' byte count of one 34-character record.
+        strBuffer = "  "
+        tmrSerialCheck.Interval = 250
+        intBytesReceived = 34
+        booUploadErrorFlag = False
+        tmrSerialCheck.Enabled = True
+        tmrRunTime.Enabled = True
+
+        comPort.Write("RUET" & vbLf)
+        tooStatus.Text = "Generating"
+        tooStatus.Invalidate()
+        System.Windows.Forms.Application.DoEvents()
     End Sub
 
 #End Region
@@ -562,20 +763,20 @@ Partial Public Class frmEG
 
     End Sub
 
-    Private Sub VideoHelpToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub VideoHelpToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles VideoHelpToolStripMenuItem.Click
 
         strVideoHelpURL = "help.mp4"
 
     End Sub
 
-    Private Sub IndexToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub IndexToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IndexToolStripMenuItem.Click
 
         strBrowserHelpURL = "file:\\" & Application.StartupPath & "\Documentation\userguide.pdf"
         frmDocumentation.Show()
 
     End Sub
 
-    Private Sub SearchToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SearchToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SearchToolStripMenuItem.Click
 
         strBrowserHelpURL = "http://www.vendor.example"
         frmDocumentation.Show()

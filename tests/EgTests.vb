@@ -72,4 +72,41 @@ Public Class EgTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PulseTrainIsGeneratedFromItsPatternsAndRun()
+        Using objUnit As New UnitStandIn()
+            AnswerMessageBoxes(DialogResult.OK)
+            Dim strFile As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".egpt")
+            InDialog(Forms.frmMain.EventGenerationPulseTrainEGPTToolStripMenuItem, Function() Forms.frmEGPluseTrainTTLe,
+                     Sub()
+                         Dim objEGPT As frmEGPluseTrainTTLe = Forms.frmEGPluseTrainTTLe
+                         ' Its LEDs show the patterns; they are typed in the debugging boxes or read from a file.
+                         objEGPT.txtPortValue.Text = "0100000000000001"
+                         objEGPT.txtOffPortValue.Text = "0000000000000000"
+                         objEGPT.numOnEventDuation.Value = 100
+                         objEGPT.numOffEventDuration.Value = 200
+                         objEGPT.numNoOfActiveEvents.Value = 2
+                         AnswerFileDialog(strFile)
+                         objEGPT.SaveAsToolStripMenuItem.PerformClick()
+                         objEGPT.NewToolStripMenuItem.PerformClick()
+                         Assert.Equal("0000000000000000", objEGPT.txtPortValue.Text)
+                         AnswerFileDialog(strFile)
+                         objEGPT.OpenToolStripMenuItem.PerformClick()
+                         Assert.Equal("0100000000000001", objEGPT.txtPortValue.Text)
+                         Assert.True(objEGPT.ledTTL1.Value AndAlso objEGPT.ledTTLe1.Value)
+                         Assert.Equal(200D, objEGPT.numOffEventDuration.Value)
+
+                         objEGPT.cmdProgramJALROTEC.PerformClick()
+                         Assert.Equal({"1000,1100,0100000000000001", "1100,1300,0000000000000000", "1300,1400,0100000000000001", "1400,1600,0000000000000000"}, Rows(objEGPT.sprEG))
+                         objEGPT.cmdStart.PerformClick()
+                         Assert.True(WaitFor(Function() objEGPT.cmdDone.Enabled, 15))
+                         objEGPT.cmdDone.PerformClick()
+                     End Sub)
+            Assert.Contains("CMD PRET" & vbLf & "CMD TIML" & vbLf & "CMD 2600000" & vbLf & "CMD 1000000,1100000,0100000000000001", objUnit.Log)
+            Assert.Contains("RUN RUET", objUnit.Log)
+            Assert.Equal(4, objUnit.Log.Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.StartsWith("OUT ")))
+            Assert.Contains("OUT 1300000 ", objUnit.Log)
+        End Using
+    End Sub
+
 End Class

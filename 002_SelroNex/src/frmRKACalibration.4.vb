@@ -128,7 +128,7 @@ Partial Public Class frmRKACalibration
 
 #Region "Trigger Menu"
 
-    Private Sub Keypad4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Keypad4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keypad4ToolStripMenuItem.Click
 
         CheckTrigger("Keypad4")
 
@@ -220,7 +220,7 @@ Partial Public Class frmRKACalibration
 
     End Sub
 
-    Private Sub RKA2TTLOut2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RKA2TTLOut2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RKA2TTLOut2ToolStripMenuItem.Click
 
         CheckResponse("TTL2")
 
@@ -258,67 +258,67 @@ Partial Public Class frmRKACalibration
 
     End Sub
 
-    Private Sub Keypad3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Keypad3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keypad3ToolStripMenuItem.Click
 
         CheckTrigger("Keypad3")
 
     End Sub
 
-    Private Sub Keypad2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Keypad2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keypad2ToolStripMenuItem.Click
 
         CheckTrigger("Keypad2")
 
     End Sub
 
-    Private Sub Keypad1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Keypad1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keypad1ToolStripMenuItem.Click
 
         CheckTrigger("Keypad1")
 
     End Sub
 
-    Private Sub Opto4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Opto4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Opto4ToolStripMenuItem.Click
 
         CheckTrigger("Opto4")
 
     End Sub
 
-    Private Sub Opto3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Opto3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Opto3ToolStripMenuItem.Click
 
         CheckTrigger("Opto3")
 
     End Sub
 
-    Private Sub Opto2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Opto2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Opto2ToolStripMenuItem.Click
 
         CheckTrigger("Opto2")
 
     End Sub
 
-    Private Sub Opto1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Opto1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Opto1ToolStripMenuItem.Click
 
         CheckTrigger("Opto1")
 
     End Sub
 
-    Private Sub TTLIn2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TTLIn2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TTLIn2ToolStripMenuItem.Click
 
         CheckTrigger("TTLIn2")
 
     End Sub
 
-    Private Sub TTLIn1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TTLIn1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TTLIn1ToolStripMenuItem.Click
 
         CheckTrigger("TTLIn1")
 
     End Sub
 
-    Private Sub Mic2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Mic2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mic2ToolStripMenuItem.Click
 
         CheckTrigger("Mic2")
 
     End Sub
 
-    Private Sub Mic1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Mic1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mic1ToolStripMenuItem.Click
 
         CheckTrigger("Mic1")
 
@@ -328,13 +328,13 @@ Partial Public Class frmRKACalibration
 
 #Region "Response Menu"
 
-    Private Sub RKA1TTLOut1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RKA1TTLOut1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RKA1TTLOut1ToolStripMenuItem.Click
 
         CheckResponse("TTL1")
 
     End Sub
 
-    Private Sub RKA12ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RKA12ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RKA12ToolStripMenuItem.Click
 
         CheckResponse("TTL12")
 

@@ -326,246 +326,253 @@ Module Module1
     End Sub
 
     Sub LoadConfigSettings()
+        ' The values are read from the config file as it is now, so what Options saved in this run
+        ' is read back (ConfigurationManager.AppSettings keeps what was read first where
+        ' RefreshSection does nothing, as under Mono).
+        Dim objAppSettings As New Specialized.NameValueCollection
+        For Each objSetting As KeyValueConfigurationElement In ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).AppSettings.Settings
+            objAppSettings(objSetting.Key) = objSetting.Value
+        Next
         'Set PC version
         intPCDate = 20160301
 
         'Load configuration
-        strJALROTECUser = ConfigurationManager.AppSettings("JALROTECUser")
-        strJALROTECOrg = ConfigurationManager.AppSettings("JALROTECOrg")
-        strJALROTECSerial = ConfigurationManager.AppSettings("JALROTECSerial")
-        strJALROTECUpdateServer = ConfigurationManager.AppSettings("JALROTECUpdateServer")
+        strJALROTECUser = objAppSettings("JALROTECUser")
+        strJALROTECOrg = objAppSettings("JALROTECOrg")
+        strJALROTECSerial = objAppSettings("JALROTECSerial")
+        strJALROTECUpdateServer = objAppSettings("JALROTECUpdateServer")
         ' All three start from the StartupMode key. They are separate variables, so a later change
         ' to one leaves the others as they are.
-        strJALROTECMode = ConfigurationManager.AppSettings("StartupMode")
-        strStartupJALROTECMode = ConfigurationManager.AppSettings("StartupMode")
-        strInterfaceType = ConfigurationManager.AppSettings("StartupMode")
+        strJALROTECMode = objAppSettings("StartupMode")
+        strStartupJALROTECMode = objAppSettings("StartupMode")
+        strInterfaceType = objAppSettings("StartupMode")
         ' Both interface-type variables start equal.
         strLastIterfaceType = strInterfaceType
-        strCOMPort = ConfigurationManager.AppSettings("JALROTECSerialPort")
-        strBaudRate = ConfigurationManager.AppSettings("JALROTECBaudRate")
+        strCOMPort = objAppSettings("JALROTECSerialPort")
+        strBaudRate = objAppSettings("JALROTECBaudRate")
         ' AppSettings returns text. Assigning it to an Integer field converts it implicitly, and
         ' text that is not a number throws InvalidCastException and stops the rest of the load.
-        optDefaultDSCTimeLimit = ConfigurationManager.AppSettings("DSCTimeLimit")
-        optDefaultDSCARTimeLimit = ConfigurationManager.AppSettings("DSCARTimeLimit")
-        intConfigSTMAudioIn1 = ConfigurationManager.AppSettings("STMAudioIn1")
-        intConfigSTMAudioIn2 = ConfigurationManager.AppSettings("STMAudioIn2")
-        intConfigSTMAudioOut1 = ConfigurationManager.AppSettings("STMAudioOut1")
-        intConfigSTMAudioOut2 = ConfigurationManager.AppSettings("STMAudioOut2")
-        intConfigSTMOpto1 = ConfigurationManager.AppSettings("STMOpto1")
-        intConfigSTMOpto2 = ConfigurationManager.AppSettings("STMOpto2")
-        intConfigSTMOpto3 = ConfigurationManager.AppSettings("STMOpto3")
-        intConfigSTMOpto4 = ConfigurationManager.AppSettings("STMOpto4")
-        intConfigOpto1RefreshBlock = ConfigurationManager.AppSettings("Opto1RefreshBlock")
-        intConfigOpto2RefreshBlock = ConfigurationManager.AppSettings("Opto2RefreshBlock")
-        intConfigOpto3RefreshBlock = ConfigurationManager.AppSettings("Opto3RefreshBlock")
-        intConfigOpto4RefreshBlock = ConfigurationManager.AppSettings("Opto4RefreshBlock")
-        intConfigAudio1Correction = ConfigurationManager.AppSettings("AudioIn1Smoothing")
-        intConfigAudio2Correction = ConfigurationManager.AppSettings("AudioIn2Smoothing")
+        optDefaultDSCTimeLimit = objAppSettings("DSCTimeLimit")
+        optDefaultDSCARTimeLimit = objAppSettings("DSCARTimeLimit")
+        intConfigSTMAudioIn1 = objAppSettings("STMAudioIn1")
+        intConfigSTMAudioIn2 = objAppSettings("STMAudioIn2")
+        intConfigSTMAudioOut1 = objAppSettings("STMAudioOut1")
+        intConfigSTMAudioOut2 = objAppSettings("STMAudioOut2")
+        intConfigSTMOpto1 = objAppSettings("STMOpto1")
+        intConfigSTMOpto2 = objAppSettings("STMOpto2")
+        intConfigSTMOpto3 = objAppSettings("STMOpto3")
+        intConfigSTMOpto4 = objAppSettings("STMOpto4")
+        intConfigOpto1RefreshBlock = objAppSettings("Opto1RefreshBlock")
+        intConfigOpto2RefreshBlock = objAppSettings("Opto2RefreshBlock")
+        intConfigOpto3RefreshBlock = objAppSettings("Opto3RefreshBlock")
+        intConfigOpto4RefreshBlock = objAppSettings("Opto4RefreshBlock")
+        intConfigAudio1Correction = objAppSettings("AudioIn1Smoothing")
+        intConfigAudio2Correction = objAppSettings("AudioIn2Smoothing")
         ' ScopeLine1 to ScopeLine20 go into slots 0 to 19, while the strScopeLine arrays below are
         ' used from index 1.
         For i = 1 To 20
-            strScopeLabelDefaults(i - 1) = ConfigurationManager.AppSettings("ScopeLine" & i)
+            strScopeLabelDefaults(i - 1) = objAppSettings("ScopeLine" & i)
         Next
-        strConfigKeypad4Description = ConfigurationManager.AppSettings("Keypad4Description")
-        strConfigKeypad3Description = ConfigurationManager.AppSettings("Keypad3Description")
-        strConfigKeypad2Description = ConfigurationManager.AppSettings("Keypad2Description")
-        strConfigKeypad1Description = ConfigurationManager.AppSettings("Keypad1Description")
-        strConfigOpto4Description = ConfigurationManager.AppSettings("Opto4Description")
-        strConfigOpto3Description = ConfigurationManager.AppSettings("Opto3Description")
-        strConfigOpto2Description = ConfigurationManager.AppSettings("Opto2Description")
-        strConfigOpto1Description = ConfigurationManager.AppSettings("Opto1Description")
-        strConfigTTLIn2Description = ConfigurationManager.AppSettings("TTLIn2Description")
-        strConfigTTLIn1Description = ConfigurationManager.AppSettings("TTLIn1Description")
-        strConfigAudIn2Description = ConfigurationManager.AppSettings("AudIn2Description")
-        strConfigAudIn1Description = ConfigurationManager.AppSettings("AudIn1Description")
-        strConfigASC4Description = ConfigurationManager.AppSettings("ASC4Description")
-        strConfigASC3Description = ConfigurationManager.AppSettings("ASC3Description")
-        strConfigASC2Description = ConfigurationManager.AppSettings("ASC2Description")
-        strConfigASC1Description = ConfigurationManager.AppSettings("ASC1Description")
-        strConfigTTLOut2Description = ConfigurationManager.AppSettings("TTLOut2Description")
-        strConfigTTLOut1Description = ConfigurationManager.AppSettings("TTLOut1Description")
-        strConfigAudOut2Description = ConfigurationManager.AppSettings("AudOut2Description")
-        strConfigAudOut1Description = ConfigurationManager.AppSettings("AudOut1Description")
+        strConfigKeypad4Description = objAppSettings("Keypad4Description")
+        strConfigKeypad3Description = objAppSettings("Keypad3Description")
+        strConfigKeypad2Description = objAppSettings("Keypad2Description")
+        strConfigKeypad1Description = objAppSettings("Keypad1Description")
+        strConfigOpto4Description = objAppSettings("Opto4Description")
+        strConfigOpto3Description = objAppSettings("Opto3Description")
+        strConfigOpto2Description = objAppSettings("Opto2Description")
+        strConfigOpto1Description = objAppSettings("Opto1Description")
+        strConfigTTLIn2Description = objAppSettings("TTLIn2Description")
+        strConfigTTLIn1Description = objAppSettings("TTLIn1Description")
+        strConfigAudIn2Description = objAppSettings("AudIn2Description")
+        strConfigAudIn1Description = objAppSettings("AudIn1Description")
+        strConfigASC4Description = objAppSettings("ASC4Description")
+        strConfigASC3Description = objAppSettings("ASC3Description")
+        strConfigASC2Description = objAppSettings("ASC2Description")
+        strConfigASC1Description = objAppSettings("ASC1Description")
+        strConfigTTLOut2Description = objAppSettings("TTLOut2Description")
+        strConfigTTLOut1Description = objAppSettings("TTLOut1Description")
+        strConfigAudOut2Description = objAppSettings("AudOut2Description")
+        strConfigAudOut1Description = objAppSettings("AudOut1Description")
 
         'Scope configuration settings
         strScopeLineINIConfig(1) = "[Keypad4Description]"
         strScopeLineLabelConfig(1) = "Keypad 4"
-        strScopeLineDescriptionConfig(1) = ConfigurationManager.AppSettings("Keypad4Description")
+        strScopeLineDescriptionConfig(1) = objAppSettings("Keypad4Description")
         intScopeLineSpreadsheetColOnset(1) = 0
 
         strScopeLineINIConfig(2) = "[Keypad3Description]"
         strScopeLineLabelConfig(2) = "Keypad 3"
-        strScopeLineDescriptionConfig(2) = ConfigurationManager.AppSettings("Keypad3Description")
+        strScopeLineDescriptionConfig(2) = objAppSettings("Keypad3Description")
         intScopeLineSpreadsheetColOnset(2) = 3
 
         strScopeLineINIConfig(3) = "[Keypad2Description]"
         strScopeLineLabelConfig(3) = "Keypad 2"
-        strScopeLineDescriptionConfig(3) = ConfigurationManager.AppSettings("Keypad2Description")
+        strScopeLineDescriptionConfig(3) = objAppSettings("Keypad2Description")
         intScopeLineSpreadsheetColOnset(3) = 6
 
         strScopeLineINIConfig(4) = "[Keypad1Description]"
         strScopeLineLabelConfig(4) = "Keypad 1"
-        strScopeLineDescriptionConfig(4) = ConfigurationManager.AppSettings("Keypad1Description")
+        strScopeLineDescriptionConfig(4) = objAppSettings("Keypad1Description")
         intScopeLineSpreadsheetColOnset(4) = 9
 
         strScopeLineINIConfig(5) = "[Opto4Description]"
         strScopeLineLabelConfig(5) = "Opto 4"
-        strScopeLineDescriptionConfig(5) = ConfigurationManager.AppSettings("Opto4Description")
+        strScopeLineDescriptionConfig(5) = objAppSettings("Opto4Description")
         intScopeLineSpreadsheetColOnset(5) = 12
 
         strScopeLineINIConfig(6) = "[Opto3Description]"
         strScopeLineLabelConfig(6) = "Opto 3"
-        strScopeLineDescriptionConfig(6) = ConfigurationManager.AppSettings("Opto3Description")
+        strScopeLineDescriptionConfig(6) = objAppSettings("Opto3Description")
         intScopeLineSpreadsheetColOnset(6) = 15
 
         strScopeLineINIConfig(7) = "[Opto2Description]"
         strScopeLineLabelConfig(7) = "Opto 2"
-        strScopeLineDescriptionConfig(7) = ConfigurationManager.AppSettings("Opto2Description")
+        strScopeLineDescriptionConfig(7) = objAppSettings("Opto2Description")
         intScopeLineSpreadsheetColOnset(7) = 18
 
         strScopeLineINIConfig(8) = "[Opto1Description]"
         strScopeLineLabelConfig(8) = "Opto 1"
-        strScopeLineDescriptionConfig(8) = ConfigurationManager.AppSettings("Opto1Description")
+        strScopeLineDescriptionConfig(8) = objAppSettings("Opto1Description")
         intScopeLineSpreadsheetColOnset(8) = 21
 
         strScopeLineINIConfig(9) = "[TTLIn2Description]"
         strScopeLineLabelConfig(9) = "TTL in 2"
-        strScopeLineDescriptionConfig(9) = ConfigurationManager.AppSettings("TTLIn2Description")
+        strScopeLineDescriptionConfig(9) = objAppSettings("TTLIn2Description")
         intScopeLineSpreadsheetColOnset(9) = 24
 
         strScopeLineINIConfig(10) = "[TTLIn1Description]"
         strScopeLineLabelConfig(10) = "TTL in 1"
-        strScopeLineDescriptionConfig(10) = ConfigurationManager.AppSettings("TTLIn1Description")
+        strScopeLineDescriptionConfig(10) = objAppSettings("TTLIn1Description")
         intScopeLineSpreadsheetColOnset(10) = 27
 
         strScopeLineINIConfig(11) = "[AudIn2Description]"
         strScopeLineLabelConfig(11) = "Mic 2"
-        strScopeLineDescriptionConfig(11) = ConfigurationManager.AppSettings("AudIn2Description")
+        strScopeLineDescriptionConfig(11) = objAppSettings("AudIn2Description")
         intScopeLineSpreadsheetColOnset(11) = 30
 
         strScopeLineINIConfig(12) = "[AudIn1Description]"
         strScopeLineLabelConfig(12) = "Mic 1"
-        strScopeLineDescriptionConfig(12) = ConfigurationManager.AppSettings("AudIn1Description")
+        strScopeLineDescriptionConfig(12) = objAppSettings("AudIn1Description")
         intScopeLineSpreadsheetColOnset(12) = 33
 
         strScopeLineINIConfig(13) = "[ASC4Description]"
         strScopeLineLabelConfig(13) = "Act close 4"
-        strScopeLineDescriptionConfig(13) = ConfigurationManager.AppSettings("ASC4Description")
+        strScopeLineDescriptionConfig(13) = objAppSettings("ASC4Description")
         intScopeLineSpreadsheetColOnset(13) = 36
 
         strScopeLineINIConfig(14) = "[ASC3Description]"
         strScopeLineLabelConfig(14) = "Act close 3"
-        strScopeLineDescriptionConfig(14) = ConfigurationManager.AppSettings("ASC3Description")
+        strScopeLineDescriptionConfig(14) = objAppSettings("ASC3Description")
         intScopeLineSpreadsheetColOnset(14) = 39
 
         strScopeLineINIConfig(15) = "[ASC2Description]"
         strScopeLineLabelConfig(15) = "Act close 2"
-        strScopeLineDescriptionConfig(15) = ConfigurationManager.AppSettings("ASC2Description")
+        strScopeLineDescriptionConfig(15) = objAppSettings("ASC2Description")
         intScopeLineSpreadsheetColOnset(15) = 42
 
         strScopeLineINIConfig(16) = "[ASC1Description]"
         strScopeLineLabelConfig(16) = "Act close 1"
-        strScopeLineDescriptionConfig(16) = ConfigurationManager.AppSettings("ASC1Description")
+        strScopeLineDescriptionConfig(16) = objAppSettings("ASC1Description")
         intScopeLineSpreadsheetColOnset(16) = 45
 
         strScopeLineINIConfig(17) = "[TTLOut2Description]"
         strScopeLineLabelConfig(17) = "TTL out 2"
-        strScopeLineDescriptionConfig(17) = ConfigurationManager.AppSettings("TTLOut2Description")
+        strScopeLineDescriptionConfig(17) = objAppSettings("TTLOut2Description")
         intScopeLineSpreadsheetColOnset(17) = 48
 
         strScopeLineINIConfig(18) = "[TTLOut1Description]"
         strScopeLineLabelConfig(18) = "TTL out 1"
-        strScopeLineDescriptionConfig(18) = ConfigurationManager.AppSettings("TTLOut1Description")
+        strScopeLineDescriptionConfig(18) = objAppSettings("TTLOut1Description")
         intScopeLineSpreadsheetColOnset(18) = 51
 
         strScopeLineINIConfig(19) = "[AudOut2Description]"
         strScopeLineLabelConfig(19) = "Sounder 2"
-        strScopeLineDescriptionConfig(19) = ConfigurationManager.AppSettings("AudOut2Description")
+        strScopeLineDescriptionConfig(19) = objAppSettings("AudOut2Description")
         intScopeLineSpreadsheetColOnset(19) = 54
 
         strScopeLineINIConfig(20) = "[AudOut1Description]"
         strScopeLineLabelConfig(20) = "Sounder 1"
-        strScopeLineDescriptionConfig(20) = ConfigurationManager.AppSettings("AudOut1Description")
+        strScopeLineDescriptionConfig(20) = objAppSettings("AudOut1Description")
         intScopeLineSpreadsheetColOnset(20) = 57
 
         strScopeLineINIConfig(21) = "[TTLeIn8Description]"
         strScopeLineLabelConfig(21) = "TTLe in 8"
-        strScopeLineDescriptionConfig(21) = ConfigurationManager.AppSettings("TTLeIn8Description")
+        strScopeLineDescriptionConfig(21) = objAppSettings("TTLeIn8Description")
         intScopeLineSpreadsheetColOnset(21) = 60
 
         strScopeLineINIConfig(22) = "[TTLeIn7Description]"
         strScopeLineLabelConfig(22) = "TTLe in 7"
-        strScopeLineDescriptionConfig(22) = ConfigurationManager.AppSettings("TTLeIn7Description")
+        strScopeLineDescriptionConfig(22) = objAppSettings("TTLeIn7Description")
         intScopeLineSpreadsheetColOnset(22) = 63
 
         strScopeLineINIConfig(23) = "[TTLeIn6Description]"
         strScopeLineLabelConfig(23) = "TTLe in 6"
-        strScopeLineDescriptionConfig(23) = ConfigurationManager.AppSettings("TTLeIn6Description")
+        strScopeLineDescriptionConfig(23) = objAppSettings("TTLeIn6Description")
         intScopeLineSpreadsheetColOnset(23) = 66
 
         strScopeLineINIConfig(24) = "[TTLeIn5Description]"
         strScopeLineLabelConfig(24) = "TTLe in 5"
-        strScopeLineDescriptionConfig(24) = ConfigurationManager.AppSettings("TTLeIn5Description")
+        strScopeLineDescriptionConfig(24) = objAppSettings("TTLeIn5Description")
         intScopeLineSpreadsheetColOnset(24) = 69
 
         strScopeLineINIConfig(25) = "[TTLeIn4Description]"
         strScopeLineLabelConfig(25) = "TTLe in 4"
-        strScopeLineDescriptionConfig(25) = ConfigurationManager.AppSettings("TTLeIn4Description")
+        strScopeLineDescriptionConfig(25) = objAppSettings("TTLeIn4Description")
         intScopeLineSpreadsheetColOnset(25) = 72
 
         strScopeLineINIConfig(26) = "[TTLeIn3Description]"
         strScopeLineLabelConfig(26) = "TTLe in 3"
-        strScopeLineDescriptionConfig(26) = ConfigurationManager.AppSettings("TTLeIn3Description")
+        strScopeLineDescriptionConfig(26) = objAppSettings("TTLeIn3Description")
         intScopeLineSpreadsheetColOnset(26) = 75
 
         strScopeLineINIConfig(27) = "[TTLeIn2Description]"
         strScopeLineLabelConfig(27) = "TTLe in 2"
-        strScopeLineDescriptionConfig(27) = ConfigurationManager.AppSettings("TTLeIn2Description")
+        strScopeLineDescriptionConfig(27) = objAppSettings("TTLeIn2Description")
         intScopeLineSpreadsheetColOnset(27) = 78
 
         strScopeLineINIConfig(28) = "[TTLeIn1Description]"
         strScopeLineLabelConfig(28) = "TTLe in 1"
-        strScopeLineDescriptionConfig(28) = ConfigurationManager.AppSettings("TTLeIn1Description")
+        strScopeLineDescriptionConfig(28) = objAppSettings("TTLeIn1Description")
         intScopeLineSpreadsheetColOnset(28) = 81
 
         strScopeLineINIConfig(29) = "[TTLeOut8Description]"
         strScopeLineLabelConfig(29) = "TTLe out 8"
-        strScopeLineDescriptionConfig(29) = ConfigurationManager.AppSettings("TTLeOut8Description")
+        strScopeLineDescriptionConfig(29) = objAppSettings("TTLeOut8Description")
         intScopeLineSpreadsheetColOnset(29) = 84
 
         strScopeLineINIConfig(30) = "[TTLeOut7Description]"
         strScopeLineLabelConfig(30) = "TTLe out 7"
-        strScopeLineDescriptionConfig(30) = ConfigurationManager.AppSettings("TTLeOut7Description")
+        strScopeLineDescriptionConfig(30) = objAppSettings("TTLeOut7Description")
         intScopeLineSpreadsheetColOnset(30) = 87
 
         strScopeLineINIConfig(31) = "[TTLeOut6Description]"
         strScopeLineLabelConfig(31) = "TTLe out 6"
-        strScopeLineDescriptionConfig(31) = ConfigurationManager.AppSettings("TTLeOut6Description")
+        strScopeLineDescriptionConfig(31) = objAppSettings("TTLeOut6Description")
         intScopeLineSpreadsheetColOnset(31) = 90
 
         strScopeLineINIConfig(32) = "[TTLeOut5Description]"
         strScopeLineLabelConfig(32) = "TTLe out 5"
-        strScopeLineDescriptionConfig(32) = ConfigurationManager.AppSettings("TTLeOut5Description")
+        strScopeLineDescriptionConfig(32) = objAppSettings("TTLeOut5Description")
         intScopeLineSpreadsheetColOnset(32) = 93
 
         strScopeLineINIConfig(33) = "[TTLeOut4Description]"
         strScopeLineLabelConfig(33) = "TTLe out 4"
-        strScopeLineDescriptionConfig(33) = ConfigurationManager.AppSettings("TTLeOut4Description")
+        strScopeLineDescriptionConfig(33) = objAppSettings("TTLeOut4Description")
         intScopeLineSpreadsheetColOnset(33) = 96
 
         strScopeLineINIConfig(34) = "[TTLeOut3Description]"
         strScopeLineLabelConfig(34) = "TTLe out 3"
-        strScopeLineDescriptionConfig(34) = ConfigurationManager.AppSettings("TTLeOut3Description")
+        strScopeLineDescriptionConfig(34) = objAppSettings("TTLeOut3Description")
         intScopeLineSpreadsheetColOnset(34) = 99
 
         strScopeLineINIConfig(35) = "[TTLeOut2Description]"
         strScopeLineLabelConfig(35) = "TTLe out 2"
-        strScopeLineDescriptionConfig(35) = ConfigurationManager.AppSettings("TTLeOut2Description")
+        strScopeLineDescriptionConfig(35) = objAppSettings("TTLeOut2Description")
         intScopeLineSpreadsheetColOnset(35) = 102
 
         strScopeLineINIConfig(36) = "[TTLeOut1Description]"
         strScopeLineLabelConfig(36) = "TTLe out 1"
-        strScopeLineDescriptionConfig(36) = ConfigurationManager.AppSettings("TTLeOut1Description")
+        strScopeLineDescriptionConfig(36) = objAppSettings("TTLeOut1Description")
         intScopeLineSpreadsheetColOnset(36) = 105
 
 

@@ -30,7 +30,6 @@ Public Class frmDebugTest
 
     Private Sub cmdDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDone.Click
         comPort.Close()
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 

@@ -50,14 +50,14 @@ Partial Public Class frmOptions
         numDSCRunTimeInSecs.Value = optDefaultDSCTimeLimit
         ' \ is integer division, so the hours are truncated: 7199 s gives 1 and 7200 s gives 2.
         numDSCHours.Value = optDefaultDSCTimeLimit \ (60 * 60)
-        numDSCMins.Value = optDefaultDSCTimeLimit \ (60)
+        numDSCMins.Value = optDefaultDSCTimeLimit \ (60) Mod 60
         ' Mod 60 gives the seconds left over after whole minutes: 3725 s gives 5.
         numDSCSecs.Value = optDefaultDSCTimeLimit Mod (60)
 
         numDSCARRunTimeInSecs.Value = optDefaultDSCARTimeLimit
         ' Same split as for the DSC limit, applied to the DSCAR limit: 7200 s gives 2 hours.
         numDSCARHours.Value = optDefaultDSCARTimeLimit \ (60 * 60)
-        numDSCARMins.Value = optDefaultDSCARTimeLimit \ (60)
+        numDSCARMins.Value = optDefaultDSCARTimeLimit \ (60) Mod 60
         ' 3725 s gives 5 seconds here as well.
         numDSCARSecs.Value = optDefaultDSCARTimeLimit Mod (60)
 

@@ -1,7 +1,7 @@
 Partial Public Class frmOptions
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
         'Saves digital line refresh block values
         SaveConfigSettings("Opto1RefreshBlock", chkOpto1.CheckState)
         SaveConfigSettings("Opto2RefreshBlock", chkOpto2.CheckState)
@@ -12,7 +12,7 @@ Partial Public Class frmOptions
         SaveConfigSettings("AudioIn2Smoothing", chkMic2.CheckState)
         'Saves com port name
         If cboComPort.Text <> "" Then
-            SaveConfigSettings("BBTKSerialPort", cboComPort.Text)
+            SaveConfigSettings("JALROTECSerialPort", cboComPort.Text)
         End If
         'Save startup mode
         Select Case cboStartupMode.Text
@@ -28,23 +28,21 @@ Partial Public Class frmOptions
     End Sub
 
 
-    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         ' The flag is reset so that, if this instance is shown again, the next paint of the lines
         ' page reloads the defaults.
         booLineComboBoxesShown = False
-        Me.DestroyHandle()
         Me.Close()
 
     End Sub
 
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         booLineComboBoxesShown = False
-        Me.DestroyHandle()
         Me.Close()
 
     End Sub
 
-    Private Sub cmdSetSampleRate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSetSampleRate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSetSampleRate.Click
 
         ' Only sends when the application already considers a port or device connected. It uses
         ' the saved port and baud rate, not the combo box.
@@ -75,57 +73,57 @@ Partial Public Class frmOptions
     ''' CheckedChanged also fires when a button becomes unchecked, and these handlers do not test
     ''' Checked.
     ''' </summary>
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         txtSampleRate.Text = "100"
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
         txtSampleRate.Text = "500"
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
         txtSampleRate.Text = "250"
     End Sub
 
     ''' <summary>
     ''' All six hour, minute and second handlers, for both DSC and DSCAR, call the same check.
     ''' </summary>
-    Private Sub numHours_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numHours_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDSCHours.ValueChanged
         Check_RunTimeLimit()
     End Sub
 
-    Private Sub numMins_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numMins_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDSCMins.ValueChanged
         Check_RunTimeLimit()
     End Sub
 
-    Private Sub numSecs_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numSecs_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDSCSecs.ValueChanged
         Check_RunTimeLimit()
     End Sub
 
-    Private Sub cmdApplyDSC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdApplyDSC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApplyDSC.Click
         ' NumericUpDown.Value is a Decimal, and it is saved as a number of seconds.
         SaveConfigSettings("DSCTimeLimit", numDSCRunTimeInSecs.Value)
         MessageBox.Show("New default options saved." & vbCrLf & vbCrLf & "Note: You will need to restart the PC Software for these to apply.", "Startup Options", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub cmdApplyDSCAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdApplyDSCAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApplyDSCAR.Click
         SaveConfigSettings("DSCARTimeLimit", numDSCARRunTimeInSecs.Value)
         MessageBox.Show("New default options saved." & vbCrLf & vbCrLf & "Note: You will need to restart the PC Software for these to apply.", "Startup Options", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub numDSCARHours_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numDSCARHours_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDSCARHours.ValueChanged
         Check_RunTimeLimit()
     End Sub
 
-    Private Sub numDSCARMins_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numDSCARMins_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDSCARMins.ValueChanged
         Check_RunTimeLimit()
     End Sub
 
-    Private Sub numDSCARSecs_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numDSCARSecs_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDSCARSecs.ValueChanged
         Check_RunTimeLimit()
     End Sub
 
-    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCheck.Click
         Me.Cursor = Cursors.WaitCursor
         Dim booDetected_ As Boolean = DetectJALROTEC(cboComPort.Text)
         Me.Cursor = Cursors.Default
@@ -181,7 +179,7 @@ Partial Public Class frmOptions
         Return booDetected_
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Column 1 holds the label text, and the row order is fixed: row n always maps to the key
         ' on its line. Prefixing "" turns an empty cell's Nothing into an empty string.
         SaveConfigSettings("AudOut1Description", "" & sprLineLabels.Item(1, 0).Value)
@@ -227,7 +225,7 @@ Partial Public Class frmOptions
         MessageBox.Show("New default options saved." & vbCrLf & vbCrLf & "Note: You will need to restart the PC Software for these to apply.", "Startup Options", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub Lines_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Lines_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Lines.Paint
         ' Paint fires many times. The flag limits loading of the defaults to the first paint after
         ' the form opens or after OK or Cancel reset it.
         If booLineComboBoxesShown = False Then
@@ -278,7 +276,7 @@ Partial Public Class frmOptions
         End If
     End Sub
 
-    Private Sub cmdLineApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLineApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLineApply.Click
         ' Box numbering starts at 0 but the keys start at 1, so cboCustomDivN is saved as
         ' ScopeLine N+1. For example, cboCustomDiv19 is saved as ScopeLine20.
         SaveConfigSettings("ScopeLine1", cboCustomDiv0.Text)

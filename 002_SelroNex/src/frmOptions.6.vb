@@ -13,7 +13,7 @@ Partial Public Class frmOptions
     ''' soon as it is set. The prompt warns that the software must be restarted before the saved
     ''' values take effect.
     ''' </summary>
-    Private Sub cmdJALROTEC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdJALROTEC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBBTK.Click
         ' Cancel (Button3) is the default button. Only Yes goes ahead; No and Cancel both leave
         ' every control and setting as it is.
         If MessageBox.Show("Are you sure you want to load the factory default startup values?" & vbNewLine & vbNewLine & "Note: You will need to restart the PC Software for these to apply.", "Startup Options", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = Windows.Forms.DialogResult.Yes Then
@@ -186,7 +186,7 @@ Partial Public Class frmOptions
     ''' Rebuilds the port list from the names the system reports now and then reselects the stored
     ''' port by name.
     ''' </summary>
-    Private Sub cmdRescan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdRescan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRescan.Click
 
         Dim portArray As Array
         ' The list is cleared first, so a repeated rescan does not add the same ports again.

@@ -1,0 +1,59 @@
+''' <summary>Options (frmOptions) and the debug console (frmDebugTest).</summary>
+Public Class OptionsTests
+
+    <Fact>
+    Public Sub AppliedTimeLimitIsSavedAndInForce()
+        Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
+        Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("DSCTimeLimit").Value
+        Try
+            InDialog(Forms.frmMain.OptionsToolStripMenuItem, Function() Forms.frmOptions,
+                     Sub()
+                         Dim objOptions As frmOptions = Forms.frmOptions
+                         objOptions.tabOptions.SelectedTab = objOptions.DSC
+                         objOptions.numDSCHours.Value = 1
+                         objOptions.numDSCMins.Value = 2
+                         objOptions.numDSCSecs.Value = 5
+                         Assert.Equal(3725D, objOptions.numDSCRunTimeInSecs.Value)
+                         objOptions.cmdApplyDSC.PerformClick()
+                         objOptions.cmdOK.PerformClick()
+                     End Sub)
+            Assert.Contains(lstMessages, Function(m) m.Contains("New default options saved."))
+            Assert.Equal("3725", Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("DSCTimeLimit").Value)
+            Assert.Equal(3725, CInt(optDefaultDSCTimeLimit))
+            ' The next Options window reads back what was saved.
+            InDialog(Forms.frmMain.OptionsToolStripMenuItem, Function() Forms.frmOptions,
+                     Sub()
+                         Assert.Equal(2D, Forms.frmOptions.numDSCMins.Value)
+                         Forms.frmOptions.cmdCancel.PerformClick()
+                     End Sub)
+        Finally
+            SaveConfigSettings("DSCTimeLimit", strSaved)
+            LoadConfigSettings()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ComPortCheckFindsTheUnitAndTheConsoleReadsItsFirmware()
+        Using objUnit As New UnitStandIn()
+            Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
+            InDialog(Forms.frmMain.OptionsToolStripMenuItem, Function() Forms.frmOptions,
+                     Sub()
+                         Forms.frmOptions.cboComPort.Text = objUnit.Link
+                         Forms.frmOptions.cmdCheck.PerformClick()
+                         Forms.frmOptions.cmdCancel.PerformClick()
+                     End Sub)
+            Assert.Contains(lstMessages, Function(m) m.StartsWith("BBTK Detected: ") AndAlso m.Contains(objUnit.Link))
+            Dim strFirmware As String = Nothing
+            InDialog(Forms.frmMain.DEBUGToolStripMenuItem, Function() Forms.frmDebugTest,
+                     Sub()
+                         Forms.frmDebugTest.txtSend.Text = "FIRM"
+                         Forms.frmDebugTest.cmdSend.PerformClick()
+                         WaitFor(Function() Forms.frmDebugTest.rtbReceived.Text.Contains(";"), 5)
+                         strFirmware = Forms.frmDebugTest.rtbReceived.Text
+                         Forms.frmDebugTest.cmdDone.PerformClick()
+                     End Sub)
+            Assert.StartsWith("20160301;", strFirmware)
+        End Using
+    End Sub
+
+End Class

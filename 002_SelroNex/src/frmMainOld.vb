@@ -81,6 +81,7 @@ Partial Public Class frmMain
         If booCOMPortOrJALROTECConnected = True Then
             strBuffer = ""            'Clear buffer
             rtbReceived.Text = ""     'Remove all text from the rich text box
+            comPort.PortName = strCOMPort
             comPort.Open()
             comPort.Write("FIRM" & Chr(10))
             Wait(200)
@@ -102,6 +103,7 @@ Partial Public Class frmMain
         strUpdateMessage = ""
 
         intARMDate = CInt(txtARMVer.Text)       'Convert to interger
+        txtPCVer.Text = CStr(intPCDate)         'The PC software's own version
         intPCDate = CInt(txtPCVer.Text)         'Convert to interger
         booAutomaticUpdateCheck = False         'Normal update check
         wwwUpdateCheck.Navigate("http://" & strJALROTECUpdateServer & "/bbtk_update_check/update.php?pc=" & CStr(intPCDate) & "&arm=" & CStr(intARMDate) & "&serial=" & strJALROTECSerial)

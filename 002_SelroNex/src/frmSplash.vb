@@ -55,6 +55,8 @@ Public Class frmSplash
             ' The logic analyser starts with the default line labels, as after File > New.
             frmScopeNEW.Format_Y_axis()
             frmMain.Show()
+            ' The automatic update check runs a minute after the main window shows.
+            frmMain.tmrStartup.Enabled = True
             Me.Hide()
         End If
     End Sub

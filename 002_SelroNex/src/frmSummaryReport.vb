@@ -224,7 +224,6 @@ Public Class frmSummaryReport
     End Sub
 
     Private Sub frmSummaryReport_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 End Class

@@ -80,9 +80,8 @@ Public Class EgTests
             InDialog(Forms.frmMain.EventGenerationPulseTrainEGPTToolStripMenuItem, Function() Forms.frmEGPluseTrainTTLe,
                      Sub()
                          Dim objEGPT As frmEGPluseTrainTTLe = Forms.frmEGPluseTrainTTLe
-                         ' Its LEDs show the patterns; they are typed in the debugging boxes or read from a file.
-                         objEGPT.txtPortValue.Text = "0100000000000001"
-                         objEGPT.txtOffPortValue.Text = "0000000000000000"
+                         Click(objEGPT.ledTTL1)
+                         Click(objEGPT.ledTTLe1)
                          objEGPT.numOnEventDuation.Value = 100
                          objEGPT.numOffEventDuration.Value = 200
                          objEGPT.numNoOfActiveEvents.Value = 2

@@ -1,4 +1,4 @@
-''' <summary>The update check against the update server stand-in, through the browser stand-in.</summary>
+''' <summary>The update check against the update server stand-in, and the summary report, through the browser stand-in.</summary>
 Public Class UpdateTests
 
     ''' <summary>Runs the manual update check (Help menu) against a server answering the given fields; returns the messages shown.</summary>
@@ -35,6 +35,20 @@ Public Class UpdateTests
     Public Sub ErrorReplyIsReported()
         Dim lstMessages As List(Of String) = CheckForUpdates("ERROR")
         Assert.Equal("BBTK Automatic Update Service: An error has occurred when communicating with the update server.", lstMessages.First)
+    End Sub
+
+    <Fact>
+    Public Sub SummaryReportReachesTheBrowser()
+        AnswerMessageBoxes(DialogResult.OK)
+        Dim strPage As String = Nothing
+        InDialog(Forms.frmMain.SummaryReport, Function() Forms.frmSummaryReport,
+                 Sub()
+                     WaitFor(Function() Forms.frmSummaryReport.wwwSummayReport.DocumentText <> "", 5)
+                     strPage = Forms.frmSummaryReport.wwwSummayReport.DocumentText
+                     Forms.frmSummaryReport.Close()
+                 End Sub)
+        Assert.Contains("<html", strPage, StringComparison.OrdinalIgnoreCase)
+        Assert.DoesNotContain("@", strPage)
     End Sub
 
 End Class

@@ -280,7 +280,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledASC1
         '
         Me.ledASC1.BackColor = System.Drawing.Color.White
-        Me.ledASC1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC1.Location = New System.Drawing.Point(200, 125)
         Me.ledASC1.Name = "ledASC1"
@@ -292,7 +292,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledASC2
         '
         Me.ledASC2.BackColor = System.Drawing.Color.White
-        Me.ledASC2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC2.Location = New System.Drawing.Point(177, 125)
         Me.ledASC2.Name = "ledASC2"
@@ -304,7 +304,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledASC3
         '
         Me.ledASC3.BackColor = System.Drawing.Color.White
-        Me.ledASC3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC3.Location = New System.Drawing.Point(153, 125)
         Me.ledASC3.Name = "ledASC3"
@@ -316,7 +316,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledASC4
         '
         Me.ledASC4.BackColor = System.Drawing.Color.White
-        Me.ledASC4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC4.Location = New System.Drawing.Point(128, 125)
         Me.ledASC4.Name = "ledASC4"
@@ -328,7 +328,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledAud1
         '
         Me.ledAud1.BackColor = System.Drawing.Color.White
-        Me.ledAud1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledAud1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledAud1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledAud1.Location = New System.Drawing.Point(105, 125)
         Me.ledAud1.Name = "ledAud1"
@@ -340,7 +340,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledAud2
         '
         Me.ledAud2.BackColor = System.Drawing.Color.White
-        Me.ledAud2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledAud2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledAud2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledAud2.Location = New System.Drawing.Point(80, 125)
         Me.ledAud2.Name = "ledAud2"
@@ -352,7 +352,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTL2
         '
         Me.ledTTL2.BackColor = System.Drawing.Color.White
-        Me.ledTTL2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTL2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTL2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTL2.Location = New System.Drawing.Point(33, 125)
         Me.ledTTL2.Name = "ledTTL2"
@@ -364,7 +364,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTL1
         '
         Me.ledTTL1.BackColor = System.Drawing.Color.White
-        Me.ledTTL1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTL1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTL1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTL1.Location = New System.Drawing.Point(56, 125)
         Me.ledTTL1.Name = "ledTTL1"
@@ -468,7 +468,7 @@ Partial Class frmEGPluseTrainTTLe
         '
         Me.ledTTLe8Off.BackColor = System.Drawing.Color.White
         Me.ledTTLe8Off.Enabled = False
-        Me.ledTTLe8Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe8Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe8Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe8Off.Location = New System.Drawing.Point(611, 331)
         Me.ledTTLe8Off.Name = "ledTTLe8Off"
@@ -480,7 +480,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe7Off
         '
         Me.ledTTLe7Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe7Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe7Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe7Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe7Off.Location = New System.Drawing.Point(635, 331)
         Me.ledTTLe7Off.Name = "ledTTLe7Off"
@@ -492,7 +492,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe6Off
         '
         Me.ledTTLe6Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe6Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe6Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe6Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe6Off.Location = New System.Drawing.Point(659, 331)
         Me.ledTTLe6Off.Name = "ledTTLe6Off"
@@ -504,7 +504,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe5Off
         '
         Me.ledTTLe5Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe5Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe5Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe5Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe5Off.Location = New System.Drawing.Point(682, 331)
         Me.ledTTLe5Off.Name = "ledTTLe5Off"
@@ -516,7 +516,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe4Off
         '
         Me.ledTTLe4Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe4Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe4Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe4Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe4Off.Location = New System.Drawing.Point(706, 331)
         Me.ledTTLe4Off.Name = "ledTTLe4Off"
@@ -529,7 +529,7 @@ Partial Class frmEGPluseTrainTTLe
         '
         Me.ledTTLe8.BackColor = System.Drawing.Color.White
         Me.ledTTLe8.Enabled = False
-        Me.ledTTLe8.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe8.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe8.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe8.Location = New System.Drawing.Point(225, 125)
         Me.ledTTLe8.Name = "ledTTLe8"
@@ -541,7 +541,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe3Off
         '
         Me.ledTTLe3Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe3Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe3Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe3Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe3Off.Location = New System.Drawing.Point(731, 331)
         Me.ledTTLe3Off.Name = "ledTTLe3Off"
@@ -553,7 +553,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe2Off
         '
         Me.ledTTLe2Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe2Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe2Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe2Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe2Off.Location = New System.Drawing.Point(754, 331)
         Me.ledTTLe2Off.Name = "ledTTLe2Off"
@@ -565,7 +565,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led7
         '
         Me.Led7.BackColor = System.Drawing.Color.White
-        Me.Led7.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led7.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led7.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led7.Location = New System.Drawing.Point(442, 331)
         Me.Led7.Name = "Led7"
@@ -577,7 +577,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe1Off
         '
         Me.ledTTLe1Off.BackColor = System.Drawing.Color.White
-        Me.ledTTLe1Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe1Off.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe1Off.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe1Off.Location = New System.Drawing.Point(778, 331)
         Me.ledTTLe1Off.Name = "ledTTLe1Off"
@@ -589,7 +589,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe7
         '
         Me.ledTTLe7.BackColor = System.Drawing.Color.White
-        Me.ledTTLe7.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe7.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe7.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe7.Location = New System.Drawing.Point(248, 125)
         Me.ledTTLe7.Name = "ledTTLe7"
@@ -601,7 +601,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led8
         '
         Me.Led8.BackColor = System.Drawing.Color.White
-        Me.Led8.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led8.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led8.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led8.Location = New System.Drawing.Point(418, 331)
         Me.Led8.Name = "Led8"
@@ -613,7 +613,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe6
         '
         Me.ledTTLe6.BackColor = System.Drawing.Color.White
-        Me.ledTTLe6.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe6.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe6.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe6.Location = New System.Drawing.Point(272, 125)
         Me.ledTTLe6.Name = "ledTTLe6"
@@ -625,7 +625,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe5
         '
         Me.ledTTLe5.BackColor = System.Drawing.Color.White
-        Me.ledTTLe5.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe5.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe5.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe5.Location = New System.Drawing.Point(297, 125)
         Me.ledTTLe5.Name = "ledTTLe5"
@@ -637,7 +637,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led6
         '
         Me.Led6.BackColor = System.Drawing.Color.White
-        Me.Led6.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led6.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led6.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led6.Location = New System.Drawing.Point(467, 331)
         Me.Led6.Name = "Led6"
@@ -649,7 +649,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe4
         '
         Me.ledTTLe4.BackColor = System.Drawing.Color.White
-        Me.ledTTLe4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe4.Location = New System.Drawing.Point(321, 125)
         Me.ledTTLe4.Name = "ledTTLe4"
@@ -661,7 +661,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led5
         '
         Me.Led5.BackColor = System.Drawing.Color.White
-        Me.Led5.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led5.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led5.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led5.Location = New System.Drawing.Point(490, 331)
         Me.Led5.Name = "Led5"
@@ -673,7 +673,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe3
         '
         Me.ledTTLe3.BackColor = System.Drawing.Color.White
-        Me.ledTTLe3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe3.Location = New System.Drawing.Point(344, 125)
         Me.ledTTLe3.Name = "ledTTLe3"
@@ -685,7 +685,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led4
         '
         Me.Led4.BackColor = System.Drawing.Color.White
-        Me.Led4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led4.Location = New System.Drawing.Point(514, 331)
         Me.Led4.Name = "Led4"
@@ -697,7 +697,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe2
         '
         Me.ledTTLe2.BackColor = System.Drawing.Color.White
-        Me.ledTTLe2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe2.Location = New System.Drawing.Point(368, 125)
         Me.ledTTLe2.Name = "ledTTLe2"
@@ -709,7 +709,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led3
         '
         Me.Led3.BackColor = System.Drawing.Color.White
-        Me.Led3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led3.Location = New System.Drawing.Point(538, 331)
         Me.Led3.Name = "Led3"
@@ -721,7 +721,7 @@ Partial Class frmEGPluseTrainTTLe
         'ledTTLe1
         '
         Me.ledTTLe1.BackColor = System.Drawing.Color.White
-        Me.ledTTLe1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTLe1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTLe1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTLe1.Location = New System.Drawing.Point(392, 125)
         Me.ledTTLe1.Name = "ledTTLe1"
@@ -733,7 +733,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led2
         '
         Me.Led2.BackColor = System.Drawing.Color.White
-        Me.Led2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led2.Location = New System.Drawing.Point(562, 331)
         Me.Led2.Name = "Led2"
@@ -745,7 +745,7 @@ Partial Class frmEGPluseTrainTTLe
         'Led1
         '
         Me.Led1.BackColor = System.Drawing.Color.White
-        Me.Led1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.Led1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.Led1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.Led1.Location = New System.Drawing.Point(586, 331)
         Me.Led1.Name = "Led1"

@@ -92,7 +92,7 @@ Partial Class frmOutputLineCheck
         '
         'ledASC1
         '
-        Me.ledASC1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC1.Location = New System.Drawing.Point(437, -1)
         Me.ledASC1.Name = "ledASC1"
@@ -113,7 +113,7 @@ Partial Class frmOutputLineCheck
         '
         'ledASC2
         '
-        Me.ledASC2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC2.Location = New System.Drawing.Point(414, -1)
         Me.ledASC2.Name = "ledASC2"
@@ -124,7 +124,7 @@ Partial Class frmOutputLineCheck
         '
         'ledASC3
         '
-        Me.ledASC3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC3.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC3.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC3.Location = New System.Drawing.Point(391, -1)
         Me.ledASC3.Name = "ledASC3"
@@ -135,7 +135,7 @@ Partial Class frmOutputLineCheck
         '
         'ledASC4
         '
-        Me.ledASC4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledASC4.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledASC4.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledASC4.Location = New System.Drawing.Point(368, -1)
         Me.ledASC4.Name = "ledASC4"
@@ -146,7 +146,7 @@ Partial Class frmOutputLineCheck
         '
         'ledAud1
         '
-        Me.ledAud1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledAud1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledAud1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledAud1.Location = New System.Drawing.Point(345, -1)
         Me.ledAud1.Name = "ledAud1"
@@ -157,7 +157,7 @@ Partial Class frmOutputLineCheck
         '
         'ledAud2
         '
-        Me.ledAud2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledAud2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledAud2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledAud2.Location = New System.Drawing.Point(322, -1)
         Me.ledAud2.Name = "ledAud2"
@@ -168,7 +168,7 @@ Partial Class frmOutputLineCheck
         '
         'ledTTL1
         '
-        Me.ledTTL1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTL1.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTL1.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTL1.Location = New System.Drawing.Point(299, -1)
         Me.ledTTL1.Name = "ledTTL1"
@@ -179,7 +179,7 @@ Partial Class frmOutputLineCheck
         '
         'ledTTL2
         '
-        Me.ledTTL2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.Indicator
+        Me.ledTTL2.InteractionMode = NationalInstruments.UI.BooleanInteractionMode.SwitchWhenPressed
         Me.ledTTL2.LedStyle = NationalInstruments.UI.LedStyle.Round3D
         Me.ledTTL2.Location = New System.Drawing.Point(276, -1)
         Me.ledTTL2.Name = "ledTTL2"

@@ -1,7 +1,7 @@
 ' Stand-in for the JALROTEC timing unit: the command interpreter and the runs it carries out.
 ' Lines of the unit, by index: 0-19 are the characters of a main record (Keypad 4..1, Opto 4..1,
 ' TTL in 2, 1, Mic 2, 1, Act close 4..1, TTL out 2, 1, Sounder 2, 1), 20-35 those of a TTLe record
-' (TTLe in 8..1, TTLe out 8..1). Times are microseconds from the run command.
+' (TTLe in 8..1, TTLe out 8..1). Times are microseconds from the run command (or from ECHO, the input check).
 Imports System.Diagnostics
 
 Friend Class Unit
@@ -102,6 +102,16 @@ Friend Class Unit
                 Send(strFirmware & ";" & vbLf)
             Case "ECHO"
                 Send("HELO;" & vbLf)
+                ' The input check: each change of the inputs in the stimulus file follows as a main
+                ' and a TTLe record, timed from now, until a break.
+                Dim blnState(35) As Boolean
+                For Each objChanges As IGrouping(Of Long, Run.Change) In ReadStimuli().GroupBy(Function(c) c.Time)
+                    For Each objChange As Run.Change In objChanges
+                        blnState(objChange.Line) = objChange.Value
+                    Next
+                    Dim strState As String = Run.StateText(blnState), strTime As String = objChanges.Key.ToString("000000000000")
+                    Later(CInt(objChanges.Key \ 1000), strState.Substring(0, 20) & strTime & ";" & vbLf & "TTLE" & strState.Substring(20) & strTime & ";" & vbLf)
+                Next
             Case "GEPV"
                 Send(String.Join(",", intThresholds.Select(Function(v) v.ToString("000"))) & ";" & vbLf)
             Case "SEPV"

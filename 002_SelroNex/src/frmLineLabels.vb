@@ -4,7 +4,6 @@
 Public Class frmLineLabels
 
     Private Sub frmLineLabels_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 
@@ -57,7 +56,6 @@ Public Class frmLineLabels
     ''' descriptions.
     ''' </summary>
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 
@@ -105,7 +103,6 @@ Public Class frmLineLabels
         strRTLKeypad2Description = CStr(sprLineLabels.Item(1, 17).Value)
         strRTLKeypad3Description = CStr(sprLineLabels.Item(1, 18).Value)
         strRTLKeypad4Description = CStr(sprLineLabels.Item(1, 19).Value)
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 

@@ -33,7 +33,7 @@ Partial Public Class frmScopeNEW
                 Case 4 To 5
                     frmMain.lblCursorA.Text = "Cursor A: " & mSecToHMS(ScatterGraph.Cursors(0).XPosition) & " (" & CType(yAxis.CustomDivisions(1), ScaleCustomDivision).Text & ")"
                     frmMain.lblCursorA.ForeColor = CType(yAxis.CustomDivisions(1), ScaleCustomDivision).LabelForeColor
-                Case 7 To 7
+                Case 7 To 8
                     frmMain.lblCursorA.Text = "Cursor A: " & mSecToHMS(ScatterGraph.Cursors(0).XPosition) & " (" & CType(yAxis.CustomDivisions(2), ScaleCustomDivision).Text & ")"
                     frmMain.lblCursorA.ForeColor = CType(yAxis.CustomDivisions(2), ScaleCustomDivision).LabelForeColor
                 Case 10 To 11
@@ -124,7 +124,7 @@ Partial Public Class frmScopeNEW
                 Case 4 To 5
                     frmMain.lblCursorA.Text = "Cursor A: " & mSecToHMS(ScatterGraph.Cursors(1).XPosition) & " (" & CType(yAxis.CustomDivisions(1), ScaleCustomDivision).Text & ")"
                     frmMain.lblCursorA.ForeColor = CType(yAxis.CustomDivisions(1), ScaleCustomDivision).LabelForeColor
-                Case 7 To 7
+                Case 7 To 8
                     frmMain.lblCursorA.Text = "Cursor A: " & mSecToHMS(ScatterGraph.Cursors(1).XPosition) & " (" & CType(yAxis.CustomDivisions(2), ScaleCustomDivision).Text & ")"
                     frmMain.lblCursorA.ForeColor = CType(yAxis.CustomDivisions(2), ScaleCustomDivision).LabelForeColor
                 Case 10 To 11
@@ -192,7 +192,7 @@ Partial Public Class frmScopeNEW
                 Case 4 To 5
                     frmMain.lblCursorB.Text = "Cursor B: " & mSecToHMS(ScatterGraph.Cursors(2).XPosition) & " (" & CType(yAxis.CustomDivisions(1), ScaleCustomDivision).Text & ")"
                     frmMain.lblCursorB.ForeColor = CType(yAxis.CustomDivisions(1), ScaleCustomDivision).LabelForeColor
-                Case 7 To 7
+                Case 7 To 8
                     frmMain.lblCursorB.Text = "Cursor B: " & mSecToHMS(ScatterGraph.Cursors(2).XPosition) & " (" & CType(yAxis.CustomDivisions(2), ScaleCustomDivision).Text & ")"
                     frmMain.lblCursorB.ForeColor = CType(yAxis.CustomDivisions(2), ScaleCustomDivision).LabelForeColor
                 Case 10 To 11

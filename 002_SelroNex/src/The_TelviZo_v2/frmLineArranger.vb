@@ -260,7 +260,6 @@ Partial Public Class frmLineArranger
             If ctrl = strScopeLineLabelConfig(counter) Then strRTLKeypad4Description = strScopeLineDescriptionConfig(counter)
         Next counter
 
-        Me.DestroyHandle()
         Me.Close()
 
     End Sub
@@ -295,7 +294,6 @@ Partial Public Class frmLineArranger
         ' Preview and Done.
         frmScopeNEW.CheckLineLabelColour()
         frmScopeNEW.ScopePlot()
-        Me.DestroyHandle()
         Me.Close()
     End Sub
 

@@ -1,0 +1,102 @@
+''' <summary>The analysis windows on the hand-made capture: logic analyser, analysis sheet, graph, line labels and arranger.</summary>
+Public Class AnalysisTests
+
+    ''' <summary>The settings the program loads at its start, which the line tables come from.</summary>
+    Public Sub New()
+        LoadConfigSettings()
+        strJALROTECMode = "BBTKv2PRO"
+    End Sub
+
+    ''' <summary>Moves the mouse over the logic analyser, as dragging a cursor does.</summary>
+    Private Shared Sub MoveOverScope()
+        GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.frmScopeNEW.ScatterGraph, New Object() {New MouseEventArgs(MouseButtons.Left, 0, 10, 10, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub CursorsNameTheLineAndMeasureBetweenThem()
+        CaptureFileTests.OpenCapture(DataFile("capture.rtl"))
+        Dim objScope As frmScopeNEW = Forms.frmScopeNEW
+        objScope.Show()
+        objScope.MeasureToolStripMenuItem.PerformClick()
+        ' A on Keypad 2's trace (its band is 7 to 8), B on Opto 1's, 1.25 ms apart.
+        objScope.ScatterGraph.Cursors(1).XPosition = 1
+        objScope.ScatterGraph.Cursors(1).YPosition = 7.5
+        objScope.ScatterGraph.Cursors(2).XPosition = 2.25
+        objScope.ScatterGraph.Cursors(2).YPosition = 22
+        MoveOverScope()
+        Assert.Equal("Cursor A: 00:00:00.001 (Keypad 2)", Forms.frmMain.lblCursorA.Text)
+        Assert.EndsWith("(Opto 1)", Forms.frmMain.lblCursorB.Text)
+        Assert.Equal("Measure: 00:00:00.001", Forms.frmMain.lblMeasure.Text)
+        objScope.Close()
+    End Sub
+
+    <Fact>
+    Public Sub HighlightInDataMarksTheCursorsChangeInTheAnalysisSheet()
+        CaptureFileTests.OpenCapture(DataFile("capture.rtl"))
+        Dim objScope As frmScopeNEW = Forms.frmScopeNEW
+        objScope.Show()
+        objScope.CursorToolStripMenuItem.PerformClick()
+        ' Keypad 1 (band 10 to 11) goes on at 1 ms: its onset is the first cell of analysis column 9.
+        objScope.ScatterGraph.Cursors(0).XPosition = 1
+        objScope.ScatterGraph.Cursors(0).YPosition = 10.5
+        objScope.HighlightInDataToolStripMenuItem.PerformClick()
+        Dim objSheet As FarPoint.Win.Spread.SheetView = Forms.frmAnalysis.fpLineByLine.Sheets(0)
+        Assert.Equal("1.00", objSheet.Cells(0, 9).Text)
+        Assert.Equal(objScope.ScatterPlot4.LineColor, objSheet.Cells(0, 9).BackColor)
+        objScope.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ArrangedLineReplacesTheRowsSignal()
+        AnswerMessageBoxes(DialogResult.OK)
+        CaptureFileTests.OpenCapture(DataFile("capture.rtl"))
+        InDialog(Forms.frmScopeNEW.LineArrangerToolStripMenuItem, Function() Forms.frmLineArranger,
+                 Sub()
+                     Forms.frmLineArranger.cboCustomDiv0.Text = "Opto 1"
+                     Forms.frmLineArranger.cmdDone.PerformClick()
+                 End Sub)
+        Assert.Equal("Opto 1", Forms.frmScopeNEW.yAxis.CustomDivisions(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub RelabelledLineKeepsItsDescription()
+        AnswerMessageBoxes(DialogResult.Yes)
+        CaptureFileTests.OpenCapture(DataFile("capture.rtl"))
+        Assert.Equal("Keypad1 line", strRTLKeypad1Description)
+        InDialog(Forms.frmMain.LabelBBTKInputOutputLinesToolStripMenuItem, Function() Forms.frmLineLabels,
+                 Sub()
+                     Dim objLabels As frmLineLabels = Forms.frmLineLabels
+                     objLabels.sprLineLabels.Item(1, 16).Value = "Left hand"
+                     objLabels.cmdSet.PerformClick()
+                 End Sub)
+        Assert.Equal("Left hand", strRTLKeypad1Description)
+        ' Restoring the defaults gives the line the configured description again.
+        InDialog(Forms.frmMain.LabelBBTKInputOutputLinesToolStripMenuItem, Function() Forms.frmLineLabels,
+                 Sub()
+                     Forms.frmLineLabels.cmdBBTK.PerformClick()
+                     Forms.frmLineLabels.cmdSet.PerformClick()
+                 End Sub)
+        Assert.NotEqual("Left hand", strRTLKeypad1Description)
+        Assert.False(String.IsNullOrEmpty(strRTLKeypad1Description))
+    End Sub
+
+    <Fact>
+    Public Sub SelectedColumnIsGraphedAndExported()
+        AnswerMessageBoxes(DialogResult.OK)
+        CaptureFileTests.OpenCapture(DataFile("capture.rtl"))
+        Dim strImage As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".png")
+        ' Keypad 1's onsets (column 9): one, and the empty row below.
+        Forms.frmAnalysis.fpLineByLine.ActiveSheet.ClearSelection()
+        Forms.frmAnalysis.fpLineByLine.ActiveSheet.AddSelection(0, 9, 2, 1)
+        InDialog(Forms.frmAnalysis.GraphSelectedLineChangesToolStripMenuItem, Function() Forms.frmGraph,
+                 Sub()
+                     AnswerFileDialog(strImage)
+                     Forms.frmGraph.ExportGraphToImageToolStripMenuItem.PerformClick()
+                     Forms.frmGraph.Close()
+                 End Sub)
+        Assert.Equal(1, intGraphDataMax)
+        Assert.Equal(1.0, dblYGraphData(1))
+        Assert.Equal({&H89, &H50, &H4E, &H47}, File.ReadAllBytes(strImage).Take(4).Select(Function(b) CInt(b)))
+    End Sub
+
+End Class

@@ -75,4 +75,32 @@ Public Class LineCheckTests
         objCheck.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub EliteChecksShowTheTTLeInputsAndSetTheTTLeOutputs()
+        Using objUnit As New UnitStandIn("300000 TTLeIn3 1")
+            AnswerMessageBoxes(DialogResult.OK)
+            EliteMode()
+            CloseWhenShown(Function() Forms.frmRotaryEncoder)
+            InDialog(Forms.frmMain.EliteInputLineCheckToolStripMenuItem, Function() Forms.frmInputLineCheckTTLe,
+                     Sub()
+                         Assert.True(WaitFor(Function() Forms.frmInputLineCheckTTLe.ledTTLe3.Value, 5))
+                         Assert.False(Forms.frmInputLineCheckTTLe.ledTTLe2.Value)
+                         Forms.frmInputLineCheckTTLe.cmdDone.PerformClick()
+                     End Sub)
+            EliteMode()
+            CloseWhenShown(Function() Forms.frmRotaryEncoder)
+            InDialog(Forms.frmMain.EliteOutputLineCheckToolStripMenuItem, Function() Forms.frmOutputLineCheckTTLe,
+                     Sub()
+                         Dim objCheck As frmOutputLineCheckTTLe = Forms.frmOutputLineCheckTTLe
+                         Assert.True(WaitFor(Function() objCheck.txtBitPattern.Text = "0000000000000000", 5))
+                         Click(objCheck.ledTTLeOut1)
+                         Assert.True(WaitFor(Function() objUnit.Log.Contains("OUT - "), 5))
+                         objCheck.Close()
+                     End Sub)
+            Assert.Contains("CMD OCTL", objUnit.Log)
+            ' TTLe out 1 is the last of the 36 lines.
+            Assert.Contains("CMD 0000000000000001" & vbLf & "OUT - 000000000000000000000000000000000001", objUnit.Log)
+        End Using
+    End Sub
+
 End Class

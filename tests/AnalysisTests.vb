@@ -94,6 +94,7 @@ Public Class AnalysisTests
                      Forms.frmGraph.ExportGraphToImageToolStripMenuItem.PerformClick()
                      Forms.frmGraph.Close()
                  End Sub)
+        Forms.frmAnalysis.fpLineByLine.ActiveSheet.ClearSelection()
         Assert.Equal(1, intGraphDataMax)
         Assert.Equal(1.0, dblYGraphData(1))
         Assert.Equal({&H89, &H50, &H4E, &H47}, File.ReadAllBytes(strImage).Take(4).Select(Function(b) CInt(b)))

@@ -36,13 +36,22 @@ Public Class OptionsTests
     Public Sub ComPortCheckFindsTheUnitAndTheConsoleReadsItsFirmware()
         Using objUnit As New UnitStandIn()
             Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
-            InDialog(Forms.frmMain.OptionsToolStripMenuItem, Function() Forms.frmOptions,
-                     Sub()
-                         Forms.frmOptions.cboComPort.Text = objUnit.Link
-                         Forms.frmOptions.cmdCheck.PerformClick()
-                         Forms.frmOptions.cmdCancel.PerformClick()
-                     End Sub)
+            Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("JALROTECSerialPort").Value
+            Try
+                InDialog(Forms.frmMain.OptionsToolStripMenuItem, Function() Forms.frmOptions,
+                         Sub()
+                             Forms.frmOptions.tabOptions.SelectedTab = Forms.frmOptions.BBTK
+                             Forms.frmOptions.cboComPort.Text = objUnit.Link
+                             Forms.frmOptions.cmdCheck.PerformClick()
+                             Forms.frmOptions.cmdApply.PerformClick()
+                             Forms.frmOptions.cmdOK.PerformClick()
+                         End Sub)
+            Finally
+                SaveConfigSettings("JALROTECSerialPort", strSaved)
+            End Try
             Assert.Contains(lstMessages, Function(m) m.StartsWith("BBTK Detected: ") AndAlso m.Contains(objUnit.Link))
+            ' The port applied is the one the program now uses.
+            Assert.Equal(objUnit.Link, strCOMPort)
             Dim strFirmware As String = Nothing
             InDialog(Forms.frmMain.DEBUGToolStripMenuItem, Function() Forms.frmDebugTest,
                      Sub()

@@ -152,6 +152,12 @@ Namespace FarPoint.Win.Spread
             Return objCell
         End Function
 
+        Friend Sub RemoveRowsFrom(ByVal row As Integer)
+            For Each lngKey As Long In objCells.Keys.Where(Function(k) (k >> 32) >= row).ToList
+                objCells.Remove(lngKey)
+            Next
+        End Sub
+
         Friend Sub Clear(ByVal row As Integer, ByVal column As Integer, ByVal rowCount As Integer, ByVal columnCount As Integer)
             For r As Integer = row To row + rowCount - 1
                 For c As Integer = column To column + columnCount - 1
@@ -259,6 +265,8 @@ Namespace FarPoint.Win.Spread
                 Return intRowCount
             End Get
             Set(ByVal value As Integer)
+                ' Rows cut off lose what they held, as in a spreadsheet.
+                If value < intRowCount Then objCells.RemoveRowsFrom(Math.Max(0, value))
                 intRowCount = Math.Max(0, value)
                 Changed()
             End Set

@@ -37,6 +37,7 @@ Public Class OptionsTests
         Using objUnit As New UnitStandIn()
             Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
             Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("JALROTECSerialPort").Value
+            Dim strFirmware As String = Nothing
             Try
                 InDialog(Forms.frmMain.OptionsToolStripMenuItem, Function() Forms.frmOptions,
                          Sub()
@@ -46,21 +47,20 @@ Public Class OptionsTests
                              Forms.frmOptions.cmdApply.PerformClick()
                              Forms.frmOptions.cmdOK.PerformClick()
                          End Sub)
+                Assert.Contains(lstMessages, Function(m) m.StartsWith("BBTK Detected: ") AndAlso m.Contains(objUnit.Link))
+                ' The port applied is the one the program now uses, and the one the console reads back.
+                Assert.Equal(objUnit.Link, strCOMPort)
+                InDialog(Forms.frmMain.DEBUGToolStripMenuItem, Function() Forms.frmDebugTest,
+                         Sub()
+                             Forms.frmDebugTest.txtSend.Text = "FIRM"
+                             Forms.frmDebugTest.cmdSend.PerformClick()
+                             WaitFor(Function() Forms.frmDebugTest.rtbReceived.Text.Contains(";"), 5)
+                             strFirmware = Forms.frmDebugTest.rtbReceived.Text
+                             Forms.frmDebugTest.cmdDone.PerformClick()
+                         End Sub)
             Finally
                 SaveConfigSettings("JALROTECSerialPort", strSaved)
             End Try
-            Assert.Contains(lstMessages, Function(m) m.StartsWith("BBTK Detected: ") AndAlso m.Contains(objUnit.Link))
-            ' The port applied is the one the program now uses.
-            Assert.Equal(objUnit.Link, strCOMPort)
-            Dim strFirmware As String = Nothing
-            InDialog(Forms.frmMain.DEBUGToolStripMenuItem, Function() Forms.frmDebugTest,
-                     Sub()
-                         Forms.frmDebugTest.txtSend.Text = "FIRM"
-                         Forms.frmDebugTest.cmdSend.PerformClick()
-                         WaitFor(Function() Forms.frmDebugTest.rtbReceived.Text.Contains(";"), 5)
-                         strFirmware = Forms.frmDebugTest.rtbReceived.Text
-                         Forms.frmDebugTest.cmdDone.PerformClick()
-                     End Sub)
             Assert.StartsWith("20160301;", strFirmware)
         End Using
     End Sub

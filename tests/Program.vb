@@ -61,23 +61,43 @@ Friend Module Ui
         objTimer.Start()
         objGuard.Start()
         Forms.frmMain.Show()
-        objItem.PerformClick()
-        objGuard.Stop()
-        objTimer.Stop()
+        Try
+            objItem.PerformClick()
+        Finally
+            objGuard.Stop()
+            objTimer.Stop()
+        End Try
         Assert.True(blnShown, objItem.Text & " opened nothing.")
         If objError IsNot Nothing Then Throw New Exception("In the dialog: " & objError.Message, objError)
         Assert.True(Forms.frmMain.Enabled)
         Forms.frmMain.Close()
-        strInterfaceType = "BBTKv2PRO"
-        strJALROTECMode = "BBTKv2PRO"
+        ProMode()
     End Sub
 
-    ''' <summary>Shows the main window as an Elite unit leaves it: the Elite modules enabled (InDialog goes back to Pro).</summary>
+    ''' <summary>
+    ''' Starts the program in Elite mode as its user does: StartupMode BBTKv2ELITE in the config, then the
+    ''' splash, until the main window shows (InDialog goes back to Pro). The unit stand-in stays the port in use.
+    ''' </summary>
     Friend Sub EliteMode()
-        strInterfaceType = "BBTKv2ELITE"
-        strJALROTECMode = "BBTKv2ELITE"
-        Forms.frmMain.Show()
-        Forms.frmRawData.Show_Interface_For_BBTK_Type()
+        Dim strPort As String = strCOMPort, booConnected As Boolean = booCOMPortOrJALROTECConnected
+        SaveConfigSettings("StartupMode", "BBTKv2ELITE")
+        Try
+            Forms.frmSplash.Show()
+            Assert.True(WaitFor(Function() Forms.frmMain.Visible, 15))
+        Finally
+            SaveConfigSettings("StartupMode", "BBTKv2PRO")
+            Forms.frmSplash.Close()
+        End Try
+        strCOMPort = strPort
+        booCOMPortOrJALROTECConnected = booConnected
+    End Sub
+
+    ''' <summary>Back to Pro, the shipped startup mode, for the next test.</summary>
+    Friend Sub ProMode()
+        strJALROTECMode = "BBTKv2PRO"
+        strInterfaceType = strJALROTECMode
+        strStartupJALROTECMode = strJALROTECMode
+        strLastIterfaceType = strJALROTECMode
     End Sub
 
     ''' <summary>Closes the window (e.g. the threshold manager a module hands over to) as soon as it shows.</summary>

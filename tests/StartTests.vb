@@ -11,6 +11,10 @@ Public Class StartTests
         Assert.True(WaitFor(Function() Not objSplash.Visible, 15))
         Assert.True(Forms.frmMain.Visible)
         Assert.Equal("Keypad 4", Forms.frmScopeNEW.yAxis.CustomDivisions(0).Text)
+        ' A Pro unit: no Elite modules, no TTLe sheet.
+        Assert.False(Forms.frmMain.EliteEventGenerationEGToolStripMenuItem.Enabled)
+        Forms.frmMain.DefaultPositonsToolStripMenuItem.PerformClick()
+        Assert.False(Forms.frmRawData.fpRawDataTTL.Visible)
         Forms.frmMain.Close()
     End Sub
 
@@ -60,15 +64,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub EliteModeEnablesTheEliteModules()
+    Public Sub EliteStartupModeEnablesTheEliteModulesAndShowsTheTTLeSheet()
+        EliteMode()
         Dim objMain As frmMain = Forms.frmMain
-        Assert.False(objMain.EliteEventGenerationEGToolStripMenuItem.Enabled)
-        strInterfaceType = "BBTKv2ELITE"
-        Forms.frmRawData.Show_Interface_For_BBTK_Type()
         Assert.True(objMain.EliteEventGenerationEGToolStripMenuItem.Enabled)
         Assert.True(objMain.EliteInputLineCheckToolStripMenuItem.Enabled)
-        strInterfaceType = "BBTKv2PRO"
+        Assert.True(objMain.ExportRawTTLeDataToTABFileToolStripMenuItem.Enabled)
+        objMain.DefaultPositonsToolStripMenuItem.PerformClick()
+        Assert.True(Forms.frmRawData.fpRawDataTTL.Visible)
         objMain.Close()
+        ProMode()
     End Sub
 
     <Fact>

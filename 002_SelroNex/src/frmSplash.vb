@@ -51,6 +51,8 @@ Public Class frmSplash
         If intSplashCount = 5000 Then
             tmrSplash.Enabled = False
             comPort.Close()
+            ' The menus and raw sheets are set for the startup mode (CheckInterfaceType acts only on a change).
+            frmRawData.Show_Interface_For_BBTK_Type()
             frmMain.CheckInterfaceType()
             ' The logic analyser starts with the default line labels, as after File > New.
             frmScopeNEW.Format_Y_axis()

@@ -25,4 +25,26 @@ Public Class UnitTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WhatTheUnitSentWhileThePortWasClosedIsNotReadAsTheNextReply()
+        ' The splash starts the unit's input check (ECHO;) and closes the port at 5 s; the change at 6 s reaches a closed port.
+        Using objUnit As New UnitStandIn("6000000 Opto1 1")
+            Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
+            Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("JALROTECSerialPort").Value
+            SaveConfigSettings("JALROTECSerialPort", objUnit.Link)
+            Try
+                Forms.frmSplash.Show()
+                Assert.True(WaitFor(Function() Forms.frmMain.Visible, 20))
+            Finally
+                SaveConfigSettings("JALROTECSerialPort", strSaved)
+                Forms.frmSplash.Close()
+            End Try
+            Assert.Contains("CMD ECHO;", objUnit.Log)
+            WaitFor(Function() False, 9)
+            Forms.frmMain.AboutHardwareToolStripMenuItem.PerformClick()
+            Assert.Contains("Firmware version: 20160301", lstMessages.Last)
+            Forms.frmMain.Close()
+        End Using
+    End Sub
+
 End Class

@@ -3,6 +3,7 @@
 ' Only the members the program uses. It opens PortName as a device file (the timing unit's stand-in
 ' links its pseudo-terminal there), reads it on a thread and raises DataReceived on the thread that
 ' opened the port; Write and Close never wait for a handler. A break reaches the unit as a NUL byte.
+' What the unit sent while the port was closed is dropped when it is opened.
 Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 Imports System.Text
@@ -14,7 +15,7 @@ Namespace Global.System.IO.Ports
         Inherits Component
 
         Private Const O_RDWR As Integer = 2, O_NOCTTY As Integer = &H100, O_NONBLOCK As Integer = &H800
-        Private Const POLLIN As Short = 1
+        Private Const POLLIN As Short = 1, TCIFLUSH As Integer = 0
         Private ReadOnly objQueue As New StringBuilder
         Private intHandle As Integer = -1
         Private intGeneration As Integer
@@ -61,6 +62,8 @@ Namespace Global.System.IO.Ports
             If IsOpen Then Throw New InvalidOperationException("The port is already open.")
             Dim intFile As Integer = Native.OpenFile(PortName, O_RDWR Or O_NOCTTY Or O_NONBLOCK)
             If intFile < 0 Then Throw New IOException("The port '" & PortName & "' does not exist or cannot be opened.")
+            ' What the unit sent while the port was closed is lost, as on a serial line.
+            Native.FlushInput(intFile, TCIFLUSH)
             intHandle = intFile
             intGeneration += 1
             objContext = SynchronizationContext.Current
@@ -177,6 +180,10 @@ Namespace Global.System.IO.Ports
 
             <DllImport("libc", EntryPoint:="write", SetLastError:=True)>
             Friend Shared Function WriteFile(ByVal fd As Integer, ByVal buffer() As Byte, ByVal count As IntPtr) As IntPtr
+            End Function
+
+            <DllImport("libc", EntryPoint:="tcflush")>
+            Friend Shared Function FlushInput(ByVal fd As Integer, ByVal queue As Integer) As Integer
             End Function
 
             <DllImport("libc", EntryPoint:="poll")>

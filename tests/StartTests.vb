@@ -77,6 +77,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ProblemStepsRecorderStartsAndTheProgramGoesOn()
+        Dim objMain As frmMain = Forms.frmMain
+        objMain.Show()
+        objMain.PSRToolStripMenuItem.PerformClick()
+        ' Mono names every program it runs mono-sgen: the recorder is found by its command line.
+        Dim isRunning As Func(Of String, Boolean) = Function(strCommand)
+                                                        Using objCheck As Process = Process.Start(New ProcessStartInfo(strCommand, "-f psr.exe") With {.UseShellExecute = False})
+                                                            objCheck.WaitForExit()
+                                                            Return objCheck.ExitCode = 0
+                                                        End Using
+                                                    End Function
+        Assert.True(WaitFor(Function() isRunning("pgrep"), 10))
+        Assert.True(objMain.Visible)
+        objMain.Close()
+        isRunning("pkill")
+    End Sub
+
+    <Fact>
     Public Sub EveryFormOpens()
         ' The splash starts the program (tested above); the summary report reads its template beside the exe.
         For Each objType As Type In GetType(frmMain).Assembly.GetTypes.Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso t.Name <> "frmSplash" AndAlso t.Name <> "frmSummaryReport")

@@ -4,7 +4,7 @@
 # beside the running exe as it does when installed.
 set -eo pipefail
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all ALSA_CONFIG_PATH="$PWD/.ci/asound-null.conf"
+export MONO_IOMAP=all ALSA_CONFIG_PATH="$PWD/.ci/asound-null.conf" PATH="$PWD/stubs/StepsRecorder/bin/Release/net48:$PATH"
 dotnet build tests/Tests.vbproj -c Release -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472"
 cp "$runner"/xunit.console.exe* "$runner"/xunit.runner.*.dll tests/bin/Release/net48/

@@ -100,4 +100,33 @@ Public Class AnalysisTests
         Assert.Equal({&H89, &H50, &H4E, &H47}, File.ReadAllBytes(strImage).Take(4).Select(Function(b) CInt(b)))
     End Sub
 
+    <Fact>
+    Public Sub ViewSettingShowsAtOnceAndThePlotCopiesAsAnImage()
+        CaptureFileTests.OpenCapture(DataFile("capture.rtl"))
+        Dim objGraph As NationalInstruments.UI.WindowsForms.ScatterGraph = Forms.frmScopeNEW.ScatterGraph
+        Forms.frmScopeNEW.Show()
+        ' A corner of the plot area, as the screen shows it.
+        Dim getCorner As Func(Of Color) = Function()
+                                              Using objScreen As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(objScreen)
+                                                  g.CopyFromScreen(objGraph.PointToScreen(New Point(objGraph.Width - 12, 6)), Point.Empty, New Size(1, 1))
+                                                  Return objScreen.GetPixel(0, 0)
+                                              End Using
+                                          End Function
+        Assert.True(WaitFor(Function() getCorner().ToArgb = Color.Black.ToArgb, 5))
+        Forms.frmMain.PlotWhiteToolStripMenuItem.PerformClick()
+        Assert.True(WaitFor(Function() getCorner().ToArgb = Color.White.ToArgb, 5))
+        Forms.frmMain.PlotBlackDefaultToolStripMenuItem.PerformClick()
+        ' Another program pastes the copy while this one answers its request (Mono hands the image out serialized).
+        Forms.frmMain.CopyOscilloscpePlotToClipboardToolStripMenuItem.PerformClick()
+        Dim objPaste As Process = Process.Start(New ProcessStartInfo("xclip", "-o -selection clipboard -t BITMAP") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim objPasted As New MemoryStream
+        Dim objRead As Threading.Tasks.Task = objPaste.StandardOutput.BaseStream.CopyToAsync(objPasted)
+        Assert.True(WaitFor(Function() objRead.IsCompleted, 10))
+        objPasted.Position = 0
+        Dim objPlot As Bitmap = CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(objPasted), Bitmap)
+        Assert.Equal(objGraph.Width, objPlot.Width)
+        Assert.Equal(Color.Black.ToArgb, objPlot.GetPixel(objGraph.Width - 12, 6).ToArgb)
+        Forms.frmScopeNEW.Close()
+    End Sub
+
 End Class

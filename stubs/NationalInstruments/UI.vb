@@ -198,7 +198,17 @@ Namespace NationalInstruments.UI
         Public Property XAxis As XAxis
         Public Property YAxis As YAxis
         Public Property LineStep As LineStep
-        Public Property LineWidth As Single = 1
+        Private sngLineWidth As Single = 1
+
+        Public Property LineWidth As Single
+            Get
+                Return sngLineWidth
+            End Get
+            Set(ByVal value As Single)
+                sngLineWidth = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
 
         ''' <summary>The colour the owning graph's colour generator gave this plot.</summary>
         Public ReadOnly Property LineColor As Color
@@ -257,7 +267,18 @@ Namespace NationalInstruments.UI
         Public Property Plot As XYPlot
         Public Property SnapMode As CursorSnapMode
         Public Property Color As Color = Color.Red
-        Public Property LineWidth As Single = 1
+        Private sngLineWidth As Single = 1
+
+        Public Property LineWidth As Single
+            Get
+                Return sngLineWidth
+            End Get
+            Set(ByVal value As Single)
+                sngLineWidth = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
+
         Public Property PointSize As Size
         Public Property LabelVisible As Boolean
 

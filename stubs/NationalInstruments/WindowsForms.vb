@@ -145,7 +145,17 @@ Namespace NationalInstruments.UI.WindowsForms
         Public Property UseColorGenerator As Boolean
         Public Property ZoomAnimation As Boolean
         Public Property InteractionModeDefault As GraphDefaultInteractionMode
-        Public Property PlotAreaColor As Color = Color.Black
+        Private colPlotArea As Color = Color.Black
+
+        Public Property PlotAreaColor As Color
+            Get
+                Return colPlotArea
+            End Get
+            Set(ByVal value As Color)
+                colPlotArea = value
+                Invalidate()
+            End Set
+        End Property
 
         Public Event PlotDataChanged(ByVal sender As Object, ByVal e As XYPlotDataChangedEventArgs)
 
@@ -242,10 +252,9 @@ Namespace NationalInstruments.UI.WindowsForms
             End Using
         End Sub
 
+        ''' <summary>The image stays undisposed: the clipboard hands it out only when another program pastes it.</summary>
         Public Sub ToClipboard()
-            Using objImage As Bitmap = RenderImage()
-                Clipboard.SetImage(objImage)
-            End Using
+            Clipboard.SetImage(RenderImage())
         End Sub
 
         Private Function RenderImage() As Bitmap

@@ -75,18 +75,27 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Starts the program in Elite mode as its user does: StartupMode BBTKv2ELITE in the config, then the
-    ''' splash, until the main window shows (InDialog goes back to Pro). The unit stand-in stays the port in use.
+    ''' Starts the program as its user does: the splash, until the main window shows. The automatic update
+    ''' check the splash schedules a minute later is stopped: a closed main window's timers run on in a test.
     ''' </summary>
+    Friend Sub StartProgram()
+        Try
+            Forms.frmSplash.Show()
+            Assert.True(WaitFor(Function() Forms.frmMain.Visible, 20))
+        Finally
+            Forms.frmMain.tmrStartup.Enabled = False
+            Forms.frmSplash.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Starts the program with StartupMode BBTKv2ELITE (InDialog goes back to Pro); the unit stand-in stays the port in use.</summary>
     Friend Sub EliteMode()
         Dim strPort As String = strCOMPort, booConnected As Boolean = booCOMPortOrJALROTECConnected
         SaveConfigSettings("StartupMode", "BBTKv2ELITE")
         Try
-            Forms.frmSplash.Show()
-            Assert.True(WaitFor(Function() Forms.frmMain.Visible, 15))
+            StartProgram()
         Finally
             SaveConfigSettings("StartupMode", "BBTKv2PRO")
-            Forms.frmSplash.Close()
         End Try
         strCOMPort = strPort
         booCOMPortOrJALROTECConnected = booConnected

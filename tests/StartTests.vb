@@ -10,6 +10,7 @@ Public Class StartTests
         Assert.Equal("BBTKv2PRO", strJALROTECMode)
         Assert.True(WaitFor(Function() Not objSplash.Visible, 15))
         Assert.True(Forms.frmMain.Visible)
+        Forms.frmMain.tmrStartup.Enabled = False ' the automatic update check a minute later (see StartProgram)
         Assert.Equal("Keypad 4", Forms.frmScopeNEW.yAxis.CustomDivisions(0).Text)
         ' A Pro unit: no Elite modules, no TTLe sheet.
         Assert.False(Forms.frmMain.EliteEventGenerationEGToolStripMenuItem.Enabled)

@@ -33,11 +33,9 @@ Public Class UnitTests
             Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("JALROTECSerialPort").Value
             SaveConfigSettings("JALROTECSerialPort", objUnit.Link)
             Try
-                Forms.frmSplash.Show()
-                Assert.True(WaitFor(Function() Forms.frmMain.Visible, 20))
+                StartProgram()
             Finally
                 SaveConfigSettings("JALROTECSerialPort", strSaved)
-                Forms.frmSplash.Close()
             End Try
             Assert.Contains("CMD ECHO;", objUnit.Log)
             WaitFor(Function() False, 9)

@@ -29,7 +29,9 @@ Friend Class UnitStandIn
         booCOMPortOrJALROTECConnected = False
         If Not objProcess.HasExited Then objProcess.Kill()
         objProcess.WaitForExit()
-        File.Delete(Link)
+        For Each strFile As String In {Link, Stimulus, Link & ".log"}
+            File.Delete(strFile)
+        Next
     End Sub
 
 End Class

@@ -83,16 +83,16 @@ Public Class StartTests
         objMain.Show()
         objMain.PSRToolStripMenuItem.PerformClick()
         ' Mono names every program it runs mono-sgen: the recorder is found by its command line.
-        Dim isRunning As Func(Of String, Boolean) = Function(strCommand)
-                                                        Using objCheck As Process = Process.Start(New ProcessStartInfo(strCommand, "-f psr.exe") With {.UseShellExecute = False})
-                                                            objCheck.WaitForExit()
-                                                            Return objCheck.ExitCode = 0
-                                                        End Using
-                                                    End Function
-        Assert.True(WaitFor(Function() isRunning("pgrep"), 10))
+        Dim isRunning As Func(Of Boolean) = Function()
+                                                 Using objCheck As Process = Process.Start(New ProcessStartInfo("pgrep", "-f psr.exe") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                                     objCheck.WaitForExit()
+                                                     Return objCheck.ExitCode = 0
+                                                 End Using
+                                             End Function
+        Assert.True(WaitFor(isRunning, 10))
         Assert.True(objMain.Visible)
         objMain.Close()
-        isRunning("pkill")
+        Process.Start("pkill", "-f psr.exe").WaitForExit()
     End Sub
 
     <Fact>

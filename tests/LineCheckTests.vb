@@ -84,6 +84,12 @@ Public Class LineCheckTests
             InDialog(Forms.frmMain.EliteInputLineCheckToolStripMenuItem, Function() Forms.frmInputLineCheckTTLe,
                      Sub()
                          Assert.True(WaitFor(Function() Forms.frmInputLineCheckTTLe.ledTTLe3.Value, 5))
+                         ' The row of the Input Line Check and the TTLe row below it fit the window, their labels scaled alike.
+                         With Forms.frmInputLineCheckTTLe
+                             For Each objLabel As Label In {.lblMic1, .lblTTLe8, .lblTTLe1}
+                                 Assert.True(.ClientRectangle.Contains(objLabel.Bounds) AndAlso objLabel.Size = .lblKeyPad4.Size, objLabel.Name & objLabel.Bounds.ToString & .ClientRectangle.ToString)
+                             Next
+                         End With
                          Assert.False(Forms.frmInputLineCheckTTLe.ledTTLe2.Value)
                          Forms.frmInputLineCheckTTLe.cmdDone.PerformClick()
                      End Sub)

@@ -131,7 +131,8 @@ Namespace NationalInstruments.UI.WindowsForms
     ''' <summary>What the scatter and waveform graphs share: plots, axes, cursors, zoom, pan and images.</summary>
     Public MustInherit Class XYGraph
         Inherits ControlBase
-        Private Shared ReadOnly colGeneratedColors() As Color = {Color.Red, Color.Lime, Color.Yellow, Color.Cyan, Color.Magenta, Color.Orange, Color.DodgerBlue, Color.White, Color.HotPink, Color.GreenYellow, Color.Gold, Color.Aquamarine, Color.Violet, Color.Coral, Color.SkyBlue, Color.Khaki, Color.Orchid, Color.SpringGreen, Color.Salmon, Color.LightSteelBlue}
+        ' Mid-tone colours, so that every trace shows on the black and on the white plot area the program offers.
+        Private Shared ReadOnly colGeneratedColors() As Color = {Color.Red, Color.LimeGreen, Color.Goldenrod, Color.DarkTurquoise, Color.Magenta, Color.Orange, Color.DodgerBlue, Color.SlateGray, Color.HotPink, Color.YellowGreen, Color.DarkOrange, Color.MediumSeaGreen, Color.Violet, Color.Coral, Color.SkyBlue, Color.DarkKhaki, Color.Orchid, Color.SeaGreen, Color.Salmon, Color.LightSteelBlue}
         Private Const intMargin As Integer = 70
         Private ReadOnly objUndo As New Stack(Of Range())
         Private objDefaultRanges() As Range

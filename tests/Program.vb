@@ -88,15 +88,21 @@ Friend Module Ui
         End Try
     End Sub
 
-    ''' <summary>Starts the program with StartupMode BBTKv2ELITE (InDialog goes back to Pro); the unit stand-in stays the port in use.</summary>
-    Friend Sub EliteMode()
-        Dim strPort As String = strCOMPort, booConnected As Boolean = booCOMPortOrJALROTECConnected
-        SaveConfigSettings("StartupMode", "BBTKv2ELITE")
+    ''' <summary>Starts the program with one setting of its config changed, set back once the main window shows.</summary>
+    Friend Sub StartProgram(ByVal strSetting As String, ByVal strValue As String)
+        Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings(strSetting).Value
+        SaveConfigSettings(strSetting, strValue)
         Try
             StartProgram()
         Finally
-            SaveConfigSettings("StartupMode", "BBTKv2PRO")
+            SaveConfigSettings(strSetting, strSaved)
         End Try
+    End Sub
+
+    ''' <summary>Starts the program with StartupMode BBTKv2ELITE (InDialog goes back to Pro); the unit stand-in stays the port in use.</summary>
+    Friend Sub EliteMode()
+        Dim strPort As String = strCOMPort, booConnected As Boolean = booCOMPortOrJALROTECConnected
+        StartProgram("StartupMode", "BBTKv2ELITE")
         strCOMPort = strPort
         booCOMPortOrJALROTECConnected = booConnected
     End Sub

@@ -30,13 +30,7 @@ Public Class UnitTests
         ' The splash starts the unit's input check (ECHO;) and closes the port at 5 s; the change at 6 s reaches a closed port.
         Using objUnit As New UnitStandIn("6000000 Opto1 1")
             Dim lstMessages As List(Of String) = AnswerMessageBoxes(DialogResult.OK)
-            Dim strSaved As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).AppSettings.Settings("JALROTECSerialPort").Value
-            SaveConfigSettings("JALROTECSerialPort", objUnit.Link)
-            Try
-                StartProgram()
-            Finally
-                SaveConfigSettings("JALROTECSerialPort", strSaved)
-            End Try
+            StartProgram("JALROTECSerialPort", objUnit.Link)
             Assert.Contains("CMD ECHO;", objUnit.Log)
             WaitFor(Function() False, 9)
             Forms.frmMain.AboutHardwareToolStripMenuItem.PerformClick()

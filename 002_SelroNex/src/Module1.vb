@@ -165,11 +165,11 @@ Module Module1
             ' LineLimit lays out only lines that fit completely. A partly visible last line is
             ' neither drawn nor counted in intCharsFit, so it starts the next page instead.
             Dim rtfFormat As New StringFormat(StringFormatFlags.LineLimit)
-            ' Mid counts from 1, so UpgradeZeros turns the starting position 0 on the first page
-            ' into 1. MeasureString puts into intCharsFit how many characters of the remaining
+            ' Mid counts from 1, so the text for this page starts at position intCurrentChar + 1.
+            ' MeasureString puts into intCharsFit how many characters of the remaining
             ' text fit the page area, and that count moves intCurrentChar on for the next page.
-            ev.Graphics.MeasureString(Mid(strText, UpgradeZeros(intCurrentChar)), Font, New SizeF(intPageWidth, intPageLength), rtfFormat, intCharsFit, intLineCount)
-            ev.Graphics.DrawString(Mid(strText, UpgradeZeros(intCurrentChar)), Font, Brushes.Black, rtfBound, rtfFormat)
+            ev.Graphics.MeasureString(Mid(strText, intCurrentChar + 1), Font, New SizeF(intPageWidth, intPageLength), rtfFormat, intCharsFit, intLineCount)
+            ev.Graphics.DrawString(Mid(strText, intCurrentChar + 1), Font, Brushes.Black, rtfBound, rtfFormat)
             intCurrentChar = intCurrentChar + intCharsFit
 
             If intCurrentChar < strText.Length Then

@@ -19,7 +19,7 @@ Partial Public Class frmDSCAR
 
             Dim x As New SetTextCallback(AddressOf Me.ReceivedText)
 
-            Me.Invoke(x, New Object() {(text)})
+            Me.BeginInvoke(x, New Object() {(text)})
 
         Else
 
@@ -451,7 +451,7 @@ Partial Public Class frmDSCAR
                 Dim TempB As Integer = InStr(TempA + 1, strBuffer, vbLf)
                 strBuffer = Mid(strBuffer, TempB + 1, Len(strBuffer))
 
-                Dim TempC As Integer = InStr(TempA + 1, strBuffer, vbLf)
+                Dim TempC As Integer = InStr(1, strBuffer, vbLf)
                 strBuffer = Mid(strBuffer, TempC + 1, Len(strBuffer))
 
                 ' The line count is reset before the raw-data load, analysis, opto correction and

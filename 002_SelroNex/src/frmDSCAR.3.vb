@@ -37,9 +37,9 @@ Partial Public Class frmDSCAR
         numMins.Enabled = True
         numSecs.Enabled = True
         chkLimitOnTrials.Enabled = True
-        ' Program is enabled only when Clear Memory is already disabled, i.e. after the device
-        ' reported DONE.
-        If cmdClearMemory.Enabled = False Then
+        ' Program is enabled only when Clear Memory is already disabled and its confirmation
+        ' polling has stopped, i.e. after the device reported DONE.
+        If cmdClearMemory.Enabled = False AndAlso tmrCommandConf.Enabled = False Then
             cmdProgramJALROTEC.Enabled = True
         End If
         grpASG.Visible = False
@@ -402,9 +402,9 @@ Partial Public Class frmDSCAR
         intRunTime = intRunTime + 1
 
         Call LocalProgressBar(intRunTime, numRunTimeInSecs.Value)
-        ' Equality test: the stop and the Memory Full LED happen only on the tick where the count
-        ' equals numRunTimeInSecs.
-        If intRunTime = numRunTimeInSecs.Value Then
+        ' The stop and the Memory Full LED happen on the first tick where the count reaches
+        ' numRunTimeInSecs.
+        If intRunTime >= numRunTimeInSecs.Value Then
             tmrRunTime.Enabled = False
             ledMemoryFull.Value = True
             ledMemoryEmpty.Value = False
@@ -582,7 +582,9 @@ Partial Public Class frmDSCAR
         ' Clipboard.SetText rejects an empty string, so this needs rtbReceived to hold text.
         rtbReceived.SelectAll()
         strReceived = rtbReceived.SelectedText()
-        Clipboard.SetText(strReceived, TextDataFormat.Text)
+        If strReceived <> "" Then
+            Clipboard.SetText(strReceived, TextDataFormat.Text)
+        End If
         rtbReceived.DeselectAll()
 
     End Sub
@@ -632,6 +634,7 @@ Partial Public Class frmDSCAR
             If strLastARMCommand = "DONE" Then
 
                 tmrCommandConf.Enabled = False
+                intCommandConfTimer = 0
                 Me.Cursor = Cursors.Default
                 sprDSCAR.Cursor = Cursors.Default
                 rtfInstructions.Cursor = Cursors.Default
@@ -677,26 +680,27 @@ Partial Public Class frmDSCAR
                 ledMemoryFull.Value = True
                 ledMemoryEmpty.Value = False
                 cmdStart.Enabled = False
+                cmdClearMemory.Enabled = True
             End If
 
-            ' This timeout check sits inside the intCharPos > 0 branch. It only runs on ticks
-            ' where strBuffer already holds a line feed at position 6 or later.
-            If intCommandConfTimer >= 20 Then
-                tmrCommandConf.Enabled = False
-                intCommandConfTimer = 0
-                Me.Cursor = Cursors.Default
-                sprDSCAR.Cursor = Cursors.Default
-                rtfInstructions.Cursor = Cursors.Default
-                numMins.Cursor = Cursors.Default
-                numSecs.Cursor = Cursors.Default
-                MenuStrip.Enabled = True
-                ToolStrip.Enabled = True
-                MessageBox.Show("Timeout waiting for internal memory to clear.", "Problem communicating with JALROTEC")
-                ledMemoryFull.Value = True
-                ledMemoryEmpty.Value = False
-                cmdStart.Enabled = False
-            End If
+        End If
 
+        ' This timeout check runs on every tick, whether or not strBuffer holds a reply yet.
+        If intCommandConfTimer >= 20 Then
+            tmrCommandConf.Enabled = False
+            intCommandConfTimer = 0
+            Me.Cursor = Cursors.Default
+            sprDSCAR.Cursor = Cursors.Default
+            rtfInstructions.Cursor = Cursors.Default
+            numMins.Cursor = Cursors.Default
+            numSecs.Cursor = Cursors.Default
+            MenuStrip.Enabled = True
+            ToolStrip.Enabled = True
+            MessageBox.Show("Timeout waiting for internal memory to clear.", "Problem communicating with JALROTEC")
+            ledMemoryFull.Value = True
+            ledMemoryEmpty.Value = False
+            cmdStart.Enabled = False
+            cmdClearMemory.Enabled = True
         End If
 
 
@@ -751,6 +755,7 @@ Partial Public Class frmDSCAR
             End If
             Dim LogFileStream As New System.IO.FileStream(strDSCARFilename, IO.FileMode.Create, IO.FileAccess.Write)
             Dim LogFile As New System.IO.StreamWriter(LogFileStream)
+            Try
             LogFile.WriteLine("[Capture Time Limit Hours]")
             LogFile.WriteLine("" & CStr(numHours.Value))
             LogFile.WriteLine("[Capture Time Limit Minutes]")
@@ -775,8 +780,8 @@ Partial Public Class frmDSCAR
             ' misplace fields.
             LogFile.WriteLine("Port Trigger A" & vbTab & "Port Trigger B" & vbTab & "Port Trigger C" & vbTab & "RT" & vbTab & "Port Out" & vbTab & "RT Duration")
 
-            ' Writes numNoOfActiveEvents rows, which must not exceed the rows in sprDSCAR.
-            For intCap = 0 To numNoOfActiveEvents.Value - 1
+            ' Writes numNoOfActiveEvents rows, capped at the rows in sprDSCAR.
+            For intCap = 0 To Math.Min(numNoOfActiveEvents.Value, sprDSCAR.Rows.Count) - 1
                 strLine = ""
                 strLine = strLine & sprDSCAR.Item(0, intCap).Value & vbTab
                 strLine = strLine & sprDSCAR.Item(1, intCap).Value & vbTab
@@ -786,8 +791,10 @@ Partial Public Class frmDSCAR
                 strLine = strLine & sprDSCAR.Item(5, intCap).Value
                 LogFile.WriteLine("" & strLine)
             Next
+            Finally
             LogFile.Close()
             LogFileStream.Close()
+            End Try
             Me.Text = "Digital Stimulus Capture And Response (DSCAR) settings - " & strShortDSCARFilename
             SaveToolStripMenuItem.Text = "&Save " & strShortDSCARFilename
             SaveAsToolStripMenuItem.Text = "Save " & strShortDSCARFilename & " As..."

@@ -44,6 +44,7 @@ Partial Public Class frmDSCAR
             objFileStream = New FileStream(strDSCARFilename, FileMode.Create, FileAccess.Write)
             ' FileMode.Create above replaces any existing file of the same name.
             objFileWriter = New StreamWriter(objFileStream)
+            Try
 
             'Write into the file
             'No of samples in trial if goes over will stop at this point
@@ -74,9 +75,9 @@ Partial Public Class frmDSCAR
 
             objFileWriter.WriteLine("Port Trigger A" & vbTab & "Port Trigger B" & vbTab & "Port Trigger C" & vbTab & "RT" & vbTab & "Port Out" & vbTab & "RT Duration")
 
-            ' Only the first numNoOfActiveEvents grid rows are written. The grid must hold at
-            ' least that many rows, or Item raises an exception.
-            For j As Integer = 0 To numNoOfActiveEvents.Value - 1
+            ' Only the first numNoOfActiveEvents grid rows are written, capped at the rows the
+            ' grid holds.
+            For j As Integer = 0 To Math.Min(numNoOfActiveEvents.Value, sprDSCAR.Rows.Count) - 1
                 strLine = ""
                 ' Cells are written tab-separated in the same order as the header line above. An
                 ' empty cell contributes an empty field.
@@ -90,11 +91,13 @@ Partial Public Class frmDSCAR
                 objFileWriter.WriteLine("" & strLine)
             Next
 
+            Finally
             'Close the stream
             objFileWriter.Close()
             ' The writer is closed first so that its buffered text is flushed before the stream
             ' closes.
             objFileStream.Close()
+            End Try
 
             'Change the form's text
             Me.Text = "Digital Stimulus Capture And Response (DSCAR) settings" & " - " & strShortDSCARFilename
@@ -364,8 +367,9 @@ Partial Public Class frmDSCAR
                     ' The text read runs from six characters past the start of "SDAT;" up to the
                     ' next ';'.
                     strLastARMData = Mid(strBuffer, intSDATPos + 6, intEventsPos - (intSDATPos + 6))
-                    ' CInt raises an exception if this field is empty or not numeric.
-                    intNoOfEventsDetected = CInt(strLastARMData)
+                    ' Empty or non-numeric text parses as 0, which leaves the header to be parsed
+                    ' again on the next tick.
+                    Integer.TryParse(strLastARMData, intNoOfEventsDetected)
 
                     lblEventsDetected.Text = strLastARMData
                     lblEventsDetected.Invalidate()
@@ -380,7 +384,7 @@ Partial Public Class frmDSCAR
         End If
 
         'Now check if a <start>EDAT; string has been received
-        If InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
+        If intBytesReceived > 33 AndAlso InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
             'Two things have happened
             '1) The last 6 bytes of the buffer contain <start>EDAT; 
             '2) The last 6 bytes of the buffer don't contain <start>EDAT; but the 33rd to 28th contain it

@@ -26,7 +26,15 @@ Public Class OptionsTests
                          Assert.Equal(2D, Forms.frmOptions.numDSCMins.Value)
                          Forms.frmOptions.cmdCancel.PerformClick()
                      End Sub)
+            ' The Elite DSCAR window splits the same limit into 1 h 2 min 5 s.
+            EliteMode()
+            InDialog(Forms.frmMain.EliteDigitalStimulusCaptureAndResponseDSCARToolStripMenuItem, Function() Forms.frmDSCARTTLe,
+                     Sub()
+                         Assert.Equal({1D, 2D, 5D}, {Forms.frmDSCARTTLe.numHours.Value, Forms.frmDSCARTTLe.numMins.Value, Forms.frmDSCARTTLe.numSecs.Value})
+                         Forms.frmDSCARTTLe.Close()
+                     End Sub)
         Finally
+            ProMode()
             SaveConfigSettings("DSCTimeLimit", strSaved)
             LoadConfigSettings()
         End Try

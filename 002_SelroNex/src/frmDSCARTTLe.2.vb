@@ -13,9 +13,9 @@ Partial Public Class frmDSCARTTLe
         If rtbReceived.InvokeRequired Then 'compare the ThreadID of the calling thread to the thread ID of the creating thread. 
             'not same thread, therefore invokation required.
             Dim x As New SetTextCallback(AddressOf ReceivedText) 'call itself on same thread as control was created on. 
-            ' Invoke is synchronous, so the serial worker thread waits until the UI thread has
-            ' appended this chunk, and chunks are appended in arrival order.
-            Me.Invoke(x, New Object() {(text)}) 'passes back textbox its own data on its thread. 
+            ' BeginInvoke queues this chunk for the UI thread without waiting, and queued chunks
+            ' are appended in arrival order.
+            Me.BeginInvoke(x, New Object() {(text)}) 'passes back textbox its own data on its thread. 
         Else
             strBuffer += [text]
             intBytesReceived = strBuffer.Length
@@ -84,7 +84,7 @@ Partial Public Class frmDSCARTTLe
         numRunTimeInSecs.Value = optDefaultDSCARTimeLimit
         ' For 3725 s this gives 1 hour.
         numHours.Value = optDefaultDSCTimeLimit \ 3600
-        numMins.Value = optDefaultDSCTimeLimit \ 60
+        numMins.Value = (optDefaultDSCTimeLimit Mod 3600) \ 60
         ' For 3725 s this gives 5 seconds.
         numSecs.Value = optDefaultDSCTimeLimit Mod 60
 
@@ -452,9 +452,9 @@ Partial Public Class frmDSCARTTLe
             intDelimLFPointer2 = InStr(intDelimLFPointer1 + 1, strBuffer, vbLf)
             ' Keeps only the text after the second line feed, which drops the first two lines.
             strBuffer = Mid(strBuffer, intDelimLFPointer2 + 1, Len(strBuffer))
-            ' Searches the shortened buffer from the old first-line offset, then drops everything
+            ' Finds the first line feed in the shortened buffer, then drops everything
             ' up to that line feed.
-            intDelimLFPointer3 = InStr(intDelimLFPointer1 + 1, strBuffer, vbLf)
+            intDelimLFPointer3 = InStr(strBuffer, vbLf)
             strBuffer = Mid(strBuffer, intDelimLFPointer3 + 1, Len(strBuffer))
 
             intTotalNoOfAnalysisLines = 0

@@ -626,10 +626,10 @@ Partial Public Class frmDSCARTTLe
 
         'Read the [Sequence] section of the .dscare file
         reader = New System.IO.StreamReader(strDSCARFilename)
-        ' The file must contain a line that is exactly "[Sequence]". The search stops only when it
-        ' finds one.
+        ' The file must contain a line that is exactly "[Sequence]". The search stops when it
+        ' finds one or reaches the end of the file.
         s = reader.ReadLine
-        Do Until s = "[Sequence]"
+        Do Until s = "[Sequence]" OrElse s Is Nothing
             s = reader.ReadLine
         Loop
         'Read the next line to skip past the headers on the first row
@@ -701,9 +701,9 @@ Partial Public Class frmDSCARTTLe
     Private Sub cmdCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
         rtbReceived.SelectAll()
         Dim data As String = rtbReceived.SelectedText
-        ' Clipboard.SetText throws on an empty string, so this fails when rtbReceived holds no
-        ' text.
-        Clipboard.SetText(data, TextDataFormat.Text)
+        ' Clipboard.SetText throws on an empty string, so nothing is copied when rtbReceived holds
+        ' no text.
+        If data <> "" Then Clipboard.SetText(data, TextDataFormat.Text)
         rtbReceived.DeselectAll()
     End Sub
 
@@ -754,12 +754,13 @@ Partial Public Class frmDSCARTTLe
         ' Worked example: for "DONE" & vbCr & vbLf, the LF is at 6, 6 - 5 = 1, and Mid takes
         ' "DONE".
         intCharPos = intCharPos - 5
-        ' This block, including the timeout check, is reached only once the buffer holds a
-        ' complete line.
+        ' This block is reached only once the buffer holds a complete line. The timeout check
+        ' after it runs on every tick.
         If intCharPos > 0 Then
             strLastARMCommand = Mid(strLastARMData, intCharPos, 4)
             If strLastARMCommand = "DONE" Then
                 tmrCommandConf.Enabled = False
+                intCommandConfTimer = 0
                 ledMemoryFull.Value = False
                 ledMemoryEmpty.Value = True
                 Wait(2000)
@@ -796,17 +797,17 @@ Partial Public Class frmDSCARTTLe
                 ledMemoryEmpty.Value = False
                 cmdStart.Enabled = False
             End If
-            ' A timeout falls 20 ticks after the last reset and leaves the same state as a flash
-            ' error.
-            If intCommandConfTimer >= 20 Then
-                tmrCommandConf.Enabled = False
-                intCommandConfTimer = 0
-                Me.Cursor = Cursors.Default
-                MessageBox.Show("Timeout waiting for internal memory to clear.", "Problem communicating with JALROTEC")
-                ledMemoryFull.Value = True
-                ledMemoryEmpty.Value = False
-                cmdStart.Enabled = False
-            End If
+        End If
+        ' A timeout falls 20 ticks after the last reset and leaves the same state as a flash
+        ' error.
+        If intCommandConfTimer >= 20 Then
+            tmrCommandConf.Enabled = False
+            intCommandConfTimer = 0
+            Me.Cursor = Cursors.Default
+            MessageBox.Show("Timeout waiting for internal memory to clear.", "Problem communicating with JALROTEC")
+            ledMemoryFull.Value = True
+            ledMemoryEmpty.Value = False
+            cmdStart.Enabled = False
         End If
     End Sub
 

@@ -290,10 +290,9 @@ Partial Public Class frmDSCARTTLe
                 If intEventsPos <> Nothing Then
                     'Get the no of events found (0 if zero)
                     strLastARMData = Mid(strBuffer, intSDATPos + 6, intEventsPos - (intSDATPos + 6))
-                    ' Implicit string-to-Integer conversion, so empty or non-numeric text throws
-                    ' InvalidCastException. A reported count of 0 leaves the header to be parsed
-                    ' again on the next tick.
-                    intNoOfEventsDetected = strLastARMData
+                    ' Empty or non-numeric text parses as 0. A reported count of 0 leaves the header
+                    ' to be parsed again on the next tick.
+                    Integer.TryParse(strLastARMData, intNoOfEventsDetected)
                     lblEventsDetected.Text = strLastARMData
                     lblEventsDetected.Invalidate()
                     tooStatus.Text = "Uploading"
@@ -305,10 +304,10 @@ Partial Public Class frmDSCARTTLe
         End If
 
         ' Looks for "EDAT;" searching backward from 33 characters before the received byte count,
-        ' the same width VerifyUploadedData expects of each data line. intBytesReceived must be
-        ' above 33 or exactly 32, because InStrRev throws ArgumentException for a start of 0 or
-        ' below -1.
-        If InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
+        ' the same width VerifyUploadedData expects of each data line. The search only runs once
+        ' more than 33 characters have arrived, because InStrRev throws ArgumentException for a
+        ' start of 0 or below -1.
+        If intBytesReceived > 33 AndAlso InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
             ' Stopping this timer before starting tmrDone makes the final parse and verification
             ' run once per upload.
             tmrSerialCheck.Enabled = False

@@ -14,16 +14,16 @@ Partial Public Class frmDSResponseEcho
     End Sub
     ''' <summary>
     ''' All buffer and counter state is changed only on the UI thread, because the serial thread
-    ''' hands every chunk over through Invoke.
+    ''' hands every chunk over through BeginInvoke.
     ''' </summary>
     Private Sub ReceivedText(ByVal [text] As String) ' This method demonstrates a pattern for making thread-safe calls on a Windows Forms control. 
-        ' If the calling thread is different than the thread that created the TextBox control, this method creates a SetTextCallback and calls itself using the Invoke method. 
+        ' If the calling thread is different than the thread that created the TextBox control, this method creates a SetTextCallback and calls itself using the BeginInvoke method. 
         ' If the calling thread is the same as the thread that created the TextBox control, the Text property is set directly. 
         If rtbReceived.InvokeRequired Then
             Dim x As New SetTextCallback(AddressOf ReceivedText)
-            ' Invoke is synchronous: the serial event thread waits until the UI thread has
-            ' appended and parsed this chunk.
-            Me.Invoke(x, New Object() {(text)})
+            ' BeginInvoke queues this chunk for the UI thread in arrival order; the serial event
+            ' thread does not wait for it to be appended and parsed.
+            Me.BeginInvoke(x, New Object() {(text)})
         Else
             rtbReceived.Text &= [text]
 
@@ -32,7 +32,7 @@ Partial Public Class frmDSResponseEcho
             ' stays in strBuffer until a later chunk completes it.
             intStopCharPos = InStr(strBuffer, ";") ' Search for the stop character
 
-            If intStopCharPos <> 0 Then ' We have a full segment of data terminated with the stop character, so dump the complete input into the data input buffer
+            Do While intStopCharPos <> 0 ' We have a full segment of data terminated with the stop character, so dump the complete input into the data input buffer
                 ' For example, with buffer "#1234;" the stop is at 6, and Mid(buffer, 2, 4) gives
                 ' "1234". Each segment needs at least one header character before the ';', or the
                 ' length passed to Mid goes below zero.
@@ -61,11 +61,11 @@ Partial Public Class frmDSResponseEcho
                     End If
                 End If
                 ' Keep only the text after the ';' for the next segment. For example, buffer
-                ' "#12;#3" with the stop at 4 leaves Right(buffer, 6 - 4) = "#3". Only one segment
-                ' is handled per call, so a second complete segment in the same read waits in the
-                ' buffer until more data arrives.
+                ' "#12;#3" with the stop at 4 leaves Right(buffer, 6 - 4) = "#3". The search is then
+                ' repeated, so every complete segment in the same read is handled in this call.
                 strBuffer = Microsoft.VisualBasic.Right(strBuffer, Microsoft.VisualBasic.Len(strBuffer) - intStopCharPos)
-            End If
+                intStopCharPos = InStr(strBuffer, ";")
+            Loop
         End If
     End Sub
 

@@ -384,14 +384,16 @@ Partial Public Class frmDSResponseEcho
         ' intSPMLineCounter ends equal to the number of rows added to sprDSCAR, because it is
         ' reset here and raised only beside each Rows.Add.
         intSPMLineCounter = 0
+        Try
 
         ' Existing rows are removed so the grid holds only the rows of this file.
         sprDSCAR.Rows.Clear()
 
         ' The first line is handled before the loop and without the length check, so it always
-        ' reaches the text box, even when short. The file must hold at least one line. On an empty
-        ' file ReadLine returns Nothing, and the Split below is then called on Nothing.
+        ' reaches the text box, even when short. On an empty file ReadLine returns Nothing, and
+        ' the first line and the loop below are then skipped.
         strLine = objReader.ReadLine()
+        If strLine IsNot Nothing Then
         strArray = strLine.Split(vbTab)
         iLength = strArray.GetUpperBound(0)
         ' This loop adds a grid row exactly once when the line has at least four fields, and the
@@ -404,6 +406,7 @@ Partial Public Class frmDSResponseEcho
             End If
         Next intCounter
         strAllLines = strAllLines + strLine + vbNewLine
+        End If
         While strLine IsNot Nothing
             strLine = objReader.ReadLine()
             ' ReadLine returns Nothing at the end of the file, and Len(Nothing) is 0, so the final
@@ -426,8 +429,10 @@ Partial Public Class frmDSResponseEcho
             End If
         End While
 
-        objReader.Close()
-        objReader.Dispose()
+        Finally
+            objReader.Close()
+            objReader.Dispose()
+        End Try
 
         rtbReceived.Text = strAllLines
     End Sub
@@ -466,9 +471,9 @@ Partial Public Class frmDSResponseEcho
         '--------------------------------------------------------------------------
         rtbReceived.SelectAll()
         CopyText = rtbReceived.SelectedText
-        ' Clipboard.SetText does not accept an empty string, so this call throws when rtbReceived
-        ' is empty.
-        Clipboard.SetText(CopyText, TextDataFormat.Text)
+        ' Clipboard.SetText does not accept an empty string, so the call is made only when
+        ' rtbReceived holds text.
+        If CopyText <> "" Then Clipboard.SetText(CopyText, TextDataFormat.Text)
         ' Removes the selection made for the copy, so the whole terminal is not left highlighted.
         rtbReceived.DeselectAll()
     End Sub

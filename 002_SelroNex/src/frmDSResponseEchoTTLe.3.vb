@@ -16,17 +16,17 @@ Partial Public Class frmDSResponseEchoTTLe
         If Me.rtbReceived.InvokeRequired Then
             'It's on a different thread, so use Invoke.
             Dim x As New SetTextCallback(AddressOf ReceivedText)
-            ' Invoke marshals the call to the UI thread and blocks the serial thread until it
-            ' returns; the re-entered call then finds InvokeRequired False and takes the Else
+            ' BeginInvoke queues the call for the UI thread without blocking the serial thread; the
+            ' re-entered call then finds InvokeRequired False and takes the Else
             ' branch.
-            Me.Invoke(x, New Object() {(text)})
+            Me.BeginInvoke(x, New Object() {(text)})
         Else
             'Finally, If it is on the same thread, we can just access it directly.
             strBuffer = strBuffer & text
             ' This is the character length of the whole accumulated buffer, not the size of the
             ' latest chunk.
             intBytesReceived = strBuffer.Length
-            rtbReceived.Text = rtbReceived.Text & strBuffer
+            rtbReceived.Text = rtbReceived.Text & text
             ' Placing a zero-length selection at the end and scrolling keeps the newest received
             ' text in view.
             rtbReceived.Select(rtbReceived.TextLength, 0)

@@ -188,6 +188,7 @@ Partial Public Class frmDSResponseEchoTTLe
         Dim SPMreader As StreamReader
 
         SPMreader = New StreamReader(strSPMFilename)
+        Try
 
         strSPMText = ""
 
@@ -203,7 +204,7 @@ Partial Public Class frmDSResponseEchoTTLe
         ' later lines.
         strSPMLineIN = SPMreader.ReadLine
 
-        substring = strSPMLineIN.Split(vbTab)
+        substring = ("" & strSPMLineIN).Split(vbTab)
         ' The row is added once, when i reaches 3, so a line with fewer than four fields adds
         ' nothing.
         For i = 0 To substring.GetUpperBound(0)
@@ -237,8 +238,10 @@ Partial Public Class frmDSResponseEchoTTLe
             End If
         Loop
 
+        Finally
         SPMreader.Close()
         SPMreader.Dispose()
+        End Try
 
         rtbReceived.Text = strSPMText
 
@@ -281,7 +284,7 @@ Partial Public Class frmDSResponseEchoTTLe
 
         rtbReceived.SelectAll()
         stringToCopy = rtbReceived.SelectedText
-        Clipboard.SetText(stringToCopy, TextDataFormat.Text)
+        If stringToCopy <> "" Then Clipboard.SetText(stringToCopy, TextDataFormat.Text)
         rtbReceived.DeselectAll()
 
     End Sub

@@ -350,6 +350,13 @@ Partial Public Class frmDSResponseEchoTTLe
         End If
 
         ledTTLeOut8.Value = False
+        ledTTLeOut7.Value = False
+        ledTTLeOut6.Value = False
+        ledTTLeOut5.Value = False
+        ledTTLeOut4.Value = False
+        ledTTLeOut3.Value = False
+        ledTTLeOut2.Value = False
+        ledTTLeOut1.Value = False
         ' Positions 10 to 16 map to ledTTLeOut7 down to ledTTLeOut1.
         If (Mid(strOutPort, 10, 1) = "1") Then
             ledTTLeOut7.Value = True

@@ -92,9 +92,9 @@ Public Class frmDSTTestCode
 
             Dim x As New SetTextCallback( _
                         AddressOf ReceivedText)
-            ' Invoke blocks until the UI thread has run the call. strBuffer is therefore appended
-            ' in arrival order and only on the UI thread.
-            Me.Invoke(x, New Object() {[text]})
+            ' BeginInvoke queues the call for the UI thread without waiting. strBuffer is therefore
+            ' appended in arrival order and only on the UI thread.
+            Me.BeginInvoke(x, New Object() {[text]})
         Else
             'this keeps appending to the string buffer, as data is received
             strBuffer = strBuffer & [text]
@@ -321,7 +321,7 @@ Public Class frmDSTTestCode
                 intCharPos = InStr(intHdrPos + 1, strBuffer, vbLf)
                 strBuffer = Mid(strBuffer, intCharPos + 1, Len(strBuffer))
 
-                intEventsPos = InStr(intHdrPos + 1, strBuffer, vbLf)
+                intEventsPos = InStr(strBuffer, vbLf)
                 strBuffer = Mid(strBuffer, intEventsPos + 1, Len(strBuffer))
 
                 intTotalNoOfAnalysisLines = 0
@@ -440,13 +440,14 @@ Public Class frmDSTTestCode
         ' "DONE;" + vbLf with the line feed at n, "DONE" starts at n - 5.
         intCharPos = intCharPos - 5
 
-        ' The timeout test below sits inside this If. Until a complete reply line has arrived, the
-        ' counter grows but no timeout message is shown.
+        ' The timeout test below sits outside this If, so it also runs before a complete reply
+        ' line has arrived.
         If intCharPos > 0 Then
             strLastARMCommand = Mid(strLastARMData, intCharPos, 4)
 
             If strLastARMCommand = "DONE" Then
                 tmrCommandConf.Enabled = False
+                intCommandConfTimer = 0
 
                 Me.Cursor = Cursors.Default
                 rtfInstructions.Cursor = Cursors.Default
@@ -497,24 +498,24 @@ Public Class frmDSTTestCode
                 cmdStart.Enabled = False
 
             End If
+        End If
 
-            If intCommandConfTimer >= 20 Then
-                tmrCommandConf.Enabled = False
+        If intCommandConfTimer >= 20 Then
+            tmrCommandConf.Enabled = False
 
-                intCommandConfTimer = 0
+            intCommandConfTimer = 0
 
-                Me.Cursor = Cursors.Default
-                rtfInstructions.Cursor = Cursors.Default
-                numHours.Cursor = Cursors.Default
-                numMins.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
+            rtfInstructions.Cursor = Cursors.Default
+            numHours.Cursor = Cursors.Default
+            numMins.Cursor = Cursors.Default
 
-                MessageBox.Show("Timeout waiting for internal memory to clear.", "Problem communicating with JALROTEC")
+            MessageBox.Show("Timeout waiting for internal memory to clear.", "Problem communicating with JALROTEC")
 
-                ledMemoryFull.Value = True
-                ledMemoryEmpty.Value = False
+            ledMemoryFull.Value = True
+            ledMemoryEmpty.Value = False
 
-                cmdStart.Enabled = False
-            End If
+            cmdStart.Enabled = False
         End If
 
     End Sub
@@ -609,8 +610,8 @@ Public Class frmDSTTestCode
 
         rtbReceived.SelectAll()
         Dim strDebugInfo As String = rtbReceived.SelectedText
-        ' Clipboard.SetText throws on an empty string, so this fails when rtbReceived is empty.
-        Clipboard.SetText(strDebugInfo, TextDataFormat.Text)
+        ' Clipboard.SetText throws on an empty string, so nothing is copied when rtbReceived is empty.
+        If strDebugInfo <> "" Then Clipboard.SetText(strDebugInfo, TextDataFormat.Text)
         rtbReceived.DeselectAll()
 
     End Sub
@@ -876,9 +877,8 @@ Public Class frmDSTTestCode
                     ' "SDAT;" + vbLf + "42;" starting at position 1, the ";" is at 9 and
                     ' Mid(strBuffer, 7, 2) gives "42".
                     strLastARMData = Mid(strBuffer, intSDATPos + 6, intEventsPos - (intSDATPos + 6))
-                    ' The string is converted implicitly, so text that is not a number throws
-                    ' here.
-                    intNoOfEventsDetected = strLastARMData
+                    ' Text that is not a number parses as 0.
+                    Integer.TryParse(strLastARMData, intNoOfEventsDetected)
                     lblEventsDetected.Text = strLastARMData
                     lblEventsDetected.Invalidate()
 
@@ -895,7 +895,7 @@ Public Class frmDSTTestCode
         ' InStrRev only matches an "EDAT;" that ends at or before position intBytesReceived - 33.
         ' The upload therefore counts as finished once at least 33 more characters have arrived
         ' after that marker.
-        If InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
+        If intBytesReceived > 33 AndAlso InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
             tmrSerialCheck.Enabled = False
             tmrDone.Enabled = True
 

@@ -38,6 +38,14 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub HelpIndexShowsTheUserGuide()
+        Forms.frmMain.IndexToolStripMenuItem.PerformClick()
+        Assert.True(WaitFor(Function() Forms.frmDocumentation.wwwBrowser.DocumentText.StartsWith("%PDF"), 5))
+        Assert.True(Forms.frmDocumentation.Visible)
+        Forms.frmDocumentation.Close()
+    End Sub
+
+    <Fact>
     Public Sub SummaryReportReachesTheBrowser()
         AnswerMessageBoxes(DialogResult.OK)
         Dim strPage As String = Nothing

@@ -16,6 +16,7 @@ Public Class frmDocumentation
         End If
         If strURLType = "file" Then
             wwwBrowser.Navigate(strBrowserHelpURL, False)
+            Return
         End If
 
         Me.Close()

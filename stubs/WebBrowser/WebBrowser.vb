@@ -2,8 +2,7 @@
 ' Mono's own control sends no request and shows nothing here (it needs a browser engine Debian does
 ' not ship). It has the members the program's forms use. Navigate fetches http(s) addresses with
 ' WebClient and reads file addresses and plain paths from disk; DocumentText holds what came back and
-' the control shows it as plain text. Navigate with a new window, or to a file that is no web page,
-' shows it in a window of its own.
+' the control shows it as plain text. Navigate with a new window shows it in a window of its own.
 
 Namespace Global.System.Windows.Forms
 
@@ -46,9 +45,9 @@ Namespace Global.System.Windows.Forms
             End If
         End Sub
 
-        ''' <summary>A new window, or a file that is no web page (a browser hands it to its viewer), shows in a window of its own.</summary>
+        ''' <summary>A new window shows in a window of its own.</summary>
         Public Sub Navigate(ByVal urlString As String, ByVal newWindow As Boolean)
-            If Not newWindow AndAlso (urlString.StartsWith("http", StringComparison.OrdinalIgnoreCase) OrElse urlString.EndsWith(".htm", StringComparison.OrdinalIgnoreCase) OrElse urlString.EndsWith(".html", StringComparison.OrdinalIgnoreCase)) Then
+            If Not newWindow Then
                 Navigate(urlString)
                 Return
             End If

@@ -51,8 +51,8 @@ Partial Public Class frmEG
                     ' example, with SDAT; at position 1 and the next ';' at 9, this takes Mid(7,
                     ' 2).
                     strLastARMData = Mid(strBuffer, intSDATPos + 6, intEventsPos - (intSDATPos + 6))
-                    ' CInt throws if the text between the semicolons is not numeric.
-                    intNoOfEventsDetected = CInt(strLastARMData)
+                    ' Text between the semicolons that is not numeric parses as 0.
+                    Integer.TryParse(strLastARMData, intNoOfEventsDetected)
                     lblEventsDetected.Text = strLastARMData
                     lblEventsDetected.Invalidate()
                     tooStatus.Text = "Uploading"
@@ -66,7 +66,7 @@ Partial Public Class frmEG
 
         ' The search runs backward from intBytesReceived - 33. InStrRev throws if the start is 0
         ' or below -1, and returns 0 if the start is past the end of strBuffer.
-        If InStrRev(strBuffer, "EDAT;", (intBytesReceived - 33)) <> Nothing Then
+        If intBytesReceived > 33 AndAlso InStrRev(strBuffer, "EDAT;", (intBytesReceived - 33)) <> Nothing Then
             ' Polling stops here so that tmrDone parses and verifies the upload only once.
             tmrSerialCheck.Enabled = False
             tmrDone.Enabled = True

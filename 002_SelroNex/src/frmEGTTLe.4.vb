@@ -133,7 +133,7 @@ Partial Public Class frmEGTTLe
         ReadSettingsFile(strEGFilename)
         objStrRead = New System.IO.StreamReader(strEGFilename)
         Dim strStoreData As String = objStrRead.ReadLine()
-        Do While (strStoreData <> "[Sequence]")
+        Do While (strStoreData IsNot Nothing AndAlso strStoreData <> "[Sequence]")
             strStoreData = objStrRead.ReadLine()
         Loop
         ' This reads the heading line. The loop reads again at its top, so the heading is never
@@ -170,17 +170,19 @@ Partial Public Class frmEGTTLe
         objStrRead.Dispose()
         lblEventsToGenerate.Text = intRowIndex
         ' The last row's offset is taken as the end of the sequence, in milliseconds, and one
-        ' second is added; for example, 59000 gives 60 s. At least one row must have been loaded,
-        ' or the index here is -1.
-        numRunTimeInSecs.Value = (sprEG.Item(1, intRowIndex - 1).Value / 1000) + 1
-        txtRunTimeInSecs.Text = numRunTimeInSecs.Value
+        ' second is added; for example, 59000 gives 60 s. This is done only when at least one row
+        ' has been loaded.
+        If intRowIndex > 0 Then
+            numRunTimeInSecs.Value = (sprEG.Item(1, intRowIndex - 1).Value / 1000) + 1
+            txtRunTimeInSecs.Text = numRunTimeInSecs.Value
 
-        ' The time limit is that same last offset plus 1000, in the offset's own units.
-        lngTimeLimitInuS = sprEG.Item(1, intRowIndex - 1).Value + 1000
-        ' Splits the run time for display; for example, 3725 s shows as 1 h, 2 min, 5 s.
-        lblHours.Text = Int(CLng(txtRunTimeInSecs.Text) \ 3600)
-        lblMins.Text = Int((CLng(txtRunTimeInSecs.Text) \ 60) Mod 60)
-        lblSecs.Text = CDbl(txtRunTimeInSecs.Text) Mod 60
+            ' The time limit is that same last offset plus 1000, in the offset's own units.
+            lngTimeLimitInuS = sprEG.Item(1, intRowIndex - 1).Value + 1000
+            ' Splits the run time for display; for example, 3725 s shows as 1 h, 2 min, 5 s.
+            lblHours.Text = Int(CLng(txtRunTimeInSecs.Text) \ 3600)
+            lblMins.Text = Int((CLng(txtRunTimeInSecs.Text) \ 60) Mod 60)
+            lblSecs.Text = CDbl(txtRunTimeInSecs.Text) Mod 60
+        End If
 
 
     End Sub
@@ -296,10 +298,9 @@ Partial Public Class frmEGTTLe
                 intEventsPos = InStr(intSDATPos + 5, strBuffer, ";")
                 If intEventsPos <> 0 Then
                     ' The count starts two characters after "SDAT;" (one separator character is
-                    ' skipped) and runs up to the next ";". CInt throws if that text is not
-                    ' numeric.
+                    ' skipped) and runs up to the next ";". Text that is not numeric parses as 0.
                     strLastARMData = Mid(strBuffer, intSDATPos + 6, intEventsPos - (intSDATPos + 6))
-                    intNoOfEventsDetected = CInt(strLastARMData)
+                    Integer.TryParse(strLastARMData, intNoOfEventsDetected)
                     lblEventsDetected.Text = strLastARMData
                     lblEventsDetected.Invalidate()
                     tooStatus.Text = "Uploading"
@@ -310,7 +311,7 @@ Partial Public Class frmEGTTLe
         End If
         ' "EDAT;" counts only if it lies wholly within the first intBytesReceived - 33 characters
         ' of the buffer; 33 is also the data-line length checked in VerifyUploadedData.
-        If InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
+        If intBytesReceived > 33 AndAlso InStrRev(strBuffer, "EDAT;", intBytesReceived - 33) <> 0 Then
             ' This timer is stopped before the done timer starts, so the end of the upload is
             ' handled only once.
             tmrSerialCheck.Enabled = False

@@ -18,6 +18,11 @@ Public Class EventMarkTests
                          objEM.SaveAsToolStripMenuItem.PerformClick()
                          objEM.NewToolStripButton.PerformClick()
                          Assert.Equal(0, objEM.cboTrigger1.SelectedIndex)
+                         ' After New, Save asks for a name instead of overwriting the file opened before.
+                         Dim strNew As String = Path.ChangeExtension(strFile, ".new.em")
+                         AnswerFileDialog(strNew)
+                         objEM.SaveToolStripButton.PerformClick()
+                         Assert.True(File.Exists(strNew))
                          AnswerFileDialog(strFile)
                          objEM.OpenToolStripMenuItem.PerformClick()
                          Assert.Equal("Sounder 1", objEM.cboMark1.Text)

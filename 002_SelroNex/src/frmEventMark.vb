@@ -40,10 +40,10 @@ Public Class frmEventMark
     Private Sub ReceivedText(ByVal [text] As String)
         ' If Sub ReceivedText is on a different thread, us Invoke to marshal the call on the proper thread.
         If rtbReceived.InvokeRequired Then
-            ' Invoke blocks the port thread until the UI thread has appended the text, so chunks
-            ' reach the buffer and the log in arrival order.
+            ' BeginInvoke queues the text for the UI thread without blocking the port thread; queued
+            ' calls run in order, so chunks reach the buffer and the log in arrival order.
             Dim x As New SetTextCallback(AddressOf ReceivedText)
-            Invoke(x, New Object() {(text)})
+            BeginInvoke(x, New Object() {(text)})
         Else
             ' Only the UI thread reaches this branch, so strBuffer is never written from two
             ' threads at once.
@@ -873,6 +873,7 @@ Public Class frmEventMark
     Private Sub NewOrClose()
         ' Blank the EM filename
         strDSCFilename = ""
+        strEGFilename = ""
 
         ' As a new file is selected, default file name should be blank
         ' As we have closed file, default form name should change from previous title to 'Event Marking (EM) settings'
@@ -1110,6 +1111,7 @@ Public Class frmEventMark
         Dim ch As Char = ControlChars.Tab
 
         Dim s As New StreamReader(strEGFilename)
+        Try
         strTempLine = ""
         intCount = 0
 
@@ -1150,16 +1152,18 @@ Public Class frmEventMark
             End If
 
         Loop
+        Finally
         'Tidy up!
         s.Close()
         s.Dispose()
+        End Try
 
     End Sub
 
     ''' <summary>
     ''' Turns a loaded bit string back into combo selections: character n set to "1" selects item n,
     ''' so "0010..." selects index 3 ("Keypad 2"). With several "1"s the last one wins; with none
-    ''' the combo keeps its previous selection. Trigger positions above 12 and mark positions above
+    ''' the combo is set to the blank entry. Trigger positions above 12 and mark positions above
     ''' 8 exist as items only in BBTKv2ELITE mode. Each selection fires the combo's handler, which
     ''' rewrites the grid cell from the index.
     ''' </summary>
@@ -1171,6 +1175,8 @@ Public Class frmEventMark
 
         ' #1
         If intEvent = 1 Then
+            cboTrigger1.SelectedIndex = 0
+            cboMark1.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1189,6 +1195,8 @@ Public Class frmEventMark
 
         ' #2
         If intEvent = 2 Then
+            cboTrigger2.SelectedIndex = 0
+            cboMark2.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1207,6 +1215,8 @@ Public Class frmEventMark
 
         ' #3
         If intEvent = 3 Then
+            cboTrigger3.SelectedIndex = 0
+            cboMark3.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1225,6 +1235,8 @@ Public Class frmEventMark
 
         ' #4
         If intEvent = 4 Then
+            cboTrigger4.SelectedIndex = 0
+            cboMark4.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1243,6 +1255,8 @@ Public Class frmEventMark
 
         ' #5
         If intEvent = 5 Then
+            cboTrigger5.SelectedIndex = 0
+            cboMark5.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1261,6 +1275,8 @@ Public Class frmEventMark
 
         ' #6
         If intEvent = 6 Then
+            cboTrigger6.SelectedIndex = 0
+            cboMark6.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1279,6 +1295,8 @@ Public Class frmEventMark
 
         ' #7
         If intEvent = 7 Then
+            cboTrigger7.SelectedIndex = 0
+            cboMark7.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1297,6 +1315,8 @@ Public Class frmEventMark
 
         ' #8
         If intEvent = 8 Then
+            cboTrigger8.SelectedIndex = 0
+            cboMark8.SelectedIndex = 0
             For intCounter = 1 To 20
                 strTemp = Mid(strTrigger, intCounter, 1)
                 If strTemp = "1" Then
@@ -1331,7 +1351,7 @@ Public Class frmEventMark
 
         ' Copy selected text to clipboard
         Dim selectedText As String = rtbReceived.SelectedText
-        Clipboard.SetText(selectedText, TextDataFormat.Text)
+        If selectedText <> "" Then Clipboard.SetText(selectedText, TextDataFormat.Text)
         rtbReceived.DeselectAll()
     End Sub
 End Class

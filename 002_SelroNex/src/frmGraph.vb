@@ -150,7 +150,11 @@ Dim myFileName As String
             bmpBitMap = FpGraph.RenderImage
 
             ' Save the bitmap in .png format
-            bmpBitMap.Save(myFileName, System.Drawing.Imaging.ImageFormat.Png)
+            Try
+                bmpBitMap.Save(myFileName, System.Drawing.Imaging.ImageFormat.Png)
+            Finally
+                bmpBitMap.Dispose()
+            End Try
 
         End If
 

@@ -444,7 +444,7 @@ Partial Public Class frmLineArranger
             intDataPointCounterPreview(intDataPointCount) = 0
             intXYDataCounter = 0
             For r = 0 To intDataPointCounter(intDataPointCount) - 1
-                testTime = frmAnalysis.fpLineByLine.Sheets(0).Cells(r, intPlotDataOnset).Value
+                testTime = frmAnalysis.fpLineByLine.Sheets(0).Cells(r, intPlotDataOnset - 1).Value
                 ' Rows after the first out-of-window time are not counted even if they are back
                 ' inside the window. This depends on the rows being in time order.
                 If testTime >= myTimeStart And testTime < myTimeStop Then
@@ -465,7 +465,7 @@ Partial Public Class frmLineArranger
             ReDim dblYData(0 To (intDataPointCounter(intDataPointCount) * 2))
             intXYDataCounter = 0
             If intXYDataCounter = 0 And intDataPointCounter(intDataPointCount) <> 0 Then
-                dblXData(0) = frmAnalysis.fpLineByLine.Sheets(0).Cells(0, intPlotDataOnset).Value
+                dblXData(0) = frmAnalysis.fpLineByLine.Sheets(0).Cells(0, intPlotDataOnset - 1).Value
                 dblYData(0) = intPlotLineMin
             End If
             For r = 0 To intDataPointCounter(intDataPointCount) - 1
@@ -543,7 +543,7 @@ Partial Public Class frmLineArranger
             intDataPointCounterPreview(intDataPointCount) = 0
             intXYDataCounter = 0
             For r = 0 To intDataPointCounter(intDataPointCount) - 1
-                testTime = frmAnalysis.sprLineByLine(intPlotDataOnset, r).Value
+                testTime = frmAnalysis.sprLineByLine(intPlotDataOnset - 1, r).Value
                 ' Counting stops at the first onset outside the window, so only a leading run of
                 ' in-window rows is counted.
                 If testTime >= myTimeStart And testTime < myTimeStop Then

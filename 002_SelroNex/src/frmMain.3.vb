@@ -265,8 +265,8 @@ Partial Public Class frmMain
             ' Setting BreakState True and then False puts a break condition on the line and then
             ' clears it. The port is closed only after Wait returns.
             comPort.BreakState = True
-            comPort.BreakState = False
             Wait(1000)
+            comPort.BreakState = False
             comPort.Close()
         End If
         ' This runs whether or not a reset was sent.

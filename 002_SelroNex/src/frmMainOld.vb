@@ -157,7 +157,7 @@ Partial Public Class frmMain
             If booAutomaticUpdateCheck = False Then     'Deal with manual updates first
                 intARMServerVersion = strVer(1) 'ARM update available on server
 
-                If intARMServerVersion = 99999999 Then
+                If intARMDate = 99999999 Then
                     strUpdateMessage = strUpdateMessage & "Cannot determine your current version of the BBTK firmware." & vbCrLf & vbCrLf
                 Else
 

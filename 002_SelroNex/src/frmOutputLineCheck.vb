@@ -112,6 +112,7 @@ Public Class frmOutputLineCheck
             comPort.Write("OCHK" + vbLf)
             comPort.Write("000000000" + vbLf)
             cmdOpenPort.Enabled = False
+            tmrStartOutputLineCheck.Enabled = False
         End If
     End Sub
 

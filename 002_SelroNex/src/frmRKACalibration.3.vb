@@ -65,9 +65,8 @@ Partial Public Class frmRKACalibration
             ' dropped.
             strBuffer = Mid$(strBuffer, intStartPosition + 1, Len(strBuffer))
 
-            ' intPosition is an offset into the buffer before it was shortened above, but it is
-            ' used here on the shortened one.
-            intNewStringLength = InStr(intPosition + 1, strBuffer, vbLf)
+            ' The third header line is the first line of the shortened buffer.
+            intNewStringLength = InStr(strBuffer, vbLf)
             strBuffer = Mid$(strBuffer, intNewStringLength + 1, Len(strBuffer))
 
             'Reformat the line endings
@@ -123,6 +122,8 @@ Partial Public Class frmRKACalibration
                         ' columns are written at row i + 3, so they line up with this one only
                         ' when every source row has a trigger onset.
                         sprAnalysis.Rows.Add(FormatNumber(sngData, 2), "", "", "", "", "", "", "", "")
+                    Else
+                        sprAnalysis.Rows.Add()
                     End If
                 Next s
 
@@ -356,9 +357,10 @@ Partial Public Class frmRKACalibration
     Private Sub cmdTryAgain_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTryAgain.Click
 
         ' Each label is expected to end in the three characters " mS", which are cut off before
-        ' Val parses the number. For example, "188 mS" becomes 188. Both values must reach the
-        ' spinner minimums, or nothing is changed.
-        If (Val(Mid(CStr(lblCorrectedRT.Text), 1, Len(CStr(lblCorrectedRT.Text)) - 3)) >= CDbl(numRT.Minimum)) And (Val(Mid(CStr(lblCorrectedDuration.Text), 1, Len(CStr(lblCorrectedDuration.Text)) - 3)) >= CDbl(numDuration.Minimum)) Then
+        ' Val parses the number. For example, "188 mS" becomes 188. Both values must lie within
+        ' the spinner ranges, or nothing is changed.
+        If (Val(Mid(CStr(lblCorrectedRT.Text), 1, Len(CStr(lblCorrectedRT.Text)) - 3)) >= CDbl(numRT.Minimum)) And (Val(Mid(CStr(lblCorrectedDuration.Text), 1, Len(CStr(lblCorrectedDuration.Text)) - 3)) >= CDbl(numDuration.Minimum)) _
+            And (Val(Mid(CStr(lblCorrectedRT.Text), 1, Len(CStr(lblCorrectedRT.Text)) - 3)) <= CDbl(numRT.Maximum)) And (Val(Mid(CStr(lblCorrectedDuration.Text), 1, Len(CStr(lblCorrectedDuration.Text)) - 3)) <= CDbl(numDuration.Maximum)) Then
 
             numRT.Value = Mid(CStr(lblCorrectedRT.Text), 1, Len(CStr(lblCorrectedRT.Text)) - 3)
             numDuration.Value = Mid(CStr(lblCorrectedDuration.Text), 1, Len(CStr(lblCorrectedDuration.Text)) - 3)
@@ -368,7 +370,7 @@ Partial Public Class frmRKACalibration
             intSetAsTries = intSetAsTries + 1
             cmdTryAgain.Enabled = False
         Else
-            MessageBox.Show("These RT characteristics are less than the minimum permitted.", "Corrected RKA RTs and Durations", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("These RT characteristics are outside the range permitted.", "Corrected RKA RTs and Durations", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub

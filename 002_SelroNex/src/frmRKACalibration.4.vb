@@ -13,6 +13,7 @@ Partial Public Class frmRKACalibration
         Dim fs As StreamReader
 
         fs = New StreamReader(strDSCARFilename)
+        Try
 
         Dim strLineData As String = ""
         Dim strTimingData() As Integer
@@ -40,8 +41,10 @@ Partial Public Class frmRKACalibration
         strLine = fs.ReadLine
         numTrials.Value = CDec(strLine)
 
+        Finally
         fs.Close()
         fs.Dispose()
+        End Try
 
     End Sub
 

@@ -341,7 +341,7 @@ Partial Public Class frmRawData
                 fpRawDataTTL.Sheets(0).Cells(y - 1, 19).Value = FormatNumber((lngStopTime - lngStartTime) / 1000, 2)
 
             End If
-            MainProgressBar(y, intLineCounter)
+            MainProgressBar(y, intLineCounterTTLe)
         Next y
 
     End Sub

@@ -224,6 +224,7 @@ Partial Public Class frmRawData
         ' Only the first selected range is read. It comes from the active sheet but is applied to
         ' Sheets(0), so the two agree only while sheet 0 is the active sheet.
         rngSel = fpRawData.ActiveSheet.GetSelection(0)
+        If rngSel Is Nothing Then Exit Sub
         ' Invalidate marks the label for repainting, and DoEvents then processes the paint so the
         ' message shows before the copy runs. DoEvents also lets other queued events run at this
         ' point.
@@ -255,6 +256,7 @@ Partial Public Class frmRawData
         ' Works the same way as the main grid copy, but on the TTL grid. Here too the selection
         ' comes from the active sheet and is applied to Sheets(0).
         rngSel = fpRawDataTTL.ActiveSheet.GetSelection(0)
+        If rngSel Is Nothing Then Exit Sub
         frmMain.lblStatusBarText.Text = "Copying to clipboard..."
         frmMain.lblStatusBarText.Invalidate()
         Application.DoEvents()

@@ -22,6 +22,7 @@ Partial Public Class frmRawData
         'Open the filename for reading
         Dim objReader As StreamReader
         objReader = New StreamReader(strRTLFilename)
+        Try
 
         LiteralLine = "" ' Raw Data from a file
         WorkingLine = ""
@@ -178,7 +179,7 @@ Partial Public Class frmRawData
         strOrmNotesRaw = ""
         ' Stops only on a line exactly equal to "[Data]"; the marker itself is not added to the
         ' notes.
-        While strOtherStuff <> ("[Data]")
+        While strOtherStuff <> ("[Data]") AndAlso Not objReader.EndOfStream
             strOtherStuff = objReader.ReadLine()
             If strOtherStuff <> "[Data]" Then
                 strOrmNotesRaw = strOrmNotesRaw & strOtherStuff & vbNewLine
@@ -216,8 +217,10 @@ Partial Public Class frmRawData
         Loop
         ' The final line is already held in strOtherStuff, so the file can be closed before it is
         ' filed.
-        objReader.Close() ' Close the file
-        objReader.Dispose()
+        Finally
+            objReader.Close() ' Close the file
+            objReader.Dispose()
+        End Try
 
         ' This also runs when no data line followed "[Data]". InStr returns 0 for the missing
         ' line, so intLineCounter ends at 1 in that case.
@@ -308,8 +311,8 @@ Partial Public Class frmRawData
             frmMain.BBTKV2EliteToolStripMenuItem.Checked = False
             frmMain.MBBTKToolStripMenuItem.Checked = True
             ' Browse spreadsheet will not let you save TTLe data, BBTK Elite only
-            frmMain.CopyRawTTLeSpreadsheetToClipboardToolStripMenuItem.Enabled = True
-            frmMain.ExportRawTTLeDataToTABFileToolStripMenuItem.Enabled = True
+            frmMain.CopyRawTTLeSpreadsheetToClipboardToolStripMenuItem.Enabled = False
+            frmMain.ExportRawTTLeDataToTABFileToolStripMenuItem.Enabled = False
             fpRawDataTTL.Visible = False
             Resize_Raw_Data_And_TTLe()
             Relabel_Raw_Data_For_BBTK_Type()

@@ -21,10 +21,10 @@ Partial Public Class frmScope
                                   ByVal intBlockSize As Integer, ByVal intStartTime As Integer, ByVal intStopTime As Integer) As Double()
 
         ' Slots are filled from index 1 up, because the counter is raised before each store.
-        ' Unfilled slots stay 0. More events in range than intMaxChangesPerScopeLine would overrun
-        ' these arrays.
-        Dim OnsetTime(intMaxChangesPerScopeLine) As Long
-        Dim OffsetTime(intMaxChangesPerScopeLine) As Long
+        ' Unfilled slots stay 0. Events in range beyond intMaxChangesPerScopeLine are not stored,
+        ' and the extra last slot always stays 0.
+        Dim OnsetTime(intMaxChangesPerScopeLine + 1) As Long
+        Dim OffsetTime(intMaxChangesPerScopeLine + 1) As Long
 
         Dim I As Integer, A As Integer
 
@@ -63,7 +63,7 @@ Partial Public Class frmScope
             If dblOnsetCheckA >= intStartTime And dblOffsetCheckA <= intStopTime Then
 
                 'on onset found, check for jittering condition ie onset & offset too close to each other - less than 1 data point
-                If (dblOffsetCheckA - dblOnsetCheckA) > 1 Then
+                If (dblOffsetCheckA - dblOnsetCheckA) > 1 And intNotJitteringSample < intMaxChangesPerScopeLine Then
 
                     'havent found a jittering sample poorly timed or an offset wrongly exceeding current time range
                     intNotJitteringSample = intNotJitteringSample + 1
@@ -118,7 +118,7 @@ Partial Public Class frmScope
             End If
 
             ' This is tested even at I = 0. It is the only test that sets booDataPresentOnLine.
-            If lngOffsetCheck = I Then
+            If lngOffsetCheck = I And lngOffsetCheck <> 0 Then
                 data(I) = maxValue
 
                 ' increase offset divider iterator
@@ -217,7 +217,7 @@ Partial Public Class frmScope
                                               "B = " & Format(sampleWaveformGraph.Cursors(2).XPosition, "#,0") & vbNewLine & _
                                               "M = " & Format(sampleWaveformGraph.Cursors(2).XPosition - sampleWaveformGraph.Cursors(1).XPosition, "#,0")
 
-                        lblMouseStatus.Left = MousePosition.X + 10
+                        lblMouseStatus.Left = MousePosition.X - Me.Left + 10
                         ' The label is placed from screen mouse coordinates less the form's top
                         ' edge, with a fixed upward offset.
                         lblMouseStatus.Top = (MousePosition.Y - Me.Top - 115)
@@ -259,7 +259,7 @@ Partial Public Class frmScope
 
                 ' "c" toggles the single cursor. The measuring cursors are hidden, but
                 ' booCursorMeasure is not changed here.
-                If booGraphCursor = False Then
+                If booGraphCursor = False Or sampleWaveformGraph.Cursors(0).Visible = False Then
                     MeasureToolStripMenuItem.Checked = False
                     CursorToolStripMenuItem.Checked = True
 
@@ -280,7 +280,7 @@ Partial Public Class frmScope
 
                         lblMouseStatus.Text = "A = " & Format(sampleWaveformGraph.Cursors(0).XPosition, "#,0")
 
-                        lblMouseStatus.Left = MousePosition.X + 10
+                        lblMouseStatus.Left = MousePosition.X - Me.Left + 10
                         lblMouseStatus.Top = (MousePosition.Y - Me.Top - 115)
                         lblMouseStatus.Visible = True
 

@@ -114,10 +114,11 @@ Partial Public Class frmScope
 
     Private Sub CalcNoOfPagesAtCurrentView()
         ' Runtime times 1000 is compared with blocks of 60000 per minute, so runtime is taken as
-        ' seconds at 1000 samples each. CInt rounds to the nearest whole number, with halves going
-        ' to even. At the 1 minute view, 650 s gives 650000 / 60000 = 10.83, so 11 pages, and 630
-        ' s gives 10.5, so 10 pages.
-        intNoOfPages = CInt(CDbl(lngLastCaptureRuntime * 1000) / intBlockSize)
+        ' seconds at 1000 samples each. Math.Ceiling counts any part page as a whole page. At the
+        ' 1 minute view, 650 s gives 650000 / 60000 = 10.83, so 11 pages, and 630
+        ' s gives 10.5, so 11 pages.
+        intCurrentPage = 1
+        intNoOfPages = CInt(Math.Ceiling(CDbl(lngLastCaptureRuntime * 1000) / intBlockSize))
         ' Blocks are fixed 30000-sample spans whatever the view, so 600 s gives 20 blocks.
         intNoOfBlocks = CInt(((lngLastCaptureRuntime * 1000) / 30000))
 

@@ -30,6 +30,7 @@ Partial Public Class frmScopeNEW
             CursorToolStripMenuItem.Checked = True
             ScatterGraph.Cursors(1).Visible = False
             ScatterGraph.Cursors(2).Visible = False
+            booCursorMeasure = False
 
             frmMain.lblCursorA.Visible = True
             frmMain.lblKey.Visible = True
@@ -90,6 +91,7 @@ Partial Public Class frmScopeNEW
             MeasureToolStripMenuItem.Checked = True
             CursorToolStripMenuItem.Checked = False
             ScatterGraph.Cursors(0).Visible = False
+            booGraphCursor = False
 
             Future = XAxis2.Range.Maximum
             Dim Past As Integer = XAxis2.Range.Minimum

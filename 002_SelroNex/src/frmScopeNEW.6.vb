@@ -167,7 +167,7 @@ Partial Public Class frmScopeNEW
 
         booHighlightedDataFound = False
         ' The previous highlight is whitened before searching. When the cursor is later than every
-        ' row, nothing is repainted and no cell stays coloured.
+        ' row, the last filled row is painted after the search.
         intHighlightedDataLastValueInSpreadsheet = 0
 
         '========================================================================================
@@ -181,7 +181,9 @@ Partial Public Class frmScopeNEW
         'The Color Also Comes From The Cursor '1' Selected Data Color. This Is More Complicated.
         '========================================================================================
 
-        For intRowCount As Integer = 0 To intTotalNoOfAnalysisLines - 1
+        Dim intRowCount As Integer
+
+        For intRowCount = 0 To intTotalNoOfAnalysisLines - 1
 
             ' The search relies on the onset column rising row by row. It settles on the first row
             ' whose value reaches the cursor time, then picks between that row and the one above.
@@ -298,6 +300,22 @@ Partial Public Class frmScopeNEW
             End If
 
         Next
+
+        ' When the cursor is at or past the last onset read, the last filled row is painted.
+        If intRowCount > 0 Then
+
+            If intHighlightDataElapsed >= intHighlightDataFromSpreadsheet And booHighlightedDataFound = False Then
+
+                frmAnalysis.fpLineByLine.Sheets(0).Cells(intRowCount - 1, intHighlightDataOnsetCol).BackColor = colHighlightedLineColor
+                frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRowCount - 1, intHighlightDataOnsetCol)
+                frmAnalysis.fpLineByLine.ShowActiveCell(intRowCount - 1, intHighlightDataOnsetCol)
+
+                intHighlightedLastColCursorA = intHighlightDataOnsetCol
+                intHighlightedLastRowCursorA = intRowCount - 1
+
+            End If
+
+        End If
 
     End Sub
 

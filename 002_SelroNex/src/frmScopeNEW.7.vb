@@ -131,8 +131,8 @@ Partial Public Class frmScopeNEW
 
 
         ' Each row's onset is read from the channel's column until the first row that is not
-        ' before the cursor. If every filled onset is below the cursor, this version marks
-        ' nothing.
+        ' before the cursor. If every filled onset is below the cursor, the last onset read is
+        ' marked after the loop.
         For intRow = 0 To intTotalNoOfAnalysisLines - 1
             strHighlightDataFromSpreadsheet = frmAnalysis.fpLineByLine.Sheets(0).Cells(intRow, intHighlightDataOnsetCol).Value
             ' Comparing a String to Nothing is also True for an empty string. The scan therefore
@@ -196,6 +196,15 @@ Partial Public Class frmScopeNEW
             intHighlightedDataLastValueInSpreadsheet = intHighlightDataFromSpreadsheet
 
         Next intRow
+        If intRow > 0 Then
+            If intHighlightDataElapsed >= intHighlightDataFromSpreadsheet And booHighlightedDataFound = False Then
+                frmAnalysis.fpLineByLine.Sheets(0).Cells(intRow - 1, intHighlightDataOnsetCol).BackColor = colHighlightedLineColor
+                frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRow - 1, intHighlightDataOnsetCol)
+                frmAnalysis.fpLineByLine.ShowActiveCell(intRow - 1, CInt(intHighlightDataOnsetCol))
+                intHighlightedLastColCursorB = intHighlightDataOnsetCol
+                intHighlightedLastRowCursorB = intRow - 1
+            End If
+        End If
     End Sub
 
     ''' <summary>

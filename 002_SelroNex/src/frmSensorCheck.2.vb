@@ -215,7 +215,7 @@ Partial Public Class frmSensorCheck
                 Button77.BackColor = Color.Lime
             Case Keys.Oem8
                 Button64.BackColor = Color.Lime
-            Case &H3E7
+            Case Keys.Tab
                 Button81.BackColor = Color.Lime
             Case Keys.F9
                 Button82.BackColor = Color.Lime

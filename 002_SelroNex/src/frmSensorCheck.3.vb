@@ -486,6 +486,7 @@ Partial Public Class frmSensorCheck
 
     Private Sub ResetCountersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetCountersToolStripMenuItem.Click
         lblKeyboardCount.Text = "0"
+        intMouseActivityCount = 0
         lblMouseCount.Text = "0"
     End Sub
 
@@ -506,7 +507,7 @@ Partial Public Class frmSensorCheck
         Dim response As Integer
         ' The typed text is converted to Integer, so it must be a whole number. Timer.Interval
         ' also needs it to be greater than zero.
-        response = InputBox("Enter duty cycle in milliseconds.", "Delay", "")
+        If Not Integer.TryParse(InputBox("Enter duty cycle in milliseconds.", "Delay", ""), response) OrElse response <= 0 Then Exit Sub
         panLeftSpeaker.Tag = "L"
         tmrAudioPingPong.Interval = response
         tmrAudioPingPong.Enabled = True
@@ -514,7 +515,7 @@ Partial Public Class frmSensorCheck
 
     Private Sub CustomTimingToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomTimingToolStripMenuItem2.Click
         Dim response As Integer
-        response = InputBox("Enter duty cycle in milliseconds.", "Delay", "")
+        If Not Integer.TryParse(InputBox("Enter duty cycle in milliseconds.", "Delay", ""), response) OrElse response <= 0 Then Exit Sub
         ' Same start phase as the fixed-rate audio test, so the first tick plays.
         panLeftSpeaker.Tag = "On"
 
@@ -564,7 +565,7 @@ Partial Public Class frmSensorCheck
     ''' </summary>
     Private Sub CustomTimingToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomTimingToolStripMenuItem4.Click
         Dim response As Integer
-        response = InputBox("Enter duty cycle in milliseconds.", "Delay", "")
+        If Not Integer.TryParse(InputBox("Enter duty cycle in milliseconds.", "Delay", ""), response) OrElse response <= 0 Then Exit Sub
         tmrCrossModal.Interval = response
         picStimulus.Image = picImage1.Image
         picStimulus.Tag = "1"
@@ -639,7 +640,7 @@ Partial Public Class frmSensorCheck
     ''' </summary>
     Private Sub CustomTimingToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomTimingToolStripMenuItem1.Click
         Dim response As Integer
-        response = InputBox("Enter duty cycle in milliseconds.", "Delay", "")
+        If Not Integer.TryParse(InputBox("Enter duty cycle in milliseconds.", "Delay", ""), response) OrElse response <= 0 Then Exit Sub
         tmrBitmapTest.Interval = response
         picStimulus.Image = picImage1.Image
         picStimulus.Tag = "1"
@@ -649,7 +650,7 @@ Partial Public Class frmSensorCheck
 
     Private Sub CustomTimingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomTimingToolStripMenuItem.Click
         Dim response As Integer
-        response = InputBox("Enter duty cycle in milliseconds.", "Delay", "")
+        If Not Integer.TryParse(InputBox("Enter duty cycle in milliseconds.", "Delay", ""), response) OrElse response <= 0 Then Exit Sub
         tmrOptoTest.Interval = response
 
         tmrOptoTest.Enabled = True

@@ -10,7 +10,7 @@ Public Class frmSplash
         ' buffer and controls are touched.
         If Me.rtbReceived.InvokeRequired Then
             Dim x As New SetTextCallback(AddressOf ReceivedText)
-            Me.Invoke(x, New Object() {(text)})
+            Me.BeginInvoke(x, New Object() {(text)})
         Else
             strBuffer += text
             intStopCharPos = InStr(strBuffer, ";")
@@ -73,7 +73,12 @@ Public Class frmSplash
         comPort.Parity = IO.Ports.Parity.None
         comPort.StopBits = IO.Ports.StopBits.One
         comPort.DataBits = 8
-        comPort.Open()
+        Try
+            comPort.Open()
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
         comPort.Write("ECHO;" & vbLf)
         Wait(100)
         Refresh_Thresholds()
@@ -110,8 +115,8 @@ Public Class frmSplash
             comPort.Write(intConfigSTMAudioOut2 & vbLf)
             Wait(100)
             Wait(4000)
-            Me.Cursor = Cursors.Default
         End If
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub LoadSavedThresholds()

@@ -180,6 +180,7 @@ Public Class frmSummaryReport
 
         'Replace graph with saved object
         Dim strGraphFile As String = System.IO.Path.GetTempFileName
+        System.IO.File.Delete(strGraphFile)
         ' Drops the last three characters "tmp" and appends "png", e.g. tmpA1B2.tmp becomes
         ' tmpA1B2.png.
         strGraphFile = Mid(strGraphFile, 1, strGraphFile.Length - 3) & "png"

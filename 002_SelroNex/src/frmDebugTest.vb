@@ -206,7 +206,7 @@ Public Class frmDebugTest
         ' are touched.
         If Me.rtbReceived.InvokeRequired Then
             Dim x As New SetTextCallback(AddressOf ReceivedText)
-            Me.Invoke(x, New Object() {(text)})
+            Me.BeginInvoke(x, New Object() {(text)})
         Else
             Me.rtbReceived.Text &= [text]
             strBuffer = strBuffer & [text]

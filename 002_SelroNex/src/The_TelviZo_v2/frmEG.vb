@@ -209,7 +209,7 @@ Partial Public Class frmEG
         'Copy debug information from Received text box to clipboard
         rtbReceived.SelectAll()
         Dim strCopy As String = rtbReceived.SelectedText
-        Clipboard.SetText(strCopy, TextDataFormat.Text)
+        If strCopy <> "" Then Clipboard.SetText(strCopy, TextDataFormat.Text)
         rtbReceived.DeselectAll()
 
     End Sub
@@ -339,7 +339,7 @@ Partial Public Class frmEG
     Private Sub ReceivedText(ByVal [text] As String)
         If rtbReceived.InvokeRequired Then
             Dim x As New SetTextCallback(AddressOf ReceivedText)
-            Invoke(x, New Object() {(text)})
+            BeginInvoke(x, New Object() {(text)})
         Else
             strBuffer = strBuffer & [text]
             intBytesReceived = Len(strBuffer)
@@ -605,8 +605,8 @@ Partial Public Class frmEG
 
         strInputLine = objReader.ReadLine
 
-        ' The loop ends only when a "[Sequence]" line is read.
-        Do Until strInputLine = "[Sequence]"
+        ' The loop ends when a "[Sequence]" line is read or the file ends.
+        Do Until strInputLine = "[Sequence]" OrElse strInputLine Is Nothing
             strInputLine = objReader.ReadLine
         Loop
 
@@ -827,13 +827,14 @@ Partial Public Class frmEG
         intCharPos = intCharPos - 5
 
         ' Replies are tested only once the buffer holds a line feed with at least five characters
-        ' before it, and the timeout below is counted only then too.
+        ' before it; the timeout below is tested on every tick.
         If intCharPos > 0 Then
             strLastARMCommand = Mid(strLastARMData, intCharPos, 4)
 
             ' Only DONE makes Program available; both failure paths leave it disabled.
             If strLastARMCommand = "DONE" Then
                 tmrCommandConf.Enabled = False
+                intCommandConfTimer = 0
                 ledMemoryFull.Value = False
                 ledMemoryEmpty.Value = True
                 Wait(2000)
@@ -866,21 +867,21 @@ Partial Public Class frmEG
                 cmdProgramJALROTEC.Enabled = False
             End If
 
-            ' Twenty ticks without DONE, FERR or a restarting reply end the wait as a failure and
-            ' make Clear Memory available again.
-            If intCommandConfTimer >= 20 Then
-                tmrCommandConf.Enabled = False
-                intCommandConfTimer = 0
-                Cursor = Cursors.Default
-                rtfInstructions.Cursor = Cursors.Default
-                sprEG.Cursor = Cursors.Default
-                MessageBox.Show("Timeout waiting for internal memory to clear", "Problem communicating with JALROTEC")
-                ledMemoryFull.Value = True
-                ledMemoryEmpty.Value = False
-                cmdClearMemory.Enabled = True
-                cmdProgramJALROTEC.Enabled = False
-            End If
+        End If
 
+        ' Twenty ticks without DONE, FERR or a restarting reply end the wait as a failure and
+        ' make Clear Memory available again.
+        If intCommandConfTimer >= 20 Then
+            tmrCommandConf.Enabled = False
+            intCommandConfTimer = 0
+            Cursor = Cursors.Default
+            rtfInstructions.Cursor = Cursors.Default
+            sprEG.Cursor = Cursors.Default
+            MessageBox.Show("Timeout waiting for internal memory to clear", "Problem communicating with JALROTEC")
+            ledMemoryFull.Value = True
+            ledMemoryEmpty.Value = False
+            cmdClearMemory.Enabled = True
+            cmdProgramJALROTEC.Enabled = False
         End If
 
     End Sub

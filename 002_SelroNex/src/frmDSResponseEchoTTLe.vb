@@ -1,6 +1,18 @@
+Imports TBBTDataStructures.DataStructures
+Imports FarPoint.Win.Spread
+Imports FarPoint.Win.Spread.Model
+Imports FarPoint.Win.Spread.CellType
+Imports FarPoint.Win
+Imports NationalInstruments
+Imports System.Drawing.Printing
+
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmDSResponseEchoTTLe
     Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+#End Region
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

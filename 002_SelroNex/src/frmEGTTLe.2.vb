@@ -1,4 +1,0 @@
-Partial Public Class frmEGTTLe
-    Inherits System.Windows.Forms.Form
-
-End Class

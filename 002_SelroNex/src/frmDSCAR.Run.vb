@@ -86,7 +86,7 @@ Partial Public Class frmDSCAR
             End If
         End If
     End Sub
-    Private Sub frmEG_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDSCAR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         strDSCARFilename = ""
         numNoOfActiveEvents.Maximum = intMaxEvents
 

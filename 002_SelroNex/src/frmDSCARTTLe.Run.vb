@@ -30,7 +30,7 @@ Partial Public Class frmDSCARTTLe
         End If
     End Sub
 
-    Private Sub frmDSCAR_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmDSCARTTLe_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' FormClosing runs before this handler and uses the same condition, so the port is already
         ' closed when the dialog opens.
         If booDoneEnabled = False And booCOMPortOrJALROTECConnected = True Then
@@ -52,7 +52,7 @@ Partial Public Class frmDSCARTTLe
         End If
     End Sub
 
-    Private Sub frmDSCAR_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDSCARTTLe_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control = True And e.Shift = True And e.Alt = True And e.KeyCode = Keys.D Then
             ' Ctrl+Shift+Alt+D toggles the width between 994 and 1280 and recentres the form in
             ' the working area. For example, a 1920-wide area with a 1280-wide form gives Left
@@ -69,7 +69,7 @@ Partial Public Class frmDSCARTTLe
         End If
     End Sub
 
-    Private Sub frmEG_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDSCARTTLe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         numNoOfActiveEvents.Maximum = intMaxEvents
 

@@ -118,7 +118,7 @@ Partial Public Class frmDSResponseEcho
         End If
     End Sub
 
-    Private Sub frmEG_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDSResponseEcho_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Needed so Ctrl+Shift+Alt+D reaches the form even when a child control has focus.
         Me.KeyPreview = True
         ' The column order must match the order of the row arrays built in cmdGenerate_Click.

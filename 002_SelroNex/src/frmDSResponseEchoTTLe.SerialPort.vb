@@ -68,7 +68,7 @@ Partial Public Class frmDSResponseEchoTTLe
         End If
     End Sub
 
-    Private Sub frmDSResponseEcho_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDSResponseEchoTTLe_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Quick hack to resize the window between being small and large...
         If e.Control = True AndAlso e.Shift = True AndAlso e.Alt = True AndAlso e.KeyCode = Keys.D Then
             ' Ctrl+Shift+Alt+D toggles between 1280 and 994 pixels wide. Any other width is

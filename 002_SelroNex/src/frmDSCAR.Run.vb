@@ -443,16 +443,16 @@ Partial Public Class frmDSCAR
                 strBuffer = Strings.Right(strBuffer, Len(strBuffer) - 2)
                 strBuffer = Strings.Left(strBuffer, Len(strBuffer) - 1)
 
-                Dim TempA As Integer = InStr(strBuffer, vbLf)
-                Dim intFirstLineValue As Integer = Mid(strBuffer, 1, TempA)
+                Dim intFirstLineEnd As Integer = InStr(strBuffer, vbLf)
+                Dim intFirstLineValue As Integer = Mid(strBuffer, 1, intFirstLineEnd)
 
-                'TempB is the 2nd LF
-                TempA = InStr(TempA, strBuffer, vbLf)
-                Dim TempB As Integer = InStr(TempA + 1, strBuffer, vbLf)
-                strBuffer = Mid(strBuffer, TempB + 1, Len(strBuffer))
+                'intSecondLineEnd is the 2nd LF
+                intFirstLineEnd = InStr(intFirstLineEnd, strBuffer, vbLf)
+                Dim intSecondLineEnd As Integer = InStr(intFirstLineEnd + 1, strBuffer, vbLf)
+                strBuffer = Mid(strBuffer, intSecondLineEnd + 1, Len(strBuffer))
 
-                Dim TempC As Integer = InStr(1, strBuffer, vbLf)
-                strBuffer = Mid(strBuffer, TempC + 1, Len(strBuffer))
+                Dim intThirdLineEnd As Integer = InStr(strBuffer, vbLf)
+                strBuffer = Mid(strBuffer, intThirdLineEnd + 1, Len(strBuffer))
 
                 ' The line count is reset before the raw-data load, analysis, opto correction and
                 ' scope plot run, in that order.

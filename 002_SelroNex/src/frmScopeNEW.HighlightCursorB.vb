@@ -146,7 +146,7 @@ Partial Public Class frmScopeNEW
                 ' Making the cell active and then showing it scrolls the line-by-line sheet to the
                 ' matched onset.
                 frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRow, intHighlightDataOnsetCol)
-                frmAnalysis.fpLineByLine.ShowActiveCell(CInt(intRow), CInt(intHighlightDataOnsetCol))
+                frmAnalysis.fpLineByLine.ShowActiveCell(intRow, intHighlightDataOnsetCol)
                 booHighlightedDataFound = True
                 ' The column is stored with the row so the next call clears this exact cell, even
                 ' if a different channel's column is searched next time.
@@ -159,7 +159,7 @@ Partial Public Class frmScopeNEW
                 If intHighlightDataElapsed <= intHighlightDataFromSpreadsheet And intRow = 0 Then
                     frmAnalysis.fpLineByLine.Sheets(0).Cells(intRow, intHighlightDataOnsetCol).BackColor = colHighlightedLineColor
                     frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRow, intHighlightDataOnsetCol)
-                    frmAnalysis.fpLineByLine.ShowActiveCell(CInt(intRow), CInt(intHighlightDataOnsetCol))
+                    frmAnalysis.fpLineByLine.ShowActiveCell(intRow, intHighlightDataOnsetCol)
                     booHighlightedDataFound = True
                     intHighlightedLastColCursorB = intHighlightDataOnsetCol
                     intHighlightedLastRowCursorB = intRow
@@ -174,7 +174,7 @@ Partial Public Class frmScopeNEW
                 If intHighlightDataElapsed >= intHighlightedMidpoint Then
                     frmAnalysis.fpLineByLine.Sheets(0).Cells(intRow, intHighlightDataOnsetCol).BackColor = colHighlightedLineColor
                     frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRow, intHighlightDataOnsetCol)
-                    frmAnalysis.fpLineByLine.ShowActiveCell(intRow, CInt(intHighlightDataOnsetCol))
+                    frmAnalysis.fpLineByLine.ShowActiveCell(intRow, intHighlightDataOnsetCol)
                     booHighlightedDataFound = True
                     intHighlightedLastColCursorB = intHighlightDataOnsetCol
                     intHighlightedLastRowCursorB = intRow
@@ -184,7 +184,7 @@ Partial Public Class frmScopeNEW
                     If intRow = 0 Then Exit For
                     frmAnalysis.fpLineByLine.Sheets(0).Cells(intRow - 1, intHighlightDataOnsetCol).BackColor = colHighlightedLineColor
                     frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRow - 1, intHighlightDataOnsetCol)
-                    frmAnalysis.fpLineByLine.ShowActiveCell(intRow - 1, CInt(intHighlightDataOnsetCol))
+                    frmAnalysis.fpLineByLine.ShowActiveCell(intRow - 1, intHighlightDataOnsetCol)
                     booHighlightedDataFound = True
                     intHighlightedLastColCursorB = intHighlightDataOnsetCol
                     intHighlightedLastRowCursorB = intRow - 1
@@ -200,7 +200,7 @@ Partial Public Class frmScopeNEW
             If intHighlightDataElapsed >= intHighlightDataFromSpreadsheet And booHighlightedDataFound = False Then
                 frmAnalysis.fpLineByLine.Sheets(0).Cells(intRow - 1, intHighlightDataOnsetCol).BackColor = colHighlightedLineColor
                 frmAnalysis.fpLineByLine.Sheets(0).SetActiveCell(intRow - 1, intHighlightDataOnsetCol)
-                frmAnalysis.fpLineByLine.ShowActiveCell(intRow - 1, CInt(intHighlightDataOnsetCol))
+                frmAnalysis.fpLineByLine.ShowActiveCell(intRow - 1, intHighlightDataOnsetCol)
                 intHighlightedLastColCursorB = intHighlightDataOnsetCol
                 intHighlightedLastRowCursorB = intRow - 1
             End If

@@ -502,6 +502,7 @@ Partial Public Class frmDSCAR
         End If
 
         sr = New StreamReader(strDSCARFilename)
+        Try
         Dim stringSeparators() As String
 
         strReadFullLine = sr.ReadLine
@@ -543,8 +544,10 @@ Partial Public Class frmDSCAR
                 Exit Do
             End If
         Loop
+        Finally
         sr.Close()
         sr.Dispose()
+        End Try
 
         ' numNoOfActiveEvents must equal the row count, because SaveAsDSCARFile writes exactly
         ' that many rows.

@@ -57,9 +57,9 @@ Partial Public Class frmDSCARTTLe
         ' Column order here must match the six values written for each row below.
         objWriter.WriteLine("Port Trigger A" & vbTab & "Port Trigger B" & vbTab & "Port Trigger C" & vbTab & "RT" & vbTab & "Port Out" & vbTab & "RT Duration")
 
-        ' Only the first numNoOfActiveEvents rows are written, and rows beyond that are ignored. A
-        ' value of 0 writes the header alone.
-        For intRowCount = 0 To numNoOfActiveEvents.Value - 1
+        ' Only the first numNoOfActiveEvents rows are written, capped at the rows the table holds,
+        ' and rows beyond that are ignored. A value of 0 writes the header alone.
+        For intRowCount = 0 To Math.Min(numNoOfActiveEvents.Value, sprDSCAR.Rows.Count) - 1
             strPrint = ""
             strPrint = strPrint & sprDSCAR(0, intRowCount).Value & vbTab
             strPrint = strPrint & sprDSCAR(1, intRowCount).Value & vbTab

@@ -626,6 +626,7 @@ Partial Public Class frmDSCARTTLe
 
         'Read the [Sequence] section of the .dscare file
         reader = New System.IO.StreamReader(strDSCARFilename)
+        Try
         ' The file must contain a line that is exactly "[Sequence]". The search stops when it
         ' finds one or reaches the end of the file.
         s = reader.ReadLine
@@ -668,8 +669,10 @@ Partial Public Class frmDSCARTTLe
                 Exit Do
             End If
         Loop
+        Finally
         reader.Close()
         reader.Dispose()
+        End Try
         ' numNoOfActiveEvents sets how many table rows SaveAsDSCARFile writes, so it must equal
         ' the number of rows loaded.
         lblEventsToGenerate.Text = intSPMLineCounter
@@ -901,9 +904,9 @@ Partial Public Class frmDSCARTTLe
             sw.WriteLine("Port Trigger A" & vbTab & "Port Trigger B" & vbTab & "Port Trigger C" & vbTab & "RT" & vbTab & "Port Out" & vbTab & "RT Duration")
 
             'Write the Respond_To Table to file
-            For intCount = 0 To numNoOfActiveEvents.Value - 1
-                ' Rows 0 to numNoOfActiveEvents - 1 are written. The table must hold at least that
-                ' many rows.
+            For intCount = 0 To Math.Min(numNoOfActiveEvents.Value, sprDSCAR.Rows.Count) - 1
+                ' Rows 0 to numNoOfActiveEvents - 1 are written, capped at the rows the table
+                ' holds.
                 strLine = ""
                 ' Columns 0 to 5 match the loader's field order: Port Trigger A, B and C, RT, Port
                 ' Out and RT Duration.

@@ -602,6 +602,7 @@ Partial Public Class frmEG
         ReadSettingsFile(strEGFilename)
 
         Dim objReader As New IO.StreamReader(strEGFilename)
+        Try
 
         strInputLine = objReader.ReadLine
 
@@ -654,8 +655,10 @@ Partial Public Class frmEG
 
         Loop
 
+        Finally
         objReader.Close()
         objReader.Dispose()
+        End Try
 
         lblEventsToGenerate.Text = intCounter
 

@@ -132,6 +132,7 @@ Partial Public Class frmEGTTLe
         sprEG.Rows.Clear()
         ReadSettingsFile(strEGFilename)
         objStrRead = New System.IO.StreamReader(strEGFilename)
+        Try
         Dim strStoreData As String = objStrRead.ReadLine()
         Do While (strStoreData IsNot Nothing AndAlso strStoreData <> "[Sequence]")
             strStoreData = objStrRead.ReadLine()
@@ -166,8 +167,10 @@ Partial Public Class frmEGTTLe
             End If
         Loop
 
+        Finally
         objStrRead.Close()
         objStrRead.Dispose()
+        End Try
         lblEventsToGenerate.Text = intRowIndex
         ' The last row's offset is taken as the end of the sequence, in milliseconds, and one
         ' second is added; for example, 59000 gives 60 s. This is done only when at least one row

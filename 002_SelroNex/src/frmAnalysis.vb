@@ -1497,6 +1497,7 @@ Public Class frmAnalysis
     ''' </summary>
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         Dim myRange As FarPoint.Win.Spread.Model.CellRange = fpLineByLine.ActiveSheet.GetSelection(0)
+        If myRange Is Nothing Then Exit Sub
         frmMain.lblStatusBarText.Text = "Copying to clipboard..."
         frmMain.lblStatusBarText.Invalidate()
         Application.DoEvents()

@@ -128,11 +128,10 @@ Partial Public Class frmEG
 
         ts = TimeSpan.FromSeconds(numRunTimeInSecs.Value)
         totHrs = CInt(Math.Truncate(ts.TotalHours))
-        ' The "#" format writes zero as an empty string, so a zero part shows as a blank label
-        ' rather than "0".
-        H = Format(Math.Abs(totHrs), "#")
-        M = Format(Math.Abs(ts.Minutes), "#")
-        S = Format(Math.Abs(ts.Seconds), "#")
+        ' The "0" format writes zero as "0", so a zero part shows as 0 rather than a blank label.
+        H = Format(Math.Abs(totHrs), "0")
+        M = Format(Math.Abs(ts.Minutes), "0")
+        S = Format(Math.Abs(ts.Seconds), "0")
         lblHours.Text = H
         lblMins.Text = M
         lblSecs.Text = S

@@ -183,19 +183,6 @@ Module Module1
             End If
         End Sub
 
-        ''' <summary>
-        ''' Maps 0 to 1 and returns any other value unchanged, negatives included.
-        ''' </summary>
-        Function UpgradeZeros(ByVal Input As Integer) As Integer
-            If Input = 0 Then
-                'If input is 0 then output one non-zero. This allows code to be used for shifting values in arrays, collections and strings 
-                'as these methods as null onset values instead of 0 onset values.
-                Return 1
-            End If
-            'Else return the same numebr as the input
-            Return Input
-        End Function
-
     End Class
 
     ''' <summary>

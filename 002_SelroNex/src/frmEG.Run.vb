@@ -64,7 +64,7 @@ Partial Public Class frmEG
                 ' after it.
                 strBuffer = Mid(strBuffer, intSecondLFinDataString + 1, Len(strBuffer))
                 Dim intThirdLFinDataString As Integer
-                intThirdLFinDataString = InStr((intFirstLFinDataString + 1), strBuffer, vbLf)
+                intThirdLFinDataString = InStr(strBuffer, vbLf)
                 strBuffer = Mid(strBuffer, intThirdLFinDataString + 1, Len(strBuffer))
                 ' Reset before the raw data is loaded from the text.
                 intTotalNoOfAnalysisLines = 0

@@ -81,6 +81,31 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
+    Public Sub MiniCaptureCorrectsOnlyTheBlockedOptoLine()
+        ' An mBBTKv2 capture (Opto 2 is the 9th character, Opto 1 the 10th): Opto 1 lit 1000-1100 ms
+        ' and 2000-2010 ms, Opto 2 lit 3000-3100 ms. With blocking on Opto 1 alone, only Opto 1 loses
+        ' 20 ms: its second pulse goes, and the plot reads the one left.
+        Dim strFile As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".rtl")
+        Dim strHeader As String = File.ReadAllText(DataFile("capture.rtl")).Split({"[Data]"}, StringSplitOptions.None)(0).Replace("[BBTKv2PRO ARM", "[mBBTKv2 ARM")
+        File.WriteAllLines(strFile, {strHeader & "[Data]", "00000000010000000000000001000000", "00000000000000000000000001100000", "00000000010000000000000002000000",
+                                     "00000000000000000000000002010000", "00000000100000000000000003000000", "00000000000000000000000003100000"})
+        ' Blocking ticked on Opto 1 and unticked on Opto 2, whatever the settings were.
+        Forms.frmMain.BlockOpto1ToolStripMenuItem.Checked = False
+        Forms.frmMain.BlockOpto1ToolStripMenuItem.PerformClick()
+        Forms.frmMain.BlockOpto2ToolStripMenuItem.Checked = True
+        Forms.frmMain.BlockOpto2ToolStripMenuItem.PerformClick()
+        Try
+            AnswerFileDialog(strFile)
+            Forms.frmMain.OpenToolStripMenuItem.PerformClick()
+        Finally
+            LoadConfigSettings()
+        End Try
+        Dim objSheet As FarPoint.Win.Spread.SheetView = Forms.frmAnalysis.fpLineByLine.Sheets(0)
+        Assert.Equal({"1,000.00", "1,080.00", "80.00", ""}, {objSheet.Cells(0, 27).Text, objSheet.Cells(0, 28).Text, objSheet.Cells(0, 29).Text, objSheet.Cells(1, 27).Text})
+        Assert.Equal("3,100.00", objSheet.Cells(0, 25).Text)
+    End Sub
+
+    <Fact>
     Public Sub SelectedColumnIsGraphedAndExported()
         AnswerMessageBoxes(DialogResult.OK)
         CaptureFileTests.OpenCapture(DataFile("capture.rtl"))

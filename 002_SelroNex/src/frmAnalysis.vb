@@ -624,8 +624,7 @@ Public Class frmAnalysis
 
         End If
 
-        ' mBBTKv2 fills fpLineByLine the same way, then numbers the row headers of sprLineByLine
-        ' from 1.
+        ' mBBTKv2 fills fpLineByLine the same way, then numbers its row headers from 1.
         If strJALROTECMode = "mBBTKv2" Then
             'Inform user
             frmMain.lblStatusBarText.Text = "Detecting individual line changes"
@@ -637,8 +636,8 @@ Public Class frmAnalysis
             Next
 
             'Set row headers
-            For intRowArrayCount = 0 To intTotalNoOfAnalysisLines - 2 Step 1
-                sprLineByLine.Rows(intRowArrayCount).HeaderCell.Value = "" & intRowArrayCount + 1
+            For intRowArrayCount = 0 To intTotalNoOfAnalysisLines - 1 Step 1
+                fpLineByLine.Sheets(0).RowHeader.Cells(intRowArrayCount, 0).Value = "" & intRowArrayCount + 1
             Next
 
         End If
@@ -1075,9 +1074,9 @@ Public Class frmAnalysis
             End If
 
             If strJALROTECMode = "mBBTKv2" Then
-                ' In mBBTKv2 mode the opto flags act on columns 24 to 29.
-                If booOpto1CorrectionOn = True Then OptoLineToCorrect(24, 25, 26)
-                If booOpto2CorrectionOn = True Then OptoLineToCorrect(27, 28, 29)
+                ' In mBBTKv2 mode Opto 2 is columns 24 to 26 and Opto 1 columns 27 to 29.
+                If booOpto1CorrectionOn = True Then OptoLineToCorrect(27, 28, 29)
+                If booOpto2CorrectionOn = True Then OptoLineToCorrect(24, 25, 26)
                 If booAudio2CorrectionOn = True Then AudioLineToCorrect(30, 31, 32)
                 If booAudio1CorrectionOn = True Then AudioLineToCorrect(33, 34, 35)
             End If
@@ -1099,8 +1098,8 @@ Public Class frmAnalysis
             End If
 
             If strJALROTECMode = "mBBTKv2" Then
-                If booOpto1CorrectionOn = True Then OptoLineToCorrect(24, 25, 26)
-                If booOpto2CorrectionOn = True Then OptoLineToCorrect(27, 28, 29)
+                If booOpto1CorrectionOn = True Then OptoLineToCorrect(27, 28, 29)
+                If booOpto2CorrectionOn = True Then OptoLineToCorrect(24, 25, 26)
                 If booAudio2CorrectionOn = True Then AudioLineToCorrect(30, 31, 32)
                 If booAudio1CorrectionOn = True Then AudioLineToCorrect(33, 34, 35)
             End If
@@ -1191,6 +1190,8 @@ Public Class frmAnalysis
         If intOnsetCol = 15 Then intDataPointCounter(5) = intAnalysisRowCounter
         If intOnsetCol = 18 Then intDataPointCounter(6) = intAnalysisRowCounter
         If intOnsetCol = 21 Then intDataPointCounter(7) = intAnalysisRowCounter
+        If intOnsetCol = 24 Then intDataPointCounter(8) = intAnalysisRowCounter
+        If intOnsetCol = 27 Then intDataPointCounter(9) = intAnalysisRowCounter
 
         'Delete remaining cell data from analysis sheet
         For intRowCounter = intAnalysisRowCounter To intTotalNoOfAnalysisLines - 1

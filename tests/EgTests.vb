@@ -10,7 +10,7 @@ Public Class EgTests
         Using objUnit As New UnitStandIn()
             AnswerMessageBoxes(DialogResult.OK)
             strJALROTECMode = "BBTKv2PRO"
-            Dim strFile As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".eg")
+            Dim strFile As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".eg"), strEmpty As String = strFile & ".eg"
             InDialog(Forms.frmMain.EventGenerationEGToolStripMenuItem, Function() Forms.frmEG,
                      Sub()
                          Dim objEG As frmEG = Forms.frmEG
@@ -26,6 +26,12 @@ Public Class EgTests
                          AnswerFileDialog(strFile)
                          objEG.SaveAsToolStripMenuItem.PerformClick()
                          objEG.NewToolStripButton.PerformClick()
+                         ' An empty table is saved and opens again empty.
+                         AnswerFileDialog(strEmpty)
+                         objEG.SaveAsToolStripMenuItem.PerformClick()
+                         AnswerFileDialog(strEmpty)
+                         objEG.OpenToolStripMenuItem.PerformClick()
+                         Assert.Empty(Rows(objEG.sprEG))
                          AnswerFileDialog(strFile)
                          objEG.OpenToolStripMenuItem.PerformClick()
                          Assert.Equal(strTable, Rows(objEG.sprEG))
@@ -36,6 +42,8 @@ Public Class EgTests
                          objEG.cmdStart.PerformClick()
                          Assert.False(objEG.cmdDone.Enabled)
                          Assert.True(WaitFor(Function() objEG.cmdDone.Enabled, 15))
+                         ' The run time of 2.6 s is counted out and the memory shows full.
+                         Assert.True(WaitFor(Function() objEG.ledMemoryFull.Value, 5))
                          objEG.cmdDone.PerformClick()
                      End Sub)
             Assert.Contains("CMD PRET" & vbLf & "CMD TIML" & vbLf & "CMD 2600000" & vbLf & "CMD 1000000,1100000,01000000", objUnit.Log)
@@ -64,6 +72,7 @@ Public Class EgTests
                          objEG.cmdProgramBBTK.PerformClick()
                          objEG.cmdStart.PerformClick()
                          Assert.True(WaitFor(Function() objEG.cmdDone.Enabled, 15))
+                         Assert.True(WaitFor(Function() objEG.ledMemoryFull.Value, 5))
                          objEG.cmdDone.PerformClick()
                      End Sub)
             Assert.Contains("CMD 1000000,1100000,0000000000000001", objUnit.Log)

@@ -661,16 +661,18 @@ Partial Public Class frmEG
 
         lblEventsToGenerate.Text = intCounter
 
-        ' Unlike Generate, one second is added here: a last offset of 5000 gives 6 s. Index
-        ' intCounter - 1 needs at least one loaded row.
-        numRunTimeInSecs.Value = (sprEG.Item(1, intCounter - 1).Value / 1000) + 1
-        txtRunTimeInSecs.Text = numRunTimeInSecs.Value
-        lngTimeLimitInuS = sprEG.Item(1, intCounter - 1).Value + 1000
+        ' Unlike Generate, one second is added here: a last offset of 5000 gives 6 s. This is done
+        ' only when at least one row has been loaded.
+        If intCounter > 0 Then
+            numRunTimeInSecs.Value = (sprEG.Item(1, intCounter - 1).Value / 1000) + 1
+            txtRunTimeInSecs.Text = numRunTimeInSecs.Value
+            lngTimeLimitInuS = sprEG.Item(1, intCounter - 1).Value + 1000
 
-        ' The backslash operator is integer division: 3725 s gives 1 h, 2 min and 5 s.
-        lblHours.Text = Int(txtRunTimeInSecs.Text \ 3600)
-        lblMins.Text = Int(txtRunTimeInSecs.Text \ 60) Mod 60
-        lblSecs.Text = txtRunTimeInSecs.Text Mod 60
+            ' The backslash operator is integer division: 3725 s gives 1 h, 2 min and 5 s.
+            lblHours.Text = Int(txtRunTimeInSecs.Text \ 3600)
+            lblMins.Text = Int(txtRunTimeInSecs.Text \ 60) Mod 60
+            lblSecs.Text = txtRunTimeInSecs.Text Mod 60
+        End If
 
     End Sub
 
@@ -804,9 +806,9 @@ Partial Public Class frmEG
         intRunTime = intRunTime + 1
         LocalProgressBar(intRunTime, numRunTimeInSecs.Value)
 
-        ' Counting stops only when the tick count equals the run time exactly; the memory LEDs
-        ' then show full.
-        If intRunTime = numRunTimeInSecs.Value Then
+        ' Counting stops once the tick count reaches the run time, which may hold a part second;
+        ' the memory LEDs then show full.
+        If intRunTime >= numRunTimeInSecs.Value Then
 
             tmrRunTime.Enabled = False
             ledMemoryFull.Value = True
@@ -855,6 +857,8 @@ Partial Public Class frmEG
 
             ' FRMT allows a longer wait: from -60 the counter takes 80 ticks to reach the timeout.
             If strLastARMCommand = "FRMT" Then intCommandConfTimer = -60
+            ' A restarting reply counts once: the buffer keeps only what came after it.
+            If strLastARMCommand = "ESEC" Or strLastARMCommand = "FRMT" Then strBuffer = Mid(strBuffer, intCharPos + 6)
 
             If strLastARMCommand = "FERR" Then
                 tmrCommandConf.Enabled = False

@@ -782,12 +782,14 @@ Partial Public Class frmDSCARTTLe
                 Application.DoEvents()
             End If
 
-            ' While the last line is ESEC, the counter is zeroed on every tick. A following FRMT
-            ' sets it to -60, which allows 80 ticks before the limit of 20.
+            ' Each ESEC reply zeroes the counter. A following FRMT sets it to -60, which allows 80
+            ' ticks before the limit of 20.
             If strLastARMCommand = "ESEC" Then intCommandConfTimer = 0
 
             'If the JALROTEC returns a "Format Error"
             If strLastARMCommand = "FRMT" Then intCommandConfTimer = -60
+            ' A restarting reply counts once: the buffer keeps only what came after it.
+            If strLastARMCommand = "ESEC" Or strLastARMCommand = "FRMT" Then strBuffer = Mid(strBuffer, intCharPos + 6)
 
             'If the JALROTEC returns a "Flash Error"
             If strLastARMCommand = "FERR" Then

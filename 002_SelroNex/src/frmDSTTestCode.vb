@@ -480,6 +480,9 @@ Public Class frmDSTTestCode
                 intCommandConfTimer = -60
             End If
 
+            ' A restarting reply counts once: the buffer keeps only what came after it.
+            If strLastARMCommand = "ESEC" Or strLastARMCommand = "FRMT" Then strBuffer = Mid(strBuffer, intCharPos + 6)
+
             If strLastARMCommand = "FERR" Then
                 tmrCommandConf.Enabled = False
 

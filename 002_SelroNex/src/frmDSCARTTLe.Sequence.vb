@@ -788,6 +788,7 @@ Partial Public Class frmDSCARTTLe
 
             'If the JALROTEC returns a "Format Error"
             If strLastARMCommand = "FRMT" Then intCommandConfTimer = -60
+
             ' A restarting reply counts once: the buffer keeps only what came after it.
             If strLastARMCommand = "ESEC" Or strLastARMCommand = "FRMT" Then strBuffer = Mid(strBuffer, intCharPos + 6)
 

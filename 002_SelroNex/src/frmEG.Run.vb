@@ -857,6 +857,7 @@ Partial Public Class frmEG
 
             ' FRMT allows a longer wait: from -60 the counter takes 80 ticks to reach the timeout.
             If strLastARMCommand = "FRMT" Then intCommandConfTimer = -60
+
             ' A restarting reply counts once: the buffer keeps only what came after it.
             If strLastARMCommand = "ESEC" Or strLastARMCommand = "FRMT" Then strBuffer = Mid(strBuffer, intCharPos + 6)
 
